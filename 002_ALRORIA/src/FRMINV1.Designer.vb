@@ -1,0 +1,49 @@
+Partial Class FrmInv
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents mnuInvStatusMarkRemoveInvoiseDisplayedAsBadDebt As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuInvPrint As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuInvPrintInvoice As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuInvPrintAddressOnEnvelope As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuInvPayment As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuInvPaymentOnAccountCustomers As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuInvPaymentOnAccountPaymentOnInvoice As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuInvPaymentOnAccountOverdueChargesApply As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuInvPaymentCashCustomers As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuInvPaymentCashCustomersPayment As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuInvPaymentCashCustomersReversePayment As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator7 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuInvPaymentAllTransactions As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator8 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuInvPaymentCustomerTotalOutstanding As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuInvDeductible As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuInvDeductibleInsured As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator9 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuInvDeductiblePayment As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator10 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuInvDeductiblePrintDeductibleInvoice As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents lblWarrantyDate As System.Windows.Forms.Label
+    Friend WithEvents Label38 As System.Windows.Forms.Label
+    Friend WithEvents lblFleet As System.Windows.Forms.Label
+    Friend WithEvents mnuInvPartPO As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TSPartsPO As System.Windows.Forms.ToolStripButton
+    Friend WithEvents mnuInvHours As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TSFindDetail As System.Windows.Forms.ToolStripButton
+    Friend WithEvents TSFindQS As System.Windows.Forms.ToolStripButton
+    Friend WithEvents llEMail As System.Windows.Forms.LinkLabel
+    Friend WithEvents mnuInvSubLet As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TSSubLet As System.Windows.Forms.ToolStripButton
+    Friend WithEvents mnuInvPrintWorkOrder As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator12 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator13 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuInvPaymentCustomerTotalCostMargin As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Label37 As System.Windows.Forms.Label
+    Friend WithEvents lblEngineSerial As System.Windows.Forms.Label
+    Friend WithEvents Label39 As System.Windows.Forms.Label
+    Friend WithEvents lblBodyStyle As System.Windows.Forms.Label
+    Friend WithEvents CNetHelpProvider As System.Windows.Forms.HelpProvider
+    Friend WithEvents Label40 As System.Windows.Forms.Label
+    Friend WithEvents lblConf As System.Windows.Forms.Label
+    Friend WithEvents lblCustBal As System.Windows.Forms.Label
+    Friend WithEvents mnuInvExit As System.Windows.Forms.ToolStripMenuItem
+End Class

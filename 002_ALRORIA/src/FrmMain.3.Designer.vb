@@ -1,0 +1,51 @@
+Partial Class FrmMain
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents mnuDecalAssignDecal As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator31 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator30 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuDecaltoExpire As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuReportsScheduleMaint As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator32 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuReportsOutInvoicebyCust As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuReportsInvoiceListByCustomerUnit As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator33 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuReportsInvoicePaidListByCustomer As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator34 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuGlobalChangeMergeUnitNo As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator35 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuSystemScheduler As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuAppointments As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TSMenuAppointment As System.Windows.Forms.ToolStripButton
+    Friend WithEvents mnuSystemSchedulerRemove As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuSystemEMailDef As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CNetHelpProvider As System.Windows.Forms.HelpProvider
+    Friend WithEvents mnuHelpFile As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuSystemPartsDefault As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator36 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuGlobalChangePartPrice As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator37 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuPartsCategory As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuReportsPartsSalesList As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuSystemChequelayout As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuReportsPartsCategory As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator38 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuReportsInvListClosedInvNum As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuReportsVehicleLeinHolders As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator39 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator40 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuSystemPostingPeriod As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuReceiptsDBCR As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator18 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator7 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator41 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuReportsSalesSummaryTaxes As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator42 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuTablesEmployee As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuReminder As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuReportsHoursCost As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator43 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator44 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuReportsInvLabCode As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DbGCust As C1.Win.C1TrueDBGrid.C1TrueDBGrid
+End Class

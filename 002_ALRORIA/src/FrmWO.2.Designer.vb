@@ -1,0 +1,60 @@
+Partial Class FrmWO
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents ToolStrip As System.Windows.Forms.ToolStrip
+    Friend WithEvents TSFind As System.Windows.Forms.ToolStripButton
+    Friend WithEvents TSFindQS As System.Windows.Forms.ToolStripButton
+    Friend WithEvents TSNew As System.Windows.Forms.ToolStripButton
+    Friend WithEvents TSParts As System.Windows.Forms.ToolStripButton
+    Friend WithEvents TSLabour As System.Windows.Forms.ToolStripButton
+    Friend WithEvents TSPartsPO As System.Windows.Forms.ToolStripButton
+    Friend WithEvents TSNext As System.Windows.Forms.ToolStripButton
+    Friend WithEvents TSPrevious As System.Windows.Forms.ToolStripButton
+    Friend WithEvents TSPrint As System.Windows.Forms.ToolStripButton
+    Friend WithEvents TSExit As System.Windows.Forms.ToolStripButton
+    Friend WithEvents C1SLight As C1.Win.C1Sizer.C1SizerLight
+    Friend WithEvents MSWOMenu As System.Windows.Forms.MenuStrip
+    Friend WithEvents mnuWOFind As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuWOFindWOSch As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuWOFindQuickSearch As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator11 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuWONew As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuWOEdit As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuWOEditWOHeader As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuWOEditWOPartsDetail As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuWOEditWOLabourDetail As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator2 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuWOEditShopSupplies As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuWOEditCustomer As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuWOParts As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuWOLabour As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuWOPartPO As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuWONext As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuWOPrevious As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuWOView As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuWOViewWOHeader As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuWOViewPartsDetail As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuWOViewLabourDetail As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator3 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuWOViewCustomerInformation As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuWOPrint As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuWOPrintWORequest As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuWOPrintWorkOrder As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuWOAppointment As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuWOExit As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents lblCustBal As System.Windows.Forms.Label
+    Friend WithEvents Label40 As System.Windows.Forms.Label
+    Friend WithEvents lblConf As System.Windows.Forms.Label
+    Friend WithEvents Label39 As System.Windows.Forms.Label
+    Friend WithEvents lblBodyStyle As System.Windows.Forms.Label
+    Friend WithEvents Label37 As System.Windows.Forms.Label
+    Friend WithEvents lblEngineSerial As System.Windows.Forms.Label
+    Friend WithEvents llEMail As System.Windows.Forms.LinkLabel
+    Friend WithEvents lblFleet As System.Windows.Forms.Label
+    Friend WithEvents GroupBox6 As System.Windows.Forms.GroupBox
+    Friend WithEvents Label35 As System.Windows.Forms.Label
+    Friend WithEvents lblModel As System.Windows.Forms.Label
+    Friend WithEvents Label13 As System.Windows.Forms.Label
+
+End Class

@@ -1,0 +1,343 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class PrInvOutUnit
+    Inherits System.Windows.Forms.Form
+
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.components = New System.ComponentModel.Container()
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(PrInvOutUnit))
+        Me.ToolTip = New System.Windows.Forms.ToolTip(Me.components)
+        Me.C1SLight = New C1.Win.C1Sizer.C1SizerLight(Me.components)
+        Me.Pdoc = New C1.C1Preview.C1PrintDocument()
+        Me.ChkBadDebt = New System.Windows.Forms.CheckBox()
+        Me.lblMsg = New System.Windows.Forms.Label()
+        Me.txtUnitNo = New System.Windows.Forms.TextBox()
+        Me.lblUnit = New System.Windows.Forms.Label()
+        Me.btnPrint = New System.Windows.Forms.Button()
+        Me.txtCust_Code = New System.Windows.Forms.TextBox()
+        Me.lblCode = New System.Windows.Forms.Label()
+        Me.lblCustName = New System.Windows.Forms.Label()
+        Me.btnPreview = New System.Windows.Forms.Button()
+        Me.btnExit = New System.Windows.Forms.Button()
+        Me.gbLine = New System.Windows.Forms.GroupBox()
+        Me.Label8 = New System.Windows.Forms.Label()
+        Me.Label7 = New System.Windows.Forms.Label()
+        Me.C1DFromDate = New C1.Win.C1Input.C1DateEdit()
+        Me.C1DToDate = New C1.Win.C1Input.C1DateEdit()
+        Me.CNetHelpProvider = New System.Windows.Forms.HelpProvider()
+        CType(Me.C1SLight, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.C1DFromDate, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.C1DToDate, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.SuspendLayout()
+        '
+        'Pdoc
+        '
+        Me.Pdoc.DocumentInfo.Creator = "C1Reports Engine version 2.6.20101.54005"
+        Me.Pdoc.PageLayouts.Default.PageSettings = New C1.C1Preview.C1PageSettings(False, System.Drawing.Printing.PaperKind.Letter, False, "1in", "1in", "1in", "1in")
+        '
+        'ChkBadDebt
+        '
+        Me.ChkBadDebt.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!, System.Drawing.FontStyle.Bold)
+        Me.CNetHelpProvider.SetHelpKeyword(Me.ChkBadDebt, "Invoicing_Form_PrInvOutUnit.htm#PrInvOutUnit_ChkBadDebt")
+        Me.CNetHelpProvider.SetHelpNavigator(Me.ChkBadDebt, System.Windows.Forms.HelpNavigator.Topic)
+        Me.ChkBadDebt.Location = New System.Drawing.Point(199, 84)
+        Me.ChkBadDebt.Name = "ChkBadDebt"
+        Me.CNetHelpProvider.SetShowHelp(Me.ChkBadDebt, True)
+        Me.ChkBadDebt.Size = New System.Drawing.Size(310, 24)
+        Me.ChkBadDebt.TabIndex = 2
+        Me.ChkBadDebt.Text = "Include Invoices Marked as Bad Debt"
+        '
+        'lblMsg
+        '
+        Me.lblMsg.BackColor = System.Drawing.Color.SkyBlue
+        Me.lblMsg.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
+        Me.lblMsg.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lblMsg.ForeColor = System.Drawing.Color.Red
+        Me.CNetHelpProvider.SetHelpKeyword(Me.lblMsg, "Invoicing_Form_PrInvOutUnit.htm#PrInvOutUnit_lblMsg")
+        Me.CNetHelpProvider.SetHelpNavigator(Me.lblMsg, System.Windows.Forms.HelpNavigator.Topic)
+        Me.lblMsg.Location = New System.Drawing.Point(431, 150)
+        Me.lblMsg.Name = "lblMsg"
+        Me.CNetHelpProvider.SetShowHelp(Me.lblMsg, True)
+        Me.lblMsg.Size = New System.Drawing.Size(280, 22)
+        Me.lblMsg.TabIndex = 240
+        Me.lblMsg.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        Me.lblMsg.Visible = False
+        '
+        'txtUnitNo
+        '
+        Me.txtUnitNo.BackColor = System.Drawing.Color.White
+        Me.txtUnitNo.CharacterCasing = System.Windows.Forms.CharacterCasing.Upper
+        Me.txtUnitNo.Enabled = False
+        Me.txtUnitNo.Font = New System.Drawing.Font("Arial", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.CNetHelpProvider.SetHelpKeyword(Me.txtUnitNo, "Invoicing_Form_PrInvOutUnit.htm#PrInvOutUnit_txtUnitNo")
+        Me.CNetHelpProvider.SetHelpNavigator(Me.txtUnitNo, System.Windows.Forms.HelpNavigator.Topic)
+        Me.txtUnitNo.Location = New System.Drawing.Point(199, 150)
+        Me.txtUnitNo.MaxLength = 15
+        Me.txtUnitNo.Name = "txtUnitNo"
+        Me.CNetHelpProvider.SetShowHelp(Me.txtUnitNo, True)
+        Me.txtUnitNo.Size = New System.Drawing.Size(150, 21)
+        Me.txtUnitNo.TabIndex = 4
+        Me.txtUnitNo.Tag = "UNITNO"
+        '
+        'lblUnit
+        '
+        Me.lblUnit.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!, System.Drawing.FontStyle.Bold)
+        Me.CNetHelpProvider.SetHelpKeyword(Me.lblUnit, "Invoicing_Form_PrInvOutUnit.htm#PrInvOutUnit_lblUnit")
+        Me.CNetHelpProvider.SetHelpNavigator(Me.lblUnit, System.Windows.Forms.HelpNavigator.Topic)
+        Me.lblUnit.Location = New System.Drawing.Point(33, 150)
+        Me.lblUnit.Name = "lblUnit"
+        Me.CNetHelpProvider.SetShowHelp(Me.lblUnit, True)
+        Me.lblUnit.Size = New System.Drawing.Size(166, 18)
+        Me.lblUnit.TabIndex = 239
+        Me.lblUnit.Text = "UNIT Number:"
+        Me.lblUnit.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        '
+        'btnPrint
+        '
+        Me.btnPrint.AccessibleDescription = ""
+        Me.btnPrint.AccessibleName = ""
+        Me.btnPrint.BackColor = System.Drawing.SystemColors.ButtonHighlight
+        Me.CNetHelpProvider.SetHelpKeyword(Me.btnPrint, "Invoicing_Form_PrInvOutUnit.htm#PrInvOutUnit_btnPrint")
+        Me.CNetHelpProvider.SetHelpNavigator(Me.btnPrint, System.Windows.Forms.HelpNavigator.Topic)
+        Me.btnPrint.ImeMode = System.Windows.Forms.ImeMode.NoControl
+        Me.btnPrint.Location = New System.Drawing.Point(368, 187)
+        Me.btnPrint.Name = "btnPrint"
+        Me.CNetHelpProvider.SetShowHelp(Me.btnPrint, True)
+        Me.btnPrint.Size = New System.Drawing.Size(85, 27)
+        Me.btnPrint.TabIndex = 6
+        Me.btnPrint.Text = "&Print"
+        Me.btnPrint.UseVisualStyleBackColor = False
+        '
+        'txtCust_Code
+        '
+        Me.txtCust_Code.BackColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer))
+        Me.txtCust_Code.CharacterCasing = System.Windows.Forms.CharacterCasing.Upper
+        Me.txtCust_Code.Font = New System.Drawing.Font("Arial", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.CNetHelpProvider.SetHelpKeyword(Me.txtCust_Code, "Invoicing_Form_PrInvOutUnit.htm#PrInvOutUnit_txtCust_Code")
+        Me.CNetHelpProvider.SetHelpNavigator(Me.txtCust_Code, System.Windows.Forms.HelpNavigator.Topic)
+        Me.txtCust_Code.Location = New System.Drawing.Point(199, 123)
+        Me.txtCust_Code.MaxLength = 20
+        Me.txtCust_Code.Name = "txtCust_Code"
+        Me.CNetHelpProvider.SetShowHelp(Me.txtCust_Code, True)
+        Me.txtCust_Code.Size = New System.Drawing.Size(224, 21)
+        Me.txtCust_Code.TabIndex = 3
+        Me.txtCust_Code.Tag = ""
+        '
+        'lblCode
+        '
+        Me.lblCode.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.CNetHelpProvider.SetHelpKeyword(Me.lblCode, "Invoicing_Form_PrInvOutUnit.htm#PrInvOutUnit_lblCode")
+        Me.CNetHelpProvider.SetHelpNavigator(Me.lblCode, System.Windows.Forms.HelpNavigator.Topic)
+        Me.lblCode.Location = New System.Drawing.Point(76, 123)
+        Me.lblCode.Name = "lblCode"
+        Me.CNetHelpProvider.SetShowHelp(Me.lblCode, True)
+        Me.lblCode.Size = New System.Drawing.Size(123, 18)
+        Me.lblCode.TabIndex = 238
+        Me.lblCode.Text = "Customer Code:"
+        Me.lblCode.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        '
+        'lblCustName
+        '
+        Me.lblCustName.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.lblCustName.Font = New System.Drawing.Font("Arial", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.CNetHelpProvider.SetHelpKeyword(Me.lblCustName, "Invoicing_Form_PrInvOutUnit.htm#PrInvOutUnit_lblCustName")
+        Me.CNetHelpProvider.SetHelpNavigator(Me.lblCustName, System.Windows.Forms.HelpNavigator.Topic)
+        Me.lblCustName.Location = New System.Drawing.Point(431, 123)
+        Me.lblCustName.Name = "lblCustName"
+        Me.CNetHelpProvider.SetShowHelp(Me.lblCustName, True)
+        Me.lblCustName.Size = New System.Drawing.Size(416, 20)
+        Me.lblCustName.TabIndex = 237
+        Me.lblCustName.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.lblCustName.UseMnemonic = False
+        '
+        'btnPreview
+        '
+        Me.btnPreview.AccessibleDescription = ""
+        Me.btnPreview.AccessibleName = ""
+        Me.btnPreview.BackColor = System.Drawing.SystemColors.ButtonHighlight
+        Me.CNetHelpProvider.SetHelpKeyword(Me.btnPreview, "Invoicing_Form_PrInvOutUnit.htm#PrInvOutUnit_btnPreview")
+        Me.CNetHelpProvider.SetHelpNavigator(Me.btnPreview, System.Windows.Forms.HelpNavigator.Topic)
+        Me.btnPreview.ImeMode = System.Windows.Forms.ImeMode.NoControl
+        Me.btnPreview.Location = New System.Drawing.Point(168, 187)
+        Me.btnPreview.Name = "btnPreview"
+        Me.CNetHelpProvider.SetShowHelp(Me.btnPreview, True)
+        Me.btnPreview.Size = New System.Drawing.Size(85, 27)
+        Me.btnPreview.TabIndex = 5
+        Me.btnPreview.Text = "P&review"
+        Me.btnPreview.UseVisualStyleBackColor = False
+        '
+        'btnExit
+        '
+        Me.btnExit.AccessibleDescription = ""
+        Me.btnExit.AccessibleName = ""
+        Me.btnExit.BackColor = System.Drawing.SystemColors.ButtonHighlight
+        Me.CNetHelpProvider.SetHelpKeyword(Me.btnExit, "Invoicing_Form_PrInvOutUnit.htm#PrInvOutUnit_btnExit")
+        Me.CNetHelpProvider.SetHelpNavigator(Me.btnExit, System.Windows.Forms.HelpNavigator.Topic)
+        Me.btnExit.ImeMode = System.Windows.Forms.ImeMode.NoControl
+        Me.btnExit.Location = New System.Drawing.Point(576, 187)
+        Me.btnExit.Name = "btnExit"
+        Me.CNetHelpProvider.SetShowHelp(Me.btnExit, True)
+        Me.btnExit.Size = New System.Drawing.Size(85, 27)
+        Me.btnExit.TabIndex = 7
+        Me.btnExit.Text = "E&xit"
+        Me.btnExit.UseVisualStyleBackColor = False
+        '
+        'gbLine
+        '
+        Me.gbLine.BackColor = System.Drawing.Color.Gray
+        Me.CNetHelpProvider.SetHelpKeyword(Me.gbLine, "Invoicing_Form_PrInvOutUnit.htm#PrInvOutUnit_gbLine")
+        Me.CNetHelpProvider.SetHelpNavigator(Me.gbLine, System.Windows.Forms.HelpNavigator.Topic)
+        Me.gbLine.Location = New System.Drawing.Point(-1, 179)
+        Me.gbLine.Name = "gbLine"
+        Me.CNetHelpProvider.SetShowHelp(Me.gbLine, True)
+        Me.gbLine.Size = New System.Drawing.Size(862, 2)
+        Me.gbLine.TabIndex = 236
+        Me.gbLine.TabStop = False
+        '
+        'Label8
+        '
+        Me.Label8.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!, System.Drawing.FontStyle.Bold)
+        Me.CNetHelpProvider.SetHelpKeyword(Me.Label8, "Invoicing_Form_PrInvOutUnit.htm#PrInvOutUnit_Label8")
+        Me.CNetHelpProvider.SetHelpNavigator(Me.Label8, System.Windows.Forms.HelpNavigator.Topic)
+        Me.Label8.Location = New System.Drawing.Point(34, 46)
+        Me.Label8.Name = "Label8"
+        Me.CNetHelpProvider.SetShowHelp(Me.Label8, True)
+        Me.Label8.Size = New System.Drawing.Size(163, 18)
+        Me.Label8.TabIndex = 244
+        Me.Label8.Text = "To Invoice Date:"
+        Me.Label8.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        '
+        'Label7
+        '
+        Me.Label7.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!, System.Drawing.FontStyle.Bold)
+        Me.CNetHelpProvider.SetHelpKeyword(Me.Label7, "Invoicing_Form_PrInvOutUnit.htm#PrInvOutUnit_Label7")
+        Me.CNetHelpProvider.SetHelpNavigator(Me.Label7, System.Windows.Forms.HelpNavigator.Topic)
+        Me.Label7.Location = New System.Drawing.Point(31, 23)
+        Me.Label7.Name = "Label7"
+        Me.CNetHelpProvider.SetShowHelp(Me.Label7, True)
+        Me.Label7.Size = New System.Drawing.Size(166, 18)
+        Me.Label7.TabIndex = 243
+        Me.Label7.Text = "From Invoice Date:"
+        Me.Label7.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        '
+        'C1DFromDate
+        '
+        Me.C1DFromDate.BackColor = System.Drawing.Color.White
+        Me.C1DFromDate.Calendar.DayNameLength = 1
+        Me.C1DFromDate.Calendar.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.C1DFromDate.Calendar.MinDate = New Date(1980, 1, 1, 0, 0, 0, 0)
+        Me.C1DFromDate.EmptyAsNull = True
+        Me.C1DFromDate.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold)
+        Me.C1DFromDate.FormatType = C1.Win.C1Input.FormatTypeEnum.ShortDate
+        Me.CNetHelpProvider.SetHelpKeyword(Me.C1DFromDate, "Invoicing_Form_PrInvOutUnit.htm#PrInvOutUnit_C1DFromDate")
+        Me.CNetHelpProvider.SetHelpNavigator(Me.C1DFromDate, System.Windows.Forms.HelpNavigator.Topic)
+        Me.C1DFromDate.Location = New System.Drawing.Point(199, 23)
+        Me.C1DFromDate.Name = "C1DFromDate"
+        Me.CNetHelpProvider.SetShowHelp(Me.C1DFromDate, True)
+        Me.C1DFromDate.Size = New System.Drawing.Size(150, 20)
+        Me.C1DFromDate.TabIndex = 0
+        Me.C1DFromDate.Tag = Nothing
+        '
+        'C1DToDate
+        '
+        Me.C1DToDate.BackColor = System.Drawing.Color.White
+        Me.C1DToDate.Calendar.DayNameLength = 1
+        Me.C1DToDate.Calendar.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.C1DToDate.Calendar.MinDate = New Date(1980, 1, 1, 0, 0, 0, 0)
+        Me.C1DToDate.EmptyAsNull = True
+        Me.C1DToDate.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold)
+        Me.C1DToDate.FormatType = C1.Win.C1Input.FormatTypeEnum.ShortDate
+        Me.CNetHelpProvider.SetHelpKeyword(Me.C1DToDate, "Invoicing_Form_PrInvOutUnit.htm#PrInvOutUnit_C1DToDate")
+        Me.CNetHelpProvider.SetHelpNavigator(Me.C1DToDate, System.Windows.Forms.HelpNavigator.Topic)
+        Me.C1DToDate.Location = New System.Drawing.Point(199, 46)
+        Me.C1DToDate.Name = "C1DToDate"
+        Me.CNetHelpProvider.SetShowHelp(Me.C1DToDate, True)
+        Me.C1DToDate.Size = New System.Drawing.Size(150, 20)
+        Me.C1DToDate.TabIndex = 1
+        Me.C1DToDate.Tag = Nothing
+        '
+        'CNetHelpProvider
+        '
+        Me.CNetHelpProvider.HelpNamespace = "Invoicing.chm"
+        '
+        'C1SLight
+        '
+        Me.C1SLight.SetAutoResize(Me, True)
+        '
+        'PrInvOutUnit
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(7.0!, 13.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.ClientSize = New System.Drawing.Size(862, 226)
+        Me.Controls.Add(Me.Label8)
+        Me.Controls.Add(Me.Label7)
+        Me.Controls.Add(Me.C1DFromDate)
+        Me.Controls.Add(Me.C1DToDate)
+        Me.Controls.Add(Me.ChkBadDebt)
+        Me.Controls.Add(Me.lblMsg)
+        Me.Controls.Add(Me.txtUnitNo)
+        Me.Controls.Add(Me.lblUnit)
+        Me.Controls.Add(Me.btnPrint)
+        Me.Controls.Add(Me.txtCust_Code)
+        Me.Controls.Add(Me.lblCode)
+        Me.Controls.Add(Me.lblCustName)
+        Me.Controls.Add(Me.btnPreview)
+        Me.Controls.Add(Me.btnExit)
+        Me.Controls.Add(Me.gbLine)
+        Me.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedDialog
+        Me.CNetHelpProvider.SetHelpKeyword(Me, "Invoicing_Form_PrInvOutUnit.htm")
+        Me.CNetHelpProvider.SetHelpNavigator(Me, System.Windows.Forms.HelpNavigator.Topic)
+        Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
+        Me.KeyPreview = True
+        Me.MaximizeBox = False
+        Me.MinimizeBox = False
+        Me.Name = "PrInvOutUnit"
+        Me.CNetHelpProvider.SetShowHelp(Me, True)
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
+        Me.Text = "Print Invoice List by Customer and Unit Number"
+        CType(Me.C1SLight, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.C1DFromDate, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.C1DToDate, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.ResumeLayout(False)
+        Me.PerformLayout()
+
+    End Sub
+    Friend WithEvents ToolTip As System.Windows.Forms.ToolTip
+    Friend WithEvents C1SLight As C1.Win.C1Sizer.C1SizerLight
+    Friend WithEvents Pdoc As C1.C1Preview.C1PrintDocument
+    Friend WithEvents ChkBadDebt As System.Windows.Forms.CheckBox
+    Friend WithEvents lblMsg As System.Windows.Forms.Label
+    Friend WithEvents txtUnitNo As System.Windows.Forms.TextBox
+    Friend WithEvents lblUnit As System.Windows.Forms.Label
+    Friend WithEvents btnPrint As System.Windows.Forms.Button
+    Friend WithEvents txtCust_Code As System.Windows.Forms.TextBox
+    Friend WithEvents lblCode As System.Windows.Forms.Label
+    Friend WithEvents lblCustName As System.Windows.Forms.Label
+    Friend WithEvents btnPreview As System.Windows.Forms.Button
+    Friend WithEvents btnExit As System.Windows.Forms.Button
+    Friend WithEvents gbLine As System.Windows.Forms.GroupBox
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents C1DFromDate As C1.Win.C1Input.C1DateEdit
+    Friend WithEvents C1DToDate As C1.Win.C1Input.C1DateEdit
+    Friend WithEvents CNetHelpProvider As System.Windows.Forms.HelpProvider
+End Class
