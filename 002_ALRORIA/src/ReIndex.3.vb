@@ -2377,4 +2377,8 @@ Partial Public Class ReIndex
 
     End Sub
 
+    Private Sub btnExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExit.Click
+        Me.Close()
+    End Sub
+
 End Class

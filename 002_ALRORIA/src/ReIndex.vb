@@ -15,7 +15,7 @@ Partial Public Class ReIndex
     Friend WithEvents txtPartRetUser As System.Windows.Forms.TextBox
     Friend WithEvents C1SLight As C1.Win.C1Sizer.C1SizerLight
     Dim nTimes As Long
-    Friend WithEvents CNetHelpProvider As System.Windows.Forms.HelpProvider
+    Friend WithEvents SyraLioHelpProvider As System.Windows.Forms.HelpProvider
     Dim lClosed As Boolean
     ''' <summary>
     ''' Holds the constructor's lInd argument for the rest of the form's lifetime, since the
