@@ -19,7 +19,6 @@ Partial Public Class FrmMain
             FileClose(1)
         End If
         lDataPathSet = SysVar.iDataFilePath.ToString.Trim.Length > 0
-        lblCopyRight.Text = "(c) " & My.Application.Info.Copyright
     End Sub
 
     Private Sub FrmMain_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated, Me.GotFocus
