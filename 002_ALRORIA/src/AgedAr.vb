@@ -11,6 +11,9 @@ Public Class AgedAr
     ''' Me.New() runs the designer constructor first. lP is read in AgedAr_Load, where False makes
     ''' the form produce the summary preview at once and close.
     ''' </summary>
+    Private Sub New()
+        InitializeComponent()
+    End Sub
     Friend Sub New(ByVal lP As Boolean)
         Me.New()
         lToPrint = lP

@@ -453,7 +453,7 @@ Public Class FrmCorrespond
 
             If SMTPPwd.ToString.Trim.Length > 0 And SMTPUser.ToString.Trim.Length > 0 Then
 
-                If DBFOpen.GetInt32Data(SysVar.TSysValueTable, "SmptPort") > 0 Then
+                If DBFOpen.GetInt32Data(SysVar.TSysValueTable, "SmTpPort") > 0 Then
                     objSendMail.Port = SMtpPort
                 End If
 

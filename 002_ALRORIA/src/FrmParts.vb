@@ -47,7 +47,7 @@ Public Class FrmParts
                     ' AB%, which matches AB123 but not XAB1.
                     cSrch = cSrch.ToString.Trim & "%"
                     cSQL = cSQL.ToString & " AND PARTNO LIKE @SEARCH"
-                    cOrder = "ORDER BY PARTNO"
+                    cOrder = " ORDER BY PARTNO"
                 End If
                 If cWhich = "FACTPARTNO" Then
                     cSrch = cSrch.ToString.Trim & "%"
@@ -76,7 +76,7 @@ Public Class FrmParts
                         cSQL = cSQL.ToString & " WHERE PARTNO LIKE @SEARCH"
                         lWhere = True
                     End If
-                    cOrder = "ORDER BY PARTNO"
+                    cOrder = " ORDER BY PARTNO"
                 End If
                 If cWhich = "FACTPARTNO" Then
                     cSrch = cSrch.ToString.Trim & "%"
