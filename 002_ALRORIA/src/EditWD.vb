@@ -58,7 +58,7 @@ Partial Public Class EditWD
     Friend WithEvents lblOrderNum As System.Windows.Forms.Label
     Friend WithEvents ToolTip As System.Windows.Forms.ToolTip
 
-    Private Sub EditWD_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub EditWD_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ToolTip.SetToolTip(Me.TdbPhone, "Enter a Customer Telephone Number. Press F5 or Double Click to Browse Customer File.")
         ToolTip.SetToolTip(Me.txtCust_Id, "Enter Customer Code. Press F5 or Double CLick to Browse Customer File.")
         ToolTip.SetToolTip(Me.txtCompany, "Enter Customer Billing Name")
@@ -124,14 +124,14 @@ Partial Public Class EditWD
         Cursor.Current = Cursors.Default
     End Sub
 
-    Private Sub btnCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCancel.Click
         ' The shared order number goes back to the one this screen was opened with, and nothing is
         ' written.
         SysVar.iWorkOrderNum = nOrdNum
         DialogResult = Windows.Forms.DialogResult.No
     End Sub
 
-    Private Sub btnSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSave.Click
         Dim nTmpId As Long
         Dim nLastTruckId As Long
 
@@ -506,11 +506,11 @@ Partial Public Class EditWD
         'release memory
     End Sub
 
-    Private Sub TdbPhone_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub TdbPhone_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles TdbPhone.DoubleClick
         Call LookCustPhone()
     End Sub
 
-    Private Sub TdbPhone_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub TdbPhone_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles TdbPhone.KeyDown
         If e.KeyCode = Windows.Forms.Keys.F5 Then
             ' Marking F5 as handled stops the control from processing the key further. F5 and
             ' double-click both open the phone lookup.

@@ -89,7 +89,7 @@ Module EstToInv
     ''' PartGroup. If the part number is not in the parts table, or the invoice header is not found,
     ''' no line is written and stock is untouched.
     ''' </summary>
-    Private Sub PartToInvoicePart(ByVal lZero As Boolean, ByVal nInvoice As Long, ByVal cPartNo As String, ByVal cLabNo As String, ByVal nQty As Long)
+    Friend Sub PartToInvoicePart(ByVal lZero As Boolean, ByVal nInvoice As Long, ByVal cPartNo As String, ByVal cLabNo As String, ByVal nQty As Long)
         Dim nInvpartNum As Long
         Dim cPriceList As String
         Dim cCustId As String
@@ -944,7 +944,7 @@ Module EstToInv
     ''' found or a failed lock leaves the record unchanged. There is no lower bound, so Qty can go
     ''' below zero.
     ''' </summary>
-    Private Sub UpdatePartsRec(ByVal cPartNo As String, ByVal nQty As Long)
+    Friend Sub UpdatePartsRec(ByVal cPartNo As String, ByVal nQty As Long)
         Dim nAftQty As Long
         nAftQty = 0
         If cPartNo.ToString.Trim.Length > 0 Then
@@ -1015,7 +1015,7 @@ Module EstToInv
     ''' supplies, subtotal, taxes, total, outstanding amount and status. Nothing is written if the
     ''' invoice is not found or its record cannot be locked.
     ''' </summary>
-    Private Sub PostInvTots(ByVal nInvoice As Long)
+    Friend Sub PostInvTots(ByVal nInvoice As Long)
         Dim nParts As Double
         Dim nPartPrice As Double
         Dim nLabPrice As Double

@@ -202,6 +202,10 @@ Partial Public Class FrmMain
                 mnuInvoicing.PerformClick()
             Case "TSMENURECEIPTS"
                 mnuReceiptsApplyPayments.PerformClick()
+            Case "TSMENUCUSTOMER"
+                mnuCustomer.PerformClick()
+            Case "TSMENULABOUR"
+                mnuTablesLabourRates.PerformClick()
             Case "TSMENUPARTS"
                 mnuPartsInventory.PerformClick()
             Case "TSMENUESTIMATES"
@@ -246,6 +250,178 @@ Partial Public Class FrmMain
             lByExit = True
             Me.Close()
         End If
+    End Sub
+
+    '------------------------------------------------------------------------------ Menus
+    Private Sub mnuWorkOrder_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuWorkOrder.Click
+        If SysFunc.ScrAccess(10, "WV") Then ShowForm(New FrmWO(0))
+    End Sub
+
+    Private Sub mnuInvoicing_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuInvoicing.Click
+        If SysFunc.ScrAccess(6, "WV") Then ShowForm(New FrmInv(0))
+    End Sub
+
+    Private Sub mnuPrintInvoice_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuPrintInvoice.Click
+        If Not SysFunc.ScrAccess(6, "WV") Then Exit Sub
+        Dim fSch As New SchQInv(0)
+        If fSch.ShowDialog(Me) = DialogResult.OK Then
+            ShowForm(New PrInvoice(SysVar.iInvoiceNum, Nothing, "ONE", " "))
+        End If
+        fSch.Dispose()
+    End Sub
+
+    Private Sub mnuEstimates_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuEstimates.Click
+        If SysFunc.ScrAccess(6, "WV") Then ShowForm(New FrmEst)
+    End Sub
+
+    Private Sub mnuCustomer_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuCustomer.Click, mnuTablesCustomer.Click
+        If SysFunc.ScrAccess(4, "WV") Then ShowForm(New FrmCust)
+    End Sub
+
+    Private Sub mnuParts_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuPartsInventory.Click, mnuTablesPartsInventory.Click, mnuPartsCategory.Click
+        If Not SysFunc.ScrAccess(3, "WV") Then Exit Sub
+        Select Case CType(sender, ToolStripItem).Name
+            Case "mnuPartsCategory" : ShowForm(New FrmPartCat)
+            Case Else : ShowForm(New FrmParts)
+        End Select
+    End Sub
+
+    Private Sub mnuReceipts_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuReceiptsApplyPayments.Click
+        If SysFunc.ScrAccess(5, "W") Then ShowForm(New PayInv(""))
+    End Sub
+
+    Private Sub mnuReceiptsDBCR_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuReceiptsDBCR.Click
+        If Not SysFunc.ScrAccess(5, "W") Then Exit Sub
+        Dim fSch As New SchQInv(0)
+        If fSch.ShowDialog(Me) = DialogResult.OK Then
+            Dim nAns As MsgBoxResult = MsgBox("Enter a Debit Note? (No = Credit Note)", MsgBoxStyle.YesNoCancel, "Debit / Credit Note")
+            If nAns <> MsgBoxResult.Cancel Then
+                ShowForm(New DCInvDet(SysVar.iInvoiceNum, IIf(nAns = MsgBoxResult.Yes, "DEBIT", "CREDIT")))
+            End If
+        End If
+        fSch.Dispose()
+    End Sub
+
+    Private Sub mnuDecal_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuDecalPurchase.Click, mnuDecalAssignDecal.Click, mnuDecalExpiryRange.Click
+        If Not SysFunc.ScrAccess(11, "WV") Then Exit Sub
+        Select Case CType(sender, ToolStripItem).Name
+            Case "mnuDecalPurchase" : ShowForm(New FrmDecPurch)
+            Case "mnuDecalAssignDecal" : ShowForm(New FrmDecInvent)
+            Case "mnuDecalExpiryRange" : ShowForm(New FrmDispDecal)
+        End Select
+    End Sub
+
+    Private Sub mnuTables_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuTablesLabourRates.Click, mnuTablesVendor.Click, mnuTablesPaymentType.Click, mnuTablesEmployee.Click, mnuTablesGLCode.Click, mnuTablesVehicleMake.Click, mnuTablesCellProvider.Click, mnuTablesTxtMessages.Click
+        If Not SysFunc.ScrAccess(2, "WV") Then Exit Sub
+        Select Case CType(sender, ToolStripItem).Name
+            Case "mnuTablesLabourRates" : ShowForm(New FrmLabour)
+            Case "mnuTablesVendor" : ShowForm(New FrmVendor)
+            Case "mnuTablesPaymentType" : ShowForm(New FrmPayType)
+            Case "mnuTablesEmployee" : ShowForm(New FrmEmployee)
+            Case "mnuTablesGLCode" : ShowForm(New FrmGLCode)
+            Case "mnuTablesVehicleMake" : ShowForm(New FrmTrMake)
+            Case "mnuTablesCellProvider" : ShowForm(New FrmCellProv)
+            Case "mnuTablesTxtMessages" : ShowForm(New FrmTxtMsg)
+        End Select
+    End Sub
+
+    Private Sub mnuPayables_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuPayablesPayments.Click, mnuPayablesReverse.Click
+        If Not SysFunc.ScrAccess(9, "W") Then Exit Sub
+        Select Case CType(sender, ToolStripItem).Name
+            Case "mnuPayablesPayments" : ShowForm(New APPay)
+            Case "mnuPayablesReverse" : ShowForm(New ApRev)
+        End Select
+    End Sub
+
+    Private Sub mnuReports_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuReportsStatements.Click, mnuReportsInvListClosed.Click, mnuReportsInvListClosedInvNum.Click, mnuReportsInvoiceListOpen.Click, mnuReportsInvoiceListDueDate.Click, mnuReportsInvoiceListByCustomerUnit.Click, mnuReportsInvoiceListByGLCode.Click, mnuReportsInvoicePaidListByCustomer.Click, mnuReportsAgedAr.Click, mnuReportsSalesSummary.Click, mnuReportsOutInvoicebyCust.Click, mnuReportsOutStandingbyCust.Click, mnuReportsSubLetJobs.Click, mnuReportsInvoiceCostProfit.Click, mnuReportsSalesSummaryTaxes.Click, mnuReportsRecieptsList.Click, mnuReportsReceiptsSummary.Click, mnuReportsWorkOrderList.Click, mnuReportsWorkOrderDetailList.Click, mnuReportsQWOList.Click, mnuReportsTableCustomer.Click, mnuReportsTableLabour.Click, mnuReportsTableVendor.Click, mnuReportsPartsInventory.Click, mnuReportsPartsPurchasebyVendor.Click, mnuReportsPartsCategory.Click, mnuReportsPartsLocation.Click, mnuReportsPartsReorderList.Click, mnuReportsPartsCostList.Click, mnuReportsMVExpiry.Click, mnuReportsDecalExpiryFromVehicle.Click, mnuReportsVehicleLeinHolders.Click, mnuReportsScheduleMaint.Click, mnuReportsMiscLetterHead.Click, mnuPayablesReportsOutstandingList.Click, mnuPayablesReportsOutDueList.Click, mnuPayablesReportListbyInvDate.Click, mnuPayablesReportsListbyAcctype.Click, mnuPayablesReportsPaidList.Click
+        If Not SysFunc.ScrAccess(8, "WV") Then Exit Sub
+        Select Case CType(sender, ToolStripItem).Name
+            Case "mnuReportsStatements" : ShowForm(New PrState)
+            Case "mnuReportsInvListClosed" : ShowForm(New PrInvList)
+            Case "mnuReportsInvListClosedInvNum" : ShowForm(New PrInvNumList)
+            Case "mnuReportsInvoiceListOpen" : ShowForm(New PrInvOpen)
+            Case "mnuReportsInvoiceListDueDate" : ShowForm(New PrInvByDueDate)
+            Case "mnuReportsInvoiceListByCustomerUnit" : ShowForm(New PrInvOutUnit)
+            Case "mnuReportsInvoiceListByGLCode" : ShowForm(New PrInvByGl)
+            Case "mnuReportsInvoicePaidListByCustomer" : ShowForm(New PrPaidInv)
+            Case "mnuReportsAgedAr" : ShowForm(New AgedAr(True))
+            Case "mnuReportsOutStandingbyCust" : ShowForm(New AgedAr(False))
+            Case "mnuReportsSalesSummary" : ShowForm(New PrSumm)
+            Case "mnuReportsOutInvoicebyCust" : ShowForm(New PrCustSales)
+            Case "mnuReportsSubLetJobs" : ShowForm(New PrSubJobs)
+            Case "mnuReportsInvoiceCostProfit" : ShowForm(New PrInvProfit)
+            Case "mnuReportsSalesSummaryTaxes" : ShowForm(New PrTaxSub)
+            Case "mnuReportsRecieptsList" : ShowForm(New PrRecDet)
+            Case "mnuReportsReceiptsSummary" : ShowForm(New PrRecSum)
+            Case "mnuReportsWorkOrderList" : ShowForm(New PrWordList)
+            Case "mnuReportsWorkOrderDetailList" : ShowForm(New PrWordDet)
+            Case "mnuReportsQWOList" : ShowForm(New PrWoList)
+            Case "mnuReportsTableCustomer" : ShowForm(New PrCustList)
+            Case "mnuReportsTableLabour" : ShowForm(New PrLabList)
+            Case "mnuReportsTableVendor" : ShowForm(New PrVendList)
+            Case "mnuReportsPartsInventory" : ShowForm(New PrParts)
+            Case "mnuReportsPartsPurchasebyVendor" : ShowForm(New PrPartVend)
+            Case "mnuReportsPartsCategory" : ShowForm(New PrPartCat)
+            Case "mnuReportsPartsLocation" : ShowForm(New PrPartLoc)
+            Case "mnuReportsPartsReorderList" : ShowForm(New PrReOrder)
+            Case "mnuReportsPartsCostList" : ShowForm(New PrPartsCost)
+            Case "mnuReportsMVExpiry" : ShowForm(New PrMvDec)
+            Case "mnuReportsDecalExpiryFromVehicle" : ShowForm(New PrMvDecInv)
+            Case "mnuReportsVehicleLeinHolders" : ShowForm(New PrLein)
+            Case "mnuReportsScheduleMaint" : ShowForm(New PrSchMaint)
+            Case "mnuReportsMiscLetterHead" : ShowForm(New PrLetterH)
+            Case "mnuPayablesReportsOutstandingList" : ShowForm(New PrPayAge)
+            Case "mnuPayablesReportsOutDueList" : ShowForm(New PrPayDue)
+            Case "mnuPayablesReportListbyInvDate" : ShowForm(New PrPayList)
+            Case "mnuPayablesReportsListbyAcctype" : ShowForm(New PrPayPAT)
+            Case "mnuPayablesReportsPaidList" : ShowForm(New PrPayDet)
+        End Select
+    End Sub
+
+    Private Sub mnuGlobal_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuGlobalChangeLabourCode.Click, mnuGlobalChangeEmployeeCode.Click, mnuGlobalChangePartCat.Click, mnuGlobalChangeMergePart.Click, mnuGlobalChangeMergeUnitNo.Click, mnuGlobalChangeChangeInspectionDefinition.Click
+        If Not SysFunc.ScrAccess(13, "W") Then Exit Sub
+        Select Case CType(sender, ToolStripItem).Name
+            Case "mnuGlobalChangeLabourCode" : ShowForm(New ChgLabNo)
+            Case "mnuGlobalChangeEmployeeCode" : ShowForm(New ChgEmp)
+            Case "mnuGlobalChangePartCat" : ShowForm(New ChgPartCat)
+            Case "mnuGlobalChangeMergePart" : ShowForm(New MergePart)
+            Case "mnuGlobalChangeMergeUnitNo" : ShowForm(New MergeUnitNo)
+            Case "mnuGlobalChangeChangeInspectionDefinition" : ShowForm(New ChangeInsDef)
+        End Select
+    End Sub
+
+    Private Sub mnuSystem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuSystemSalesTax.Click, mnuSystemPostingPeriod.Click, mnuSystemEstimatesDefault.Click, mnuSystemWODefault.Click, mnuSystemChequelayout.Click, mnuSystemLicense.Click, mnuSystemFileUpdate.Click
+        If Not SysFunc.ScrAccess(13, "W") Then Exit Sub
+        Select Case CType(sender, ToolStripItem).Name
+            Case "mnuSystemSalesTax"
+                ShowForm(New TaxDefault)
+                SysFunc.LoadDefaults()
+            Case "mnuSystemPostingPeriod"
+                ShowForm(New FrmFiscalDates)
+                SysVar.dPostDate = Today
+                If Not DBFOpen.ValidatePostDate(Today) Then
+                    SysVar.TSysValueTable.First()
+                    SysVar.dPostDate = DBFOpen.GetDateData(SysVar.TSysValueTable, "FiscalEnd")
+                End If
+                SetStatusBar()
+            Case "mnuSystemEstimatesDefault" : ShowForm(New EstDefault)
+            Case "mnuSystemWODefault" : ShowForm(New WODefault)
+            Case "mnuSystemChequelayout" : ShowForm(New FrmDesign)
+            Case "mnuSystemLicense" : ShowForm(New LicKey)
+            Case "mnuSystemFileUpdate"
+                ' The update opens the file exclusively.
+                CloseFiles()
+                ShowForm(New UpdateStru)
+                ReOpenFiles()
+        End Select
+    End Sub
+
+    Private Sub mnuSystemChangePassword_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuSystemChangePassword.Click
+        ShowForm(New ChgPass)
+    End Sub
+
+    Private Sub mnuSystemAbout_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuSystemAbout.Click
+        ShowForm(New frmAbout)
     End Sub
 
 End Class

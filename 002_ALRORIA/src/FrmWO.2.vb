@@ -196,12 +196,12 @@ Partial Public Class FrmWO
         dateToday = Nothing
     End Sub
 
-    Private Sub FrmWO_Activated(sender As Object, e As EventArgs)
+    Private Sub FrmWO_Activated(sender As Object, e As EventArgs) Handles Me.Activated
         ' Lets pending window messages be processed when the form gains focus.
         Application.DoEvents()
     End Sub
 
-    Private Sub FrmWO_FormClosing(sender As Object, e As FormClosingEventArgs)
+    Private Sub FrmWO_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
         ' Clears the index used for loading and the start order number when the form closes.
         cIndex = Nothing
         nStartWO = 0
