@@ -191,7 +191,7 @@ Public Class FrmDecInvent
             If SysFunc.ScrAccess(1, "W") = True Then
                 BtnSet(False)
                 If MsgBox("Delete Decal Selected?", MsgBoxStyle.YesNo, "Delete Decal Record") = vbYes Then
-                    cDecal = DbGDecals(DbGDecals.Bookmark, 0).ToString.Trim.ToUpper
+                    cDecal = DbGDecals(DbGDecals.Bookmark, 1).ToString.Trim.ToUpper
                     ' The decal is passed through FillInSpace at width 15 before the index lookup
                     ' on DECAL.
                     If cDecal.ToString.Length < 20 Then
@@ -232,7 +232,7 @@ Public Class FrmDecInvent
     Private Sub btnEdit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnEdit.Click
         Dim cDecal As String = ""
         If DbGDecals.Bookmark >= 0 Then
-            cDecal = DbGDecals(DbGDecals.Bookmark, 0).ToString
+            cDecal = DbGDecals(DbGDecals.Bookmark, 1).ToString
             If SysFunc.ScrAccess(11, "W") = True Then
                 Dim EditDialog As New EditDecal(cDecal.ToString, "EDIT")
                 BtnSet(False)
@@ -415,7 +415,7 @@ Public Class FrmDecInvent
         ' move.
         Row = (Row2 + 1) Mod n
         Do While Row <> Row2
-            If DbGDecals(Row, 0).ToString.ToString.Trim = cCode.ToString.Trim Then
+            If DbGDecals(Row, 1).ToString.ToString.Trim = cCode.ToString.Trim Then
                 Exit Do
             End If
             Row = (Row + 1) Mod n

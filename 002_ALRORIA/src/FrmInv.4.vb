@@ -738,4 +738,12 @@ Partial Public Class FrmInv
 
 #End Region
 
+    Private Sub llEMail_LinkClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles llEMail.LinkClicked
+        Try
+            Process.Start("mailto:" & llEMail.Text.ToString.Trim)
+        Catch ex As Exception
+            MsgBox("No E-Mail program to send to " & llEMail.Text.ToString.Trim, MsgBoxStyle.Critical, "E-Mail")
+        End Try
+    End Sub
+
 End Class

@@ -100,6 +100,10 @@ Partial Public Class FrmMain
             DbGCust.Visible = True
             lArDueList = True
         End If
+        If Not lReminder Then
+            lReminder = True
+            If FrmReminder.AnyDue() Then ShowForm(New FrmReminder)
+        End If
         SysVar.iDispArList = False
         Return True
     End Function
@@ -196,6 +200,8 @@ Partial Public Class FrmMain
 
     Private Sub TSMenu_ItemClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.ToolStripItemClickedEventArgs) Handles TSMenu.ItemClicked
         Select Case e.ClickedItem.Name.ToUpper
+            Case "TSMENUAPPOINTMENT"
+                mnuAppointments.PerformClick()
             Case "TSMENUWORKORDER"
                 mnuWorkOrder.PerformClick()
             Case "TSMENUINVOICE"
@@ -206,6 +212,8 @@ Partial Public Class FrmMain
                 mnuCustomer.PerformClick()
             Case "TSMENULABOUR"
                 mnuTablesLabourRates.PerformClick()
+            Case "TSMENUPAYABLES"
+                mnuPayablesInvoices.PerformClick()
             Case "TSMENUPARTS"
                 mnuPartsInventory.PerformClick()
             Case "TSMENUESTIMATES"
@@ -274,6 +282,18 @@ Partial Public Class FrmMain
         If SysFunc.ScrAccess(6, "WV") Then ShowForm(New FrmEst)
     End Sub
 
+    Private Sub mnuAppointments_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuAppointments.Click, mnuSystemScheduler.Click
+        If SysFunc.ScrAccess(10, "W") Then ShowForm(New FrmSched)
+    End Sub
+
+    Private Sub mnuSystemSchedulerRemove_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuSystemSchedulerRemove.Click
+        If SysFunc.ScrAccess(1, "W") Then FrmSched.RemoveAppointments()
+    End Sub
+
+    Private Sub mnuReminder_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuReminder.Click
+        If SysFunc.ScrAccess(4, "WV") Then ShowForm(New FrmReminder)
+    End Sub
+
     Private Sub mnuCustomer_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuCustomer.Click, mnuTablesCustomer.Click
         If SysFunc.ScrAccess(4, "WV") Then ShowForm(New FrmCust)
     End Sub
@@ -286,8 +306,35 @@ Partial Public Class FrmMain
         End Select
     End Sub
 
+    Private Sub mnuPartsChange_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuPartsPO.Click, mnuPartsReceiveInAdj.Click, mnuPartsReturnsCore.Click, mnuPartsInventoryInActive.Click, mnuGlobalChangePartPrice.Click, mnuPartsInventoryZero.Click
+        If Not SysFunc.ScrAccess(3, "W") Then Exit Sub
+        Select Case CType(sender, ToolStripItem).Name
+            Case "mnuPartsPO" : ShowForm(New FrmPO)
+            Case "mnuPartsReceiveInAdj" : ShowForm(New FrmInAdj(""))
+            Case "mnuPartsReturnsCore" : ShowForm(New FrmPartRet)
+            Case "mnuPartsInventoryInActive" : ShowForm(New FrmPartList("ACTIVE"))
+            Case "mnuGlobalChangePartPrice" : ShowForm(New FrmPartList("PRICE"))
+            Case "mnuPartsInventoryZero"
+                If MsgBox("Set All Inventory Items Quantity to Zero?", MsgBoxStyle.YesNo, "Parts Inventory") = MsgBoxResult.No Then Exit Sub
+                SysVar.TPartsTable.ActiveIndex = "PARTS_PARTNO"
+                SysVar.TPartsTable.First()
+                Do While Not SysVar.TPartsTable.EndOfTable
+                    If DBFOpen.LockRecord(SysVar.TPartsTable, "Parts Inventory Record") Then
+                        SysVar.TPartsTable.PutInt64("Qty", 0)
+                        SysVar.TPartsTable.Post()
+                        SysVar.TPartsTable.Unlock(SysVar.TPartsTable.CurrentRow.RowId)
+                    End If
+                    SysVar.TPartsTable.Next()
+                Loop
+        End Select
+    End Sub
+
     Private Sub mnuReceipts_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuReceiptsApplyPayments.Click
         If SysFunc.ScrAccess(5, "W") Then ShowForm(New PayInv(""))
+    End Sub
+
+    Private Sub mnuReceiptsRevPayment_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuReceiptsRevPayment.Click
+        If SysFunc.ScrAccess(5, "W") Then ShowForm(New PayRev)
     End Sub
 
     Private Sub mnuReceiptsDBCR_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuReceiptsDBCR.Click
@@ -302,12 +349,23 @@ Partial Public Class FrmMain
         fSch.Dispose()
     End Sub
 
-    Private Sub mnuDecal_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuDecalPurchase.Click, mnuDecalAssignDecal.Click, mnuDecalExpiryRange.Click
+    Private Sub mnuDecal_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuDecalPurchase.Click, mnuDecalAssignDecal.Click, mnuDecalExpiryRange.Click, mnuDecaltoExpire.Click, mnuInspectionInspectionDefinition.Click, mnuInspectionUserDefinedInspection.Click
         If Not SysFunc.ScrAccess(11, "WV") Then Exit Sub
         Select Case CType(sender, ToolStripItem).Name
             Case "mnuDecalPurchase" : ShowForm(New FrmDecPurch)
             Case "mnuDecalAssignDecal" : ShowForm(New FrmDecInvent)
             Case "mnuDecalExpiryRange" : ShowForm(New FrmDispDecal)
+            Case "mnuDecaltoExpire"
+                ' The decals expiring in the next 30 days.
+                Dim fDisp As New FrmDispDecal
+                AddHandler fDisp.Shown, Sub()
+                                            fDisp.C1DFromDate.Value = Now.Date
+                                            fDisp.C1DToDate.Value = DateAdd(DateInterval.Day, 30, Now.Date)
+                                            fDisp.btnLoad.PerformClick()
+                                        End Sub
+                ShowForm(fDisp)
+            Case "mnuInspectionInspectionDefinition" : ShowForm(New FrmInsTab)
+            Case "mnuInspectionUserDefinedInspection" : ShowForm(New FrmInspect)
         End Select
     End Sub
 
@@ -325,11 +383,13 @@ Partial Public Class FrmMain
         End Select
     End Sub
 
-    Private Sub mnuPayables_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuPayablesPayments.Click, mnuPayablesReverse.Click
+    Private Sub mnuPayables_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuPayablesPayments.Click, mnuPayablesReverse.Click, mnuPayablesInvoices.Click, mnuPayablesType.Click
         If Not SysFunc.ScrAccess(9, "W") Then Exit Sub
         Select Case CType(sender, ToolStripItem).Name
             Case "mnuPayablesPayments" : ShowForm(New APPay)
             Case "mnuPayablesReverse" : ShowForm(New ApRev)
+            Case "mnuPayablesInvoices" : ShowForm(New FrmPayable)
+            Case "mnuPayablesType" : ShowForm(New FrmApType)
         End Select
     End Sub
 
@@ -378,7 +438,7 @@ Partial Public Class FrmMain
         End Select
     End Sub
 
-    Private Sub mnuGlobal_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuGlobalChangeLabourCode.Click, mnuGlobalChangeEmployeeCode.Click, mnuGlobalChangePartCat.Click, mnuGlobalChangeMergePart.Click, mnuGlobalChangeMergeUnitNo.Click, mnuGlobalChangeChangeInspectionDefinition.Click
+    Private Sub mnuGlobal_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuGlobalChangeLabourCode.Click, mnuGlobalChangeEmployeeCode.Click, mnuGlobalChangePartCat.Click, mnuGlobalChangeMergePart.Click, mnuGlobalChangeMergeUnitNo.Click, mnuGlobalChangeChangeInspectionDefinition.Click, mnuGlobalChangeCustCode.Click, mnuGlobalChangePartsCode.Click, mnuGlobalChangeVendor.Click, mnuGlobalChangeMergeCust.Click
         If Not SysFunc.ScrAccess(13, "W") Then Exit Sub
         Select Case CType(sender, ToolStripItem).Name
             Case "mnuGlobalChangeLabourCode" : ShowForm(New ChgLabNo)
@@ -387,10 +447,16 @@ Partial Public Class FrmMain
             Case "mnuGlobalChangeMergePart" : ShowForm(New MergePart)
             Case "mnuGlobalChangeMergeUnitNo" : ShowForm(New MergeUnitNo)
             Case "mnuGlobalChangeChangeInspectionDefinition" : ShowForm(New ChangeInsDef)
+            Case "mnuGlobalChangeCustCode" : ShowForm(New ChgCust)
+            Case "mnuGlobalChangePartsCode" : ShowForm(New ChgPart)
+            Case "mnuGlobalChangeVendor" : ShowForm(New ChgVend)
+            Case "mnuGlobalChangeMergeCust"
+                ShowForm(New MergeCust)
+                SysVar.iDispArList = True
         End Select
     End Sub
 
-    Private Sub mnuSystem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuSystemSalesTax.Click, mnuSystemPostingPeriod.Click, mnuSystemEstimatesDefault.Click, mnuSystemWODefault.Click, mnuSystemChequelayout.Click, mnuSystemLicense.Click, mnuSystemFileUpdate.Click
+    Private Sub mnuSystem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuSystemSalesTax.Click, mnuSystemPostingPeriod.Click, mnuSystemEstimatesDefault.Click, mnuSystemWODefault.Click, mnuSystemChequelayout.Click, mnuSystemLicense.Click, mnuSystemFileUpdate.Click, mnuSystemUser.Click, mnuSystemSysDefaults.Click, mnuSystemPartsDefault.Click, mnuSystemEMailDef.Click, mnuSystemLogo.Click, mnuSystemGridLayout.Click, mnuSystemDataIntegrity.Click, mnuSystemTeamViewer.Click, mnuSystemVehUpdate.Click, mnuSystemTruckIDUpdate.Click, mnuSystemSPPartsImport.Click
         If Not SysFunc.ScrAccess(13, "W") Then Exit Sub
         Select Case CType(sender, ToolStripItem).Name
             Case "mnuSystemSalesTax"
@@ -408,6 +474,19 @@ Partial Public Class FrmMain
             Case "mnuSystemWODefault" : ShowForm(New WODefault)
             Case "mnuSystemChequelayout" : ShowForm(New FrmDesign)
             Case "mnuSystemLicense" : ShowForm(New LicKey)
+            Case "mnuSystemUser" : ShowForm(New FrmUser)
+            Case "mnuSystemSysDefaults"
+                ShowForm(New SysDefault)
+                SetStatusBar()
+            Case "mnuSystemPartsDefault" : ShowForm(New PartDefault)
+            Case "mnuSystemEMailDef" : ShowForm(New EMailDefault)
+            Case "mnuSystemLogo" : SysDefault.SelectLogo(Me)
+            Case "mnuSystemGridLayout" : SysDefault.ResetGridLayouts()
+            Case "mnuSystemDataIntegrity" : ShowForm(New FrmIntegrity)
+            Case "mnuSystemTeamViewer" : SysDefault.RemoteSupport()
+            Case "mnuSystemVehUpdate" : FrmIntegrity.VehicleInfoUpdate()
+            Case "mnuSystemTruckIDUpdate" : FrmIntegrity.VehicleIdUpdate()
+            Case "mnuSystemSPPartsImport" : ShowForm(New PartsImport)
             Case "mnuSystemFileUpdate"
                 ' The update opens the file exclusively.
                 CloseFiles()
@@ -418,6 +497,14 @@ Partial Public Class FrmMain
 
     Private Sub mnuSystemChangePassword_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuSystemChangePassword.Click
         ShowForm(New ChgPass)
+    End Sub
+
+    Private Sub mnuHelpFile_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuHelpFile.Click
+        If IO.File.Exists(Application.StartupPath & "\Invoicing.chm") Then
+            Help.ShowHelp(Me, Application.StartupPath & "\Invoicing.chm")
+        Else
+            MsgBox("Help file Invoicing.chm not found.", MsgBoxStyle.Exclamation, "Help")
+        End If
     End Sub
 
     Private Sub mnuSystemAbout_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuSystemAbout.Click

@@ -22,6 +22,8 @@ Public Class FrmPartList
             lblHelp.Text = "Remove the check in the ACTIVE column of the items no longer current, then Save."
         End If
         dsList = PartsLoad.LoadPartsRecs(New DataSet)
+        ' The loaded rows count as unchanged, so Save sees only the rows edited here.
+        dsList.AcceptChanges()
         DbGParts.DataSource = dsList.Tables("LKPARTS")
         For Each c As DataGridViewColumn In DbGParts.Columns
             c.ReadOnly = (c.Name.ToUpper <> cMode)

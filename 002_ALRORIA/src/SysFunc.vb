@@ -461,7 +461,7 @@ Module SysFunc
         tTrans.Close()
         If SysVar.TInvoiceTable.Find("INVOICE:" & nInv, "INVOICE_INVOICE", False, False) Then
             If DBFOpen.LockRecord(SysVar.TInvoiceTable, "Invoice Header Record") Then
-                Dim nOut As Double = Math.Round(DBFOpen.GetDoubleData(SysVar.TInvoiceTable, "Total") - nPaid, 2)
+                Dim nOut As Double = Math.Round(DBFOpen.GetDoubleData(SysVar.TInvoiceTable, "Total") + DBFOpen.GetDoubleData(SysVar.TInvoiceTable, "Debit") + DBFOpen.GetDoubleData(SysVar.TInvoiceTable, "Credit") - nPaid, 2)
                 SysVar.TInvoiceTable.PutDouble("Amt_Paid", Math.Round(nPaid, 2))
                 SysVar.TInvoiceTable.PutDouble("OutStand", nOut)
                 SysVar.TInvoiceTable.PutString("Status", If(nOut > 0, "DUE", "PAID"))

@@ -333,8 +333,8 @@ Namespace C1.Win.C1TrueDBGrid
         Public Sub SetDataBinding(source As Object, member As String, holdFields As Boolean)
             _noEvents = True
             DataSource = Nothing
-            DataMember = If(member, "")
             DataSource = source
+            DataMember = If(member, "")
             _noEvents = False
             _lastRow = Bookmark
             LayoutFilters()

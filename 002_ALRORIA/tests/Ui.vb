@@ -1,0 +1,130 @@
+Imports System.Threading
+Imports System.Collections.Concurrent
+
+''' <summary>
+''' Runs the program's forms on one UI thread and answers their modal dialogs from a timer, in the
+''' order the test queues the answers.
+''' </summary>
+Public Module Ui
+    Private ReadOnly Jobs As New BlockingCollection(Of Action)
+    Private UiThread As Thread
+    Private ReadOnly Answers As New Queue(Of KeyValuePair(Of Func(Of Form, Boolean), Action(Of Form)))
+    Private WithEvents Ticker As Windows.Forms.Timer
+    ''' <summary>The titles of the message boxes answered so far.</summary>
+    Public ReadOnly Seen As New List(Of String)
+
+    Public Sub Run(ByVal body As Action)
+        SyncLock Jobs
+            If UiThread Is Nothing Then
+                UiThread = New Thread(Sub()
+                                          For Each job In Jobs.GetConsumingEnumerable()
+                                              job()
+                                          Next
+                                      End Sub)
+                UiThread.SetApartmentState(ApartmentState.STA)
+                UiThread.IsBackground = True
+                UiThread.Start()
+            End If
+        End SyncLock
+        Dim failure As Exception = Nothing
+        Dim done As New ManualResetEventSlim
+        Jobs.Add(Sub()
+                     Try
+                         Answers.Clear()
+                         Seen.Clear()
+                         If Ticker Is Nothing Then Ticker = New Windows.Forms.Timer With {.Interval = 150}
+                         Ticker.Start()
+                         body()
+                     Catch ex As Exception
+                         failure = ex
+                     Finally
+                         Ticker.Stop()
+                         For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+                             f.Dispose()
+                         Next
+                         done.Set()
+                     End Try
+                 End Sub)
+        If Not done.Wait(180000) Then Throw New TimeoutException("The forms did not finish")
+        If failure IsNot Nothing Then Throw New Exception(failure.Message & " " & failure.StackTrace, failure)
+    End Sub
+
+    ''' <summary>Queues an answer: it acts on the top modal form once that form is its own.</summary>
+    Public Sub Answer(ByVal isMine As Func(Of Form, Boolean), ByVal act As Action(Of Form))
+        Answers.Enqueue(New KeyValuePair(Of Func(Of Form, Boolean), Action(Of Form))(isMine, act))
+    End Sub
+
+    ''' <summary>Queues an answer for the next form of type T.</summary>
+    Public Sub Answer(Of T As Form)(ByVal act As Action(Of T))
+        Answer(Function(f) TypeOf f Is T, Sub(f) act(CType(f, T)))
+    End Sub
+
+    ''' <summary>Queues a press of the button with that caption on the next message box.</summary>
+    Public Sub AnswerBox(ByVal caption As String)
+        Answer(Function(f) f.GetType().Name = "MessageBoxForm",
+               Sub(f)
+                   Seen.Add(f.Text)
+                   Press(f, caption)
+               End Sub)
+    End Sub
+
+    Public Sub Press(ByVal f As Control, ByVal caption As String)
+        For Each c As Control In f.Controls
+            If TypeOf c Is Button AndAlso c.Text.Replace("&", "") = caption Then
+                CType(c, Button).PerformClick()
+                Exit Sub
+            End If
+            Press(c, caption)
+        Next
+    End Sub
+
+    Private Sub Ticker_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles Ticker.Tick
+        If Answers.Count = 0 Then Exit Sub
+        Dim top As Form = Application.OpenForms.Cast(Of Form).LastOrDefault(Function(f) f.Visible)
+        If top Is Nothing OrElse Not top.Modal Then Exit Sub
+        ' The answer may open the next dialog: it runs after this tick, so the timer goes on.
+        If Answers.Peek().Key(top) Then
+            Dim act As Action(Of Form) = Answers.Dequeue().Value
+            top.BeginInvoke(Sub() act.Invoke(top))
+        End If
+    End Sub
+
+    ''' <summary>Lets the forms run until the condition holds.</summary>
+    Public Sub Pump(ByVal until As Func(Of Boolean), Optional ByVal seconds As Integer = 60)
+        Dim limit As Date = Now.AddSeconds(seconds)
+        While Not until() And Now < limit
+            Application.DoEvents()
+            Thread.Sleep(20)
+        End While
+        Assert.True(until(), "Timed out waiting for the forms")
+    End Sub
+
+    ''' <summary>A fresh folder under the temporary folder, ending in "\" as the program's paths do.</summary>
+    Public Function NewFolder() As String
+        Dim cDir As String = IO.Path.Combine(IO.Path.GetTempPath(), "alroria-" & Guid.NewGuid().ToString("N"))
+        IO.Directory.CreateDirectory(cDir)
+        Return cDir & "\"
+    End Function
+
+    ''' <summary>
+    ''' Opens a copy of one of the data files made by the build (Repair, SAMPLE) as the program does
+    ''' after its login, logged in as ADMINSYS.
+    ''' </summary>
+    Public Sub OpenData(Optional ByVal cFile As String = "Repair.VDB5")
+        If SysVar.iFileOpen Then CloseData()
+        SysVar.iDataFilePath = NewFolder()
+        SysVar.iDataFileName = cFile
+        IO.File.Copy(IO.Path.Combine(Application.StartupPath, cFile), SysVar.iDataFilePath & cFile)
+        Assert.True(DBFOpen.OpenAllDbf())
+        SysVar.TConn = DBFOpen.ReturnConn(SysVar.TConn, "R")
+        SysVar.iUserId = "ADMINSYS"
+        SysVar.iUserRight = StrDup(13, "W")
+        SysVar.dPostDate = Today
+        SysFunc.LoadDefaults()
+    End Sub
+
+    Public Sub CloseData()
+        DBFOpen.CloseAllFiles()
+        SysVar.TConn.Close()
+    End Sub
+End Module
