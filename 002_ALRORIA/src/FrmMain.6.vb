@@ -72,8 +72,6 @@ Partial Public Class FrmMain
         If DBFOpen.GetInt64Data(SysVar.TSysValueTable, "SYSUpdate") = 108 Then
             DBFOpen.UpgradeOffSetFile()
         End If
-        SysVar.iClientName = DBFOpen.GetStrData(SysVar.TSysValueTable, "Company").ToString.Trim
-        SysVar.iClientCountry = ""
         SysFunc.LoadDefaults()
 
         Dim fLogin As New Login

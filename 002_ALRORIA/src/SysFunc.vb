@@ -202,7 +202,8 @@ Module SysFunc
     ''' True for a shop in the United States ("Labor" instead of "Labour").
     ''' </summary>
     Public Function RetIsItUS() As Boolean
-        Return RetClientDefault("COUNTRY") = "USA"
+        ' The country LoadDefaults keeps, so this holds while the tables are closed (ReIndex).
+        Return Convert.ToString(SysVar.iClientCountry) = "USA"
     End Function
 
     ''' <summary>

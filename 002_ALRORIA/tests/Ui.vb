@@ -17,6 +17,8 @@ Public Module Ui
         SyncLock Jobs
             If UiThread Is Nothing Then
                 UiThread = New Thread(Sub()
+                                          ' A fault in an event handler fails the test instead of opening a dialog.
+                                          Application.SetUnhandledExceptionMode(UnhandledExceptionMode.ThrowException)
                                           For Each job In Jobs.GetConsumingEnumerable()
                                               job()
                                           Next
@@ -45,7 +47,7 @@ Public Module Ui
                          done.Set()
                      End Try
                  End Sub)
-        If Not done.Wait(180000) Then Throw New TimeoutException("The forms did not finish")
+        If Not done.Wait(120000) Then Throw New TimeoutException("The forms did not finish")
         If failure IsNot Nothing Then Throw New Exception(failure.Message & " " & failure.StackTrace, failure)
     End Sub
 
@@ -127,4 +129,39 @@ Public Module Ui
         DBFOpen.CloseAllFiles()
         SysVar.TConn.Close()
     End Sub
+
+    Public Sub WritePath(ByVal cPath As String, ByVal cFile As String)
+        FileOpen(1, SysFunc.ReturnUserDataPath() & "PATH.TXT", OpenMode.Output)
+        Write(1, cPath)
+        Write(1, cFile)
+        FileClose(1)
+    End Sub
+
+    Public Sub LogIn(Optional ByVal cPassword As String = "ADMINSYS")
+        Answer(Of Login)(Sub(f)
+                                f.txtUserId.Text = "adminsys"
+                                f.txtPassword.Text = cPassword
+                                f.btnLogin.PerformClick()
+                            End Sub)
+    End Sub
+
+    ''' <summary>Starts the program on the last file used (PATH.TXT) and logs in.</summary>
+    Public Function StartOn(ByVal cFile As String) As FrmMain
+        Dim cDir As String = NewFolder()
+        IO.File.Copy(IO.Path.Combine(Application.StartupPath, cFile), cDir & cFile)
+        WritePath(cDir, cFile)
+        Answer(Of SelVdb)(Sub(f) f.btnNext.PerformClick())
+        LogIn()
+        Dim m As New FrmMain
+        m.Show()
+        Pump(Function() SysVar.iLoginSuccess And m.StatBarPan2.Text.Contains("ADMINSYS"))
+        Return m
+    End Function
+
+    Public Sub ExitProgram(ByVal m As FrmMain)
+        AnswerBox("Yes")
+        m.mnuFileExit.PerformClick()
+        Pump(Function() Not SysVar.iFileOpen)
+    End Sub
+
 End Module
