@@ -39,12 +39,12 @@ Public Class CustEdit
         Return True
     End Function
 
-    ''' <summary>A new customer takes the next number of SYSVALUE.CustNum and a zero balance.</summary>
+    ''' <summary>A new customer takes the next number of SYSVALUE.CustNum (raised past the highest on file) and a zero balance.</summary>
     Protected Overrides Sub SaveMore()
         If Not lNew Then Exit Sub
         Dim nNum As Long
         SysVar.TSysValueTable.First()
-        nNum = Math.Max(DBFOpen.GetInt64Data(SysVar.TSysValueTable, "CustNum"), 1)
+        nNum = Math.Max(Math.Max(DBFOpen.GetInt64Data(SysVar.TSysValueTable, "CustNum"), 1), CLng(Val(SqlTable("SELECT MAX(CustNum) + 1 FROM CUSTOMER").Rows(0)(0).ToString)))
         If DBFOpen.LockRecord(SysVar.TSysValueTable, "Systems File Record") Then
             SysVar.TSysValueTable.PutInt64("CustNum", nNum + 1)
             SysVar.TSysValueTable.Post()

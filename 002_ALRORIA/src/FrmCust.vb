@@ -33,9 +33,11 @@ Public Class FrmCust
     End Sub
 
     Private Sub OpenForm(ByVal fForm As Form)
+        Dim cKey As String = CurKey()
         fForm.ShowDialog(Me)
         fForm.Dispose()
         OpenDatabases()
+        HighlightRec(cKey)
     End Sub
 
     Private Sub btnVehicles_Click(ByVal sender As Object, ByVal e As System.EventArgs)

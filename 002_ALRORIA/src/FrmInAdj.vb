@@ -134,6 +134,13 @@ Public Class FrmInAdj
             SysVar.TPODetTable.Post()
             SysVar.TPODetTable.Unlock(SysVar.TPODetTable.CurrentRow.RowId)
         End If
+        ' The P.O. is complete once none of its lines is still open.
+        If nPODetId > 0 AndAlso EditTable.SqlTable("SELECT PODETID FROM PODET WHERE PONUM = @P AND NOT COMPLETE", "@P", CLng(Val(txtPONum.Text))).Rows.Count = 0 _
+           AndAlso SysVar.TPOTable.Find("PONUM:" & CLng(Val(txtPONum.Text)), "PO_PONUM", False, False) AndAlso DBFOpen.LockRecord(SysVar.TPOTable, "Purchase Order Record") Then
+            SysVar.TPOTable.PutBoolean("COMPLETE", True)
+            SysVar.TPOTable.Post()
+            SysVar.TPOTable.Unlock(SysVar.TPOTable.CurrentRow.RowId)
+        End If
         If Not FindPart() OrElse Not DBFOpen.LockRecord(SysVar.TPartsTable, "Parts Inventory Record") Then
             MsgBox("Parts Code Record Locked by another.  Cannot Save record.", MsgBoxStyle.Critical, "Receive Parts Inventory")
             Exit Sub

@@ -663,6 +663,15 @@ Partial Public Class FrmInv
         ReFindInv(nInv)
     End Sub
 
+    Private Sub mnuInvPaymentCashCustomersReversePayment_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuInvPaymentCashCustomersReversePayment.Click
+        Dim nInv As Long = CurInv()
+        If nInv <= 0 Or Not SysFunc.ScrAccess(5, "W") Then Exit Sub
+        Dim Rev As New PayRev(lblCust_Id.Text.Trim)
+        Rev.ShowDialog(Me)
+        Rev.Dispose()
+        ReFindInv(nInv)
+    End Sub
+
     Private Sub mnuInvPaymentAllTransactions_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuInvPaymentAllTransactions.Click
         Dim nInv As Long = CurInv()
         If nInv <= 0 Or Not SysFunc.ScrAccess(5, "WV") Then Exit Sub
