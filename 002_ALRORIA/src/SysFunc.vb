@@ -229,14 +229,15 @@ Module SysFunc
     End Function
 
     ''' <summary>
-    ''' GST rate on dDate as a fraction: GstRate % from GstDate on, OldGstRate % before it.
+    ''' GST rate on dDate as a fraction: GstRate from GstDate on, OldGstRate before it (the tax
+    ''' screen's percent boxes keep fractions).
     ''' </summary>
     Public Function GetGSTPercent(dDate As Date) As Double
         Return RateOn("Gst", dDate)
     End Function
 
     ''' <summary>
-    ''' PST rate on dDate as a fraction: PstRate % from PstDate on, OldPstRate % before it.
+    ''' PST rate on dDate as a fraction: PstRate from PstDate on, OldPstRate before it.
     ''' </summary>
     Public Function GetPSTPercent(dDate As Date) As Double
         Return RateOn("Pst", dDate)
@@ -248,17 +249,17 @@ Module SysFunc
         If Not SysVar.TSysValueTable.Get(cTax & "Date").IsNull Then
             If dDate.Date < CDate(SysVar.TSysValueTable.Get(cTax & "Date").Value).Date Then cField = "Old" & cTax & "Rate"
         End If
-        Return DBFOpen.GetDoubleData(SysVar.TSysValueTable, cField) / 100
+        Return DBFOpen.GetDoubleData(SysVar.TSysValueTable, cField)
     End Function
 
     ''' <summary>
-    ''' Other tax "TAX1"/"TAX2" of a line: OtherTaxn % of the line total, or when no rate is set
+    ''' Other tax "TAX1"/"TAX2" of a line: OtherTaxn (a fraction) of the line total, or when no rate is set
     ''' OtherTaxnAmt per unit; rounded to the cent.
     ''' </summary>
     Public Function CalcOtherTax(cWhich As String, nLineTot As Double, nQty As Double) As Double
         Dim cField As String = "OtherTax" & Right(cWhich.Trim, 1)
         Dim nRate As Double = SysDouble(cField)
-        If nRate > 0 Then Return Math.Round(nLineTot * nRate / 100, 2)
+        If nRate > 0 Then Return Math.Round(nLineTot * nRate, 2)
         Return Math.Round(nQty * SysDouble(cField & "Amt"), 2)
     End Function
 

@@ -81,9 +81,15 @@ Public Module Ui
     End Sub
 
     Private Sub Ticker_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles Ticker.Tick
-        If Answers.Count = 0 Then Exit Sub
         Dim top As Form = Application.OpenForms.Cast(Of Form).LastOrDefault(Function(f) f.Visible)
         If top Is Nothing OrElse Not top.Modal Then Exit Sub
+        ' Mono's print preview says so where the machine has no printer; it is no answer of a test's.
+        Dim boxText As Reflection.FieldInfo = top.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+        If boxText IsNot Nothing AndAlso Convert.ToString(boxText.GetValue(top)).StartsWith("No printers") Then
+            Press(top, "OK")
+            Exit Sub
+        End If
+        If Answers.Count = 0 Then Exit Sub
         ' The answer may open the next dialog: it runs after this tick, so the timer goes on.
         If Answers.Peek().Key(top) Then
             Dim act As Action(Of Form) = Answers.Dequeue().Value

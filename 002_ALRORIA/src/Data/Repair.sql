@@ -1331,7 +1331,7 @@ INSERT INTO SYSVALUE (SYSUPDATE, Company, GstRate, OldGstRate, GstDate, PstRate,
   FedGstText, ProvPstText, OtherTax1Text, OtherTax2Text, OtherTax1, OtherTax2, OtherTax1Amt, OtherTax2Amt,
   GstOnTax1, GstOnTax2, PstOnTax1, PstOnTax2, ArCopy, OffCopy, ChkBalance, PrCustIdOnInvoice, ShowDollarsWO,
   SmtpSSL, SmTpPort, EstNum, OrderNum, PartId, CustNum, PayableId, INSDETID, FiscalStart, FiscalEnd)
-VALUES (118, '', 5, 5, '1980-01-01 00:00:00', 0, 0, '1980-01-01 00:00:00',
+VALUES (118, '', 0.05, 0.05, '1980-01-01 00:00:00', 0, 0, '1980-01-01 00:00:00',
   'GST', 'PST', '', '', 0, 0, 0, 0,
   0, 0, 0, 0, 0, 0, 0, 0, 1,
   0, 25, 1, 1, 1, 1, 1, 1, strftime('%Y-01-01 00:00:00', 'now'), strftime('%Y-12-31 00:00:00', 'now'));

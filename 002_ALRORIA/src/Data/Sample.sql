@@ -2,7 +2,7 @@
 BEGIN;
 UPDATE SYSVALUE SET Company = 'SAMPLE TRUCK REPAIR', Addr1 = '100 MAIN STREET', City = 'SPRINGFIELD',
   Province = 'SK', PostalCode = 'S0A 0A0', Phone = '3065550100', EMail = 'office@example.com',
-  GstNo = '123456789RT0001', PstRate = 6, OldPstRate = 6, Terms = 'NET 30 DAYS';
+  GstNo = '123456789RT0001', PstRate = 0.06, OldPstRate = 0.06, Terms = 'NET 30 DAYS';
 
 INSERT INTO PAYTYPE (PayType, REQNUMBER) VALUES ('CASH', 0), ('CHEQUE', 1), ('VISA', 1), ('MASTERCARD', 1), ('DEBIT', 0);
 
