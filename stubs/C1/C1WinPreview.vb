@@ -1,5 +1,5 @@
 ' Stand-in for the ComponentOne preview control (namespace C1.Win.C1Preview): C1PrintPreviewControl, a
-' toolbar and a PrintPreviewControl showing the pages of a C1PrintDocument (or any PrintDocument).
+' toolbar and a pane showing the pages of a C1PrintDocument (or any PrintDocument).
 Imports System.ComponentModel
 Imports System.Drawing
 Imports System.Drawing.Printing
@@ -16,42 +16,132 @@ Namespace C1.Win.C1Preview
         WholePage = 2
     End Enum
 
+    ''' Shows the pages itself (Mono's print preview shows none where the machine has no printer):
+    ''' one page at a time from StartPage, at the zoom, or fitted to the pane.
     Public Class PreviewPane
-        Inherits PrintPreviewControl
+        Inherits Control
         Implements ISupportInitialize
         Private _doc As Object
+        Private _print As PrintDocument
+        Private _plain As New List(Of Image)
+        Private _start As Integer
+        Private _zoom As Double = 1
+        Private _shown As Image, _shownKey As String
         Public Property IntegrateExternalTools As Boolean
         Public Property BorderStyle As BorderStyle
+        Public Property AutoZoom As Boolean = True
+        Public Sub New()
+            DoubleBuffered = True
+            BackColor = SystemColors.AppWorkspace
+        End Sub
         Public Property ZoomMode As ZoomModeEnum
             Get
                 Return If(AutoZoom, ZoomModeEnum.WholePage, ZoomModeEnum.ActualSize)
             End Get
             Set(v As ZoomModeEnum)
                 AutoZoom = v <> ZoomModeEnum.ActualSize
-                If v = ZoomModeEnum.ActualSize Then Zoom = 1
+                If v = ZoomModeEnum.ActualSize Then _zoom = 1
+                Invalidate()
             End Set
         End Property
+        Public Property Zoom As Double
+            Get
+                Return _zoom
+            End Get
+            Set(v As Double)
+                _zoom = Math.Max(0.1, Math.Min(v, 8))
+                AutoZoom = False
+                Invalidate()
+            End Set
+        End Property
+        Public Property StartPage As Integer
+            Get
+                Return _start
+            End Get
+            Set(v As Integer)
+                _start = Math.Max(0, Math.Min(v, PageCount - 1))
+                Invalidate()
+            End Set
+        End Property
+        Public ReadOnly Property PageCount As Integer
+            Get
+                Dim c1 = TryCast(_doc, C1.C1Preview.C1PrintDocument)
+                Return If(c1 IsNot Nothing, c1.PageCount, _plain.Count)
+            End Get
+        End Property
         ''' A C1PrintDocument or a PrintDocument (Nothing clears the pane).
-        Public Shadows Property Document As Object
+        Public Property Document As Object
             Get
                 Return _doc
             End Get
             Set(v As Object)
                 _doc = v
+                _start = 0
+                _shownKey = Nothing
+                _plain = New List(Of Image)
                 Dim c1 = TryCast(v, C1.C1Preview.C1PrintDocument)
-                MyBase.Document = If(c1 IsNot Nothing, c1.MakePrintDocument(), TryCast(v, PrintDocument))
-                InvalidatePreview()
+                _print = If(c1 IsNot Nothing, c1.MakePrintDocument(), TryCast(v, PrintDocument))
+                If c1 Is Nothing AndAlso _print IsNot Nothing Then
+                    Dim pc As New PageImages
+                    Dim keep = _print.PrintController
+                    _print.PrintController = pc
+                    Try
+                        _print.Print()
+                    Catch ex As Exception
+                    End Try
+                    _print.PrintController = keep
+                    _plain = pc.Pages
+                End If
+                Invalidate()
             End Set
         End Property
         Public ReadOnly Property PrintDocument As PrintDocument
             Get
-                Return MyBase.Document
+                Return _print
             End Get
         End Property
+        ''' Page i as an image at the pane's zoom.
+        Public Function PageImage(i As Integer) As Image
+            Dim c1 = TryCast(_doc, C1.C1Preview.C1PrintDocument)
+            Dim img As Image = If(c1 Is Nothing, _plain(i), Nothing)
+            Dim sz As SizeF = If(c1 IsNot Nothing, c1.Pages(i).Layout.PageSettings.PageSize, New SizeF(img.Width / 100.0F, img.Height / 100.0F))
+            Dim dpi = Math.Max(10, If(AutoZoom, Math.Min((Width - 20) / sz.Width, (Height - 20) / sz.Height), 96 * _zoom))
+            Dim key = i & "/" & CInt(dpi)
+            If key <> _shownKey Then
+                _shown = If(c1 IsNot Nothing, c1.RenderPage(i, CInt(dpi)), New Bitmap(img, CInt(sz.Width * dpi), CInt(sz.Height * dpi)))
+                _shownKey = key
+            End If
+            Return _shown
+        End Function
+        Protected Overrides Sub OnPaint(e As PaintEventArgs)
+            MyBase.OnPaint(e)
+            If PageCount > 0 Then e.Graphics.DrawImageUnscaled(PageImage(Math.Min(_start, PageCount - 1)), 10, 10)
+        End Sub
+        Protected Overrides Sub OnResize(e As EventArgs)
+            MyBase.OnResize(e)
+            Invalidate()
+        End Sub
         Public Sub BeginInit() Implements ISupportInitialize.BeginInit
         End Sub
         Public Sub EndInit() Implements ISupportInitialize.EndInit
         End Sub
+
+        ''' Collects the pages of a plain PrintDocument as images at 100 dpi.
+        Private Class PageImages
+            Inherits PrintController
+            Public ReadOnly Pages As New List(Of Image)
+            Public Overrides Function OnStartPage(document As PrintDocument, e As PrintPageEventArgs) As Graphics
+                Dim b As New Bitmap(Math.Max(1, e.PageBounds.Width), Math.Max(1, e.PageBounds.Height))
+                b.SetResolution(100, 100)
+                Pages.Add(b)
+                Dim g = Graphics.FromImage(b)
+                g.Clear(Color.White)
+                Return g
+            End Function
+            Public Overrides Sub OnEndPage(document As PrintDocument, e As PrintPageEventArgs)
+                e.Graphics.Dispose()
+            End Sub
+        End Class
     End Class
 
     Public Class PreviewOutlineView
