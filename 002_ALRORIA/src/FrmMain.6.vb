@@ -391,7 +391,7 @@ Partial Public Class FrmMain
         End Select
     End Sub
 
-    Private Sub mnuReports_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuReportsStatements.Click, mnuReportsInvListClosed.Click, mnuReportsInvListClosedInvNum.Click, mnuReportsInvoiceListOpen.Click, mnuReportsInvoiceListDueDate.Click, mnuReportsInvoiceListByCustomerUnit.Click, mnuReportsInvoiceListByGLCode.Click, mnuReportsInvoicePaidListByCustomer.Click, mnuReportsAgedAr.Click, mnuReportsSalesSummary.Click, mnuReportsOutInvoicebyCust.Click, mnuReportsOutStandingbyCust.Click, mnuReportsSubLetJobs.Click, mnuReportsInvoiceCostProfit.Click, mnuReportsSalesSummaryTaxes.Click, mnuReportsRecieptsList.Click, mnuReportsReceiptsSummary.Click, mnuReportsWorkOrderList.Click, mnuReportsWorkOrderDetailList.Click, mnuReportsQWOList.Click, mnuReportsTableCustomer.Click, mnuReportsTableLabour.Click, mnuReportsTableVendor.Click, mnuReportsPartsInventory.Click, mnuReportsPartsPurchasebyVendor.Click, mnuReportsPartsCategory.Click, mnuReportsPartsLocation.Click, mnuReportsPartsReorderList.Click, mnuReportsPartsCostList.Click, mnuReportsMVExpiry.Click, mnuReportsDecalExpiryFromVehicle.Click, mnuReportsVehicleLeinHolders.Click, mnuReportsScheduleMaint.Click, mnuReportsMiscLetterHead.Click, mnuPayablesReportsOutstandingList.Click, mnuPayablesReportsOutDueList.Click, mnuPayablesReportListbyInvDate.Click, mnuPayablesReportsListbyAcctype.Click, mnuPayablesReportsPaidList.Click, mnuReportsCashCustomerSalesOutstanding.Click, mnuReportsBadDebtListbyCust.Click, mnuReportsHoursList.Click, mnuReportsHoursCost.Click, mnuReportsDeposits.Click, mnuReportsInvLabCode.Click
+    Private Sub mnuReports_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuReportsStatements.Click, mnuReportsInvListClosed.Click, mnuReportsInvListClosedInvNum.Click, mnuReportsInvoiceListOpen.Click, mnuReportsInvoiceListDueDate.Click, mnuReportsInvoiceListByCustomerUnit.Click, mnuReportsInvoiceListByGLCode.Click, mnuReportsInvoicePaidListByCustomer.Click, mnuReportsAgedAr.Click, mnuReportsSalesSummary.Click, mnuReportsOutInvoicebyCust.Click, mnuReportsOutStandingbyCust.Click, mnuReportsSubLetJobs.Click, mnuReportsInvoiceCostProfit.Click, mnuReportsSalesSummaryTaxes.Click, mnuReportsRecieptsList.Click, mnuReportsReceiptsSummary.Click, mnuReportsWorkOrderList.Click, mnuReportsWorkOrderDetailList.Click, mnuReportsQWOList.Click, mnuReportsTableCustomer.Click, mnuReportsTableLabour.Click, mnuReportsTableVendor.Click, mnuReportsPartsInventory.Click, mnuReportsPartsPurchasebyVendor.Click, mnuReportsPartsCategory.Click, mnuReportsPartsLocation.Click, mnuReportsPartsReorderList.Click, mnuReportsPartsCostList.Click, mnuReportsMVExpiry.Click, mnuReportsDecalExpiryFromVehicle.Click, mnuReportsVehicleLeinHolders.Click, mnuReportsScheduleMaint.Click, mnuReportsMiscLetterHead.Click, mnuPayablesReportsOutstandingList.Click, mnuPayablesReportsOutDueList.Click, mnuPayablesReportListbyInvDate.Click, mnuPayablesReportsListbyAcctype.Click, mnuPayablesReportsPaidList.Click, mnuReportsCashCustomerSalesOutstanding.Click, mnuReportsBadDebtListbyCust.Click, mnuReportsHoursList.Click, mnuReportsHoursCost.Click, mnuReportsDeposits.Click, mnuReportsInvLabCode.Click, mnuReportsPartsTransaction.Click, mnuReportsPartsSalesList.Click, mnuReportsPartsPOList.Click, mnuReportsPartsCoreList.Click, mnuReportsPartsCoreTrans.Click, mnuReportsPartsOutstandingCore.Click, mnuReportsDecalInspection.Click, mnuReportsMiscFaxCover.Click
         If Not SysFunc.ScrAccess(8, "WV") Then Exit Sub
         Select Case CType(sender, ToolStripItem).Name
             Case "mnuReportsStatements" : ShowForm(New PrState)
@@ -439,6 +439,14 @@ Partial Public Class FrmMain
             Case "mnuReportsHoursCost" : ShowForm(New PrHoursCost)
             Case "mnuReportsDeposits" : ShowForm(New PrDeposit)
             Case "mnuReportsInvLabCode" : ShowForm(New PrInvLab)
+            Case "mnuReportsPartsTransaction" : ShowForm(New PrPartTrans)
+            Case "mnuReportsPartsSalesList" : ShowForm(New PrPartSales)
+            Case "mnuReportsPartsPOList" : ShowForm(New PrPoList)
+            Case "mnuReportsPartsCoreList" : ShowForm(New PrCoreList)
+            Case "mnuReportsPartsCoreTrans" : ShowForm(New PrCoreTrans)
+            Case "mnuReportsPartsOutstandingCore" : ShowForm(New PrCoreOut)
+            Case "mnuReportsDecalInspection" : ShowForm(New PrDecIns)
+            Case "mnuReportsMiscFaxCover" : ShowForm(New PrFaxCover)
         End Select
     End Sub
 

@@ -43,7 +43,7 @@ Public Class PrLetterH
         Cursor.Current = Cursors.Default
         cFileName = ""
     End Sub
-    Private Sub PrintLHead()
+    Protected Overridable Sub PrintLHead()
         Cursor.Current = Cursors.WaitCursor
         Pdoc.PageLayout.PageSettings.LeftMargin = ".4in"
         Pdoc.PageLayout.PageSettings.RightMargin = ".4in"
