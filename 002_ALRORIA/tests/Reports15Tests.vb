@@ -70,7 +70,6 @@ Public Class Reports15Tests
                                  report = f
                                  CType(f.Controls.Find("btnPreview", True)(0), Button).PerformClick()
                              End Sub)
-                   Ui.AnswerBox("OK")
                    Ui.Answer(Of PreviewNew)(Sub(p)
                                                 Dim doc = CType(p.C1PInv.Document, C1.C1Preview.C1PrintDocument)
                                                 nPages = doc.PageCount

@@ -401,8 +401,10 @@ Namespace C1.C1Preview
         Friend Shared Function MeasureText(g As Graphics, text As String, s As Style, width As Double) As SizeF
             If String.IsNullOrEmpty(text) Then text = " "
             Using f = s.Font
-                Dim sz = MeasureString(text, f, width, TextFormat(s))
-                Return New SizeF(sz.Width, CSng(sz.Height * s.LineSpacing / 100))
+                ' Text drawn at a page's resolution runs a little wider than measured here, so the
+                ' room is measured narrower and given a little more height, lest lines be cut.
+                Dim sz = MeasureString(text, f, width * 0.95, TextFormat(s))
+                Return New SizeF(sz.Width, CSng(sz.Height * s.LineSpacing / 100 + f.GetHeight(Px) / Px.DpiY * 0.15))
             End Using
         End Function
         Friend Shared Sub DrawText(g As Graphics, text As String, s As Style, r As RectangleF)
