@@ -1,0 +1,66 @@
+''' <summary>
+''' The estimate jobs as a user meets them: FrmMain's Estimates menu on the sample file.
+''' </summary>
+Public Class EstimateTests
+
+    Private Shared Sub AddLines(ByVal d As DocLines, ParamArray lines() As Object)
+        For i As Integer = 0 To lines.Length - 1 Step 2
+            d.txtCode.Text = lines(i)
+            d.NudQty.Value = lines(i + 1)
+            d.btnAdd.PerformClick()
+        Next
+        d.btnOK.PerformClick()
+    End Sub
+
+    Private Shared Function NewEstimate(ByVal f As FrmEst, ByVal cCust As String, ByVal cName As String) As Long
+        Ui.Answer(Of EstHead)(Sub(d)
+                                  d.txtCust_Id.Text = cCust
+                                  d.txtCompany.Text = cName
+                                  d.btnSave.PerformClick()
+                              End Sub)
+        f.mnuNewEstimate.PerformClick()
+        Return SysVar.iEstimateNum
+    End Function
+
+    Private Shared Function Head(ByVal nEst As Long, ByVal cCol As String) As Double
+        Assert.True(SysVar.TEstimateTable.Find("ESTNUM:" & nEst, "ESTIMATE_ESTNUM", False, False))
+        Return DBFOpen.GetDoubleData(SysVar.TEstimateTable, cCol)
+    End Function
+
+    <Fact>
+    Public Sub NewEstimateWithLabourAndParts()
+        Ui.Run(Sub()
+                   Dim m As FrmMain = Ui.StartOn("SAMPLE.VDB5")
+                   Dim nEst As Long = 0
+                   Ui.Answer(Of FrmEst)(Sub(f)
+                                            ' A header without a name and one with an unknown customer are refused.
+                                            Ui.Answer(Of EstHead)(Sub(d)
+                                                                      d.btnSave.PerformClick()
+                                                                      d.txtCust_Id.Text = "NOBODY"
+                                                                      d.txtCompany.Text = "NOBODY"
+                                                                      d.btnSave.PerformClick()
+                                                                      d.btnCancel.PerformClick()
+                                                                  End Sub)
+                                            Ui.AnswerBox("OK")
+                                            Ui.AnswerBox("OK")
+                                            f.mnuNewEstimate.PerformClick()
+                                            nEst = NewEstimate(f, "BAKER", "BAKER FARMS")
+                                            Assert.Equal(CStr(nEst), f.lblEstimate.Text.Trim)
+                                            Ui.Answer(Of EstLab)(Sub(d) AddLines(d, "SHOP", 2, "DIAG", 1))
+                                            f.mnuEditEstLabour.PerformClick()
+                                            Ui.Answer(Of EstPart)(Sub(d) AddLines(d, "BD-200", 1, "AF-20", 2))
+                                            f.mnuParts.PerformClick()
+                                            f.mnuEstimateExit.PerformClick()
+                                        End Sub)
+                   m.mnuEstimates.PerformClick()
+                   Assert.Equal({"Estimate Header Record", "Estimate Header Record"}, Ui.Seen)
+                   ' Labour 2 x 120 + 140, parts 219 + 2 x 49.95; GST 5 %, PST 6 %.
+                   Assert.Equal(380.0, Head(nEst, "Labour"), 2)
+                   Assert.Equal(318.9, Head(nEst, "Parts"), 2)
+                   Assert.Equal(34.95, Head(nEst, "Gst"), 2)
+                   Assert.Equal(41.93, Head(nEst, "Pst"), 2)
+                   Assert.Equal(775.78, Head(nEst, "Total"), 2)
+                   Ui.ExitProgram(m)
+               End Sub)
+    End Sub
+End Class
