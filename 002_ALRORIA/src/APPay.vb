@@ -104,6 +104,9 @@ Public Class APPay
         theColumnInv.Unique = False
         theTableInv.Columns.Add(theColumnInv)
 
+        ' The grid reads the payable's id from column 6, after the due date.
+        theTableInv.Columns("DUEDATE").SetOrdinal(5)
+
         dsPay = New DataSet
         dsPay.Tables.Add(theTableInv)
         theColumnInv = Nothing

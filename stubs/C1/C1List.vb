@@ -40,6 +40,7 @@ Namespace C1.Win.C1List
         Friend Combo As C1Combo
         Friend Index As Integer
         Public Function CellText(row As Integer) As String
+            If row < 0 OrElse row >= Combo.Items.Count Then Return ""
             Dim r = DirectCast(Combo.Items(row), ComboRow)
             Return If(Index < r.Cells.Length, r.Cells(Index), "")
         End Function

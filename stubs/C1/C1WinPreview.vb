@@ -249,7 +249,11 @@ Namespace C1.Win.C1Preview
             Dim pd = PreviewPane.PrintDocument
             If pd Is Nothing Then Return
             pd.PrintController = New StandardPrintController
-            pd.Print()
+            Try
+                pd.Print()
+            Catch ex As InvalidPrinterException
+                MessageBox.Show(ex.Message, "Print")
+            End Try
         End Sub
 
         Public Sub BeginInit() Implements ISupportInitialize.BeginInit
