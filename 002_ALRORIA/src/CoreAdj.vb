@@ -80,7 +80,7 @@ Public Class CoreAdj
             Exit Sub
         End If
         For i As Long = 1 To nQty
-            Dim nId As Long = FrmPO.NextNo("COREADJ", "COREADJ_COREADJID", "COREADJID")
+            Dim nId As Long = SysFunc.NextId("COREADJ", "COREADJ_COREADJID", "COREADJID")
             SysVar.TCoreAdjTable.Insert()
             SysVar.TCoreAdjTable.PutInt64("COREADJID", nId)
             SysVar.TCoreAdjTable.PutString("PartNo", cPartNo)

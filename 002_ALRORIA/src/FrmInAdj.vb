@@ -153,7 +153,7 @@ Public Class FrmInAdj
         End If
         SysVar.TPartsTable.Post()
         SysVar.TPartsTable.Unlock(SysVar.TPartsTable.CurrentRow.RowId)
-        Dim nAdjId As Long = FrmPO.NextNo("INADJ", "INADJ_ADJID", "ADJID")
+        Dim nAdjId As Long = SysFunc.NextId("INADJ", "INADJ_ADJID", "ADJID")
         SysVar.TInAdjTable.Insert()
         SysVar.TInAdjTable.PutInt64("ADJID", nAdjId)
         SysVar.TInAdjTable.PutString("PartNo", txtPartNo.Text.Trim.ToUpper)

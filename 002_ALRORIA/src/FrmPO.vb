@@ -9,20 +9,6 @@ Public Class FrmPO
         InitializeComponent()
     End Sub
 
-    ''' <summary>
-    ''' Highest key on file plus one, read through a handle of its own so the shared cursors keep
-    ''' their place. Used for the P.O., receipt, return, core and payable numbers of the parts forms.
-    ''' </summary>
-    Friend Shared Function NextNo(ByVal cTable As String, ByVal cIndex As String, ByVal cField As String) As Long
-        Dim tTable As VistaDB.DDA.IVistaDBTable = DBFOpen.OpenOneFile(cTable)
-        Dim nLast As Long = 0
-        tTable.ActiveIndex = cIndex
-        tTable.Last()
-        If Not tTable.EndOfTable Then nLast = DBFOpen.GetInt64Data(tTable, cField)
-        tTable.Close()
-        Return nLast + 1
-    End Function
-
     Private Sub FrmPO_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ToolTip.SetToolTip(txtPONum, "Enter an existing P.O. number to change or print it. Leave blank for a new P.O.")
         ToolTip.SetToolTip(txtVendor, "Enter Vendor Code. Double Click or press ... to look up")
@@ -182,7 +168,7 @@ Public Class FrmPO
             Return False
         End If
         If nPONum = 0 Then
-            nPONum = NextNo("PO", "PO_PONUM", "PONUM")
+            nPONum = SysFunc.NextId("PO", "PO_PONUM", "PONUM")
             SysVar.TPOTable.Insert()
             SysVar.TPOTable.PutInt64("PONUM", nPONum)
             SysVar.TPOTable.PutBoolean("COMPLETE", False)
@@ -205,7 +191,7 @@ Public Class FrmPO
         For Each r As DataGridViewRow In DbGPODet.Rows
             If r.IsNewRow Then Continue For
             If Val(Convert.ToString(r.Cells("QTY").Value)) = 0 Then Continue For
-            Dim nId As Long = NextNo("PODET", "PODET_PODETID", "PODETID")
+            Dim nId As Long = SysFunc.NextId("PODET", "PODET_PODETID", "PODETID")
             SysVar.TPODetTable.Insert()
             SysVar.TPODetTable.PutInt64("PODETID", nId)
             SysVar.TPODetTable.PutInt64("PONUM", nPONum)

@@ -92,8 +92,8 @@ Public Class FrmPVOpen
         End If
         If MsgBox("Post Vendor Invoice " & cInv & " of " & cVend & " to Payables?", MsgBoxStyle.YesNo, "Vendor Open Invoices") <> MsgBoxResult.Yes Then Exit Sub
         Dim nTotal As Double = Amount() + Val(txtGst.Text) + Val(txtPst.Text)
-        Dim nPayId As Long = FrmPO.NextNo("PAYABLE", "PAYABLE_PAYID", "PAYID")
-        Dim nPayableId As Long = FrmPO.NextNo("PAYABLE", "PK_PAYABLEID", "PayableId")
+        Dim nPayId As Long = SysFunc.NextId("PAYABLE", "PAYABLE_PAYID", "PAYID")
+        Dim nPayableId As Long = SysFunc.NextId("PAYABLE", "PK_PAYABLEID", "PayableId")
         SysVar.TPayableTable.Insert()
         SysVar.TPayableTable.PutInt64("PayId", nPayId)
         SysVar.TPayableTable.PutInt64("PayableId", nPayableId)

@@ -108,7 +108,7 @@ Public Class FrmPartRet
             MsgBox("No parts entered. Please Enter the parts returned!", MsgBoxStyle.Critical, "Parts Returns")
             Exit Sub
         End If
-        Dim nRetNum As Long = FrmPO.NextNo("PARTRET", "PARTRET_RETNUM", "RETNUM")
+        Dim nRetNum As Long = SysFunc.NextId("PARTRET", "PARTRET_RETNUM", "RETNUM")
         SysVar.TPartRetTable.Insert()
         SysVar.TPartRetTable.PutInt64("RETNUM", nRetNum)
         SysVar.TPartRetTable.PutDateTime("ReturnDate", dtpRetDate.Value.Date)
@@ -119,7 +119,7 @@ Public Class FrmPartRet
             Dim cPno As String = Convert.ToString(r.Cells("PARTNO").Value).Trim.ToUpper
             Dim nQty As Long = CLng(Val(Convert.ToString(r.Cells("QTY").Value)))
             Dim nPO As Long = CLng(Val(Convert.ToString(r.Cells("PONUM").Value)))
-            Dim nDetId As Long = FrmPO.NextNo("PARTRDET", "PARTRDET_RETDETID", "RETDETID")
+            Dim nDetId As Long = SysFunc.NextId("PARTRDET", "PARTRDET_RETDETID", "RETDETID")
             SysVar.TPartRDetTable.Insert()
             SysVar.TPartRDetTable.PutInt64("RETDETID", nDetId)
             SysVar.TPartRDetTable.PutInt64("RETNUM", nRetNum)
@@ -135,7 +135,7 @@ Public Class FrmPartRet
                 SysVar.TPartsTable.PutInt64("Qty", DBFOpen.GetInt64Data(SysVar.TPartsTable, "Qty") - nQty)
                 SysVar.TPartsTable.Post()
                 SysVar.TPartsTable.Unlock(SysVar.TPartsTable.CurrentRow.RowId)
-                Dim nAdjId As Long = FrmPO.NextNo("INADJ", "INADJ_ADJID", "ADJID")
+                Dim nAdjId As Long = SysFunc.NextId("INADJ", "INADJ_ADJID", "ADJID")
                 SysVar.TInAdjTable.Insert()
                 SysVar.TInAdjTable.PutInt64("ADJID", nAdjId)
                 SysVar.TInAdjTable.PutString("PartNo", cPno)

@@ -92,7 +92,7 @@ Public Class FrmPayable
             Dim nTotal As Double = Math.Round(Val(Ctl("AMOUNT").Text.Replace(",", "")) + Val(Ctl("GST").Text.Replace(",", "")) + Val(Ctl("PST").Text.Replace(",", "")), 2)
             Dim nPaid As Double = 0
             If lNew Then
-                t.PutInt64("PayableId", FrmPO.NextNo("PAYABLE", "PK_PAYABLEID", "PayableId"))
+                t.PutInt64("PayableId", SysFunc.NextId("PAYABLE", "PK_PAYABLEID", "PayableId"))
                 t.PutInt64("PONUM", 0)
             Else
                 nPaid = DBFOpen.GetDoubleData(t, "Amt_Paid")

@@ -111,7 +111,7 @@ Public Class PartEdit
                 txtPartNo.Focus()
                 Exit Sub
             End If
-            Dim nPartId As Long = FrmPO.NextNo("PARTS", "PK_PARTID", "PartId")
+            Dim nPartId As Long = SysFunc.NextId("PARTS", "PK_PARTID", "PartId")
             SysVar.TPartsTable.Insert()
             SysVar.TPartsTable.PutString("PartNo", cPno)
             SysVar.TPartsTable.PutInt64("PartId", nPartId)

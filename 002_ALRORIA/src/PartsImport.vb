@@ -82,7 +82,7 @@ Public Class PartsImport
                 Else
                     Dim nQty As Long = 0
                     If Array.IndexOf(aHead, "QTY") >= 0 Then nQty = CLng(Val(aRow(Array.IndexOf(aHead, "QTY"))))
-                    Dim nPartId As Long = FrmPO.NextNo("PARTS", "PK_PARTID", "PartId")
+                    Dim nPartId As Long = SysFunc.NextId("PARTS", "PK_PARTID", "PartId")
                     SysVar.TPartsTable.Insert()
                     SysVar.TPartsTable.PutString("PartNo", cPno)
                     SysVar.TPartsTable.PutInt64("PartId", nPartId)

@@ -506,7 +506,7 @@ Module SysFunc
     ''' Highest value of the key on file plus one, read through a handle of its own so the shared
     ''' cursors keep their place. The numbers live in the tables, so they go on after a reopen.
     ''' </summary>
-    Private Function NextId(cTable As String, cIndex As String, cField As String) As Long
+    Friend Function NextId(cTable As String, cIndex As String, cField As String) As Long
         Dim tTable As IVistaDBTable = DBFOpen.OpenOneFile(cTable)
         Dim nLast As Long = 0
         tTable.ActiveIndex = cIndex
