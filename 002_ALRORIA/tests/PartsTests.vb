@@ -9,11 +9,28 @@ Public Class PartsTests
         Return DBFOpen.GetInt64Data(SysVar.TPartsTable, cCol)
     End Function
 
-    Private Shared Sub Pick(ByVal f As FrmParts, ByVal cPno As String)
-        For i As Integer = 0 To f.DbGPart.Rows.Count - 1
-            If f.DbGPart(i, 0).ToString.Trim = cPno Then f.DbGPart.Row = i : Exit Sub
+    ''' <summary>Makes the part's row current; the parts screen opens on the BRAKES category.</summary>
+    Private Shared Sub Pick(ByVal g As C1.Win.C1TrueDBGrid.C1TrueDBGrid, ByVal cPno As String)
+        For i As Integer = 0 To g.Rows.Count - 1
+            If g(i, 0).ToString.Trim = cPno Then g.Row = i : Exit Sub
         Next
         Assert.Fail(cPno & " not on the parts grid")
+    End Sub
+
+    ''' <summary>Receives a quantity of the part through the parts screen's Part Adjustments.</summary>
+    Private Shared Sub Receive(ByVal cPno As String, ByVal cQty As String, Optional ByVal cPayInv As String = "")
+        Ui.Answer(Of FrmParts)(Sub(f)
+                                   Pick(f.DbGPart, cPno)
+                                   f.btnAdj.PerformClick()
+                               End Sub)
+        Ui.Answer(Of FrmInAdj)(Sub(f)
+                                   f.txtQty.Text = cQty
+                                   f.txtCost.Text = "40.00"
+                                   f.txtPayInv.Text = cPayInv
+                                   f.btnSave.PerformClick()
+                               End Sub)
+        Ui.AnswerBox("OK")
+        Ui.Answer(Of FrmInAdj)(Sub(f) f.BtnExit.PerformClick())
     End Sub
 
     <Fact>
@@ -48,7 +65,7 @@ Public Class PartsTests
                    Ui.AnswerBox("OK")
                    Ui.Answer(Of PartEdit)(Sub(f) f.btnCancel.PerformClick())
                    Ui.Answer(Of FrmParts)(Sub(f)
-                                              Pick(f, "WB-1")
+                                              Pick(f.DbGPart, "WB-1")
                                               f.btnDel.PerformClick()
                                           End Sub)
                    Ui.AnswerBox("Yes")
@@ -168,12 +185,12 @@ Public Class PartsTests
         Ui.Run(Sub()
                    Dim m As FrmMain = Ui.StartOn("SAMPLE.VDB5")
                    Ui.Answer(Of FrmParts)(Sub(f)
-                                              Pick(f, "BP-100")
+                                              Pick(f.DbGPart, "BP-100")
                                               f.btnCore.PerformClick()
                                           End Sub)
                    Ui.AnswerBox("OK")
                    Ui.Answer(Of FrmParts)(Sub(f)
-                                              Pick(f, "BD-200")
+                                              Pick(f.DbGPart, "BD-200")
                                               f.btnCore.PerformClick()
                                           End Sub)
                    Ui.Answer(Of CoreAdj)(Sub(f)
@@ -226,6 +243,195 @@ Public Class PartsTests
                    Ui.AnswerBox("Yes")
                    m.mnuPartsInventoryZero.PerformClick()
                    Assert.Equal(0L, CLng(EditTable.SqlTable("SELECT COUNT(*) FROM PARTS WHERE QTY <> 0").Rows(0)(0)))
+                   Ui.ExitProgram(m)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub APurchaseOrderIsEnteredAndPrinted()
+        Ui.Run(Sub()
+                   Dim m As FrmMain = Ui.StartOn("SAMPLE.VDB5")
+                   Dim cDet As String = ""
+                   Ui.Answer(Of FrmPO)(Sub(f)
+                                           f.txtVendor.Text = "NOPE"
+                                           f.DbGPODet.Rows.Add("BP-100", "BRAKE PAD SET FRONT", 2, "45.00", "")
+                                           f.DbGPODet.Rows.Add("ZZ-9", "", 1, "1.00", "")
+                                           f.btnSave.PerformClick()
+                                       End Sub)
+                   Ui.AnswerBox("OK")
+                   Ui.Answer(Of FrmPO)(Sub(f)
+                                           f.txtVendor.Text = "partsrus"
+                                           f.btnSave.PerformClick()
+                                       End Sub)
+                   Ui.AnswerBox("OK")
+                   Ui.Answer(Of FrmPO)(Sub(f)
+                                           f.DbGPODet.Rows.RemoveAt(1)
+                                           f.DbGPODet.Rows.Add("AF-20", "AIR FILTER", 3, "22.00", "")
+                                           f.btnPrint.PerformClick()
+                                       End Sub)
+                   Ui.Answer(Of PrPo)(Sub(f) f.btnPreview.PerformClick())
+                   Ui.Answer(Of PreviewNew)(Sub(f)
+                                                Dim kids As IList = GetType(C1.C1Preview.RenderObjectCollection).GetField("Items", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f.C1PInv.Document.Body.Children)
+                                                Dim t As C1.C1Preview.RenderTable = kids(1)
+                                                Dim tot As C1.C1Preview.RenderTable = CType(kids(2), C1.C1Preview.RenderTable).Cells(0, 1).RenderObject
+                                                cDet = t.Cells(1, 2).Text & " " & t.Cells(2, 2).Text & " " & t.Cells(2, 5).Text & " " & tot.Cells(0, 1).Text
+                                                f.Close()
+                                            End Sub)
+                   Ui.Answer(Of PrPo)(Sub(f) f.BtnExit.PerformClick())
+                   Ui.Answer(Of FrmPO)(Sub(f) f.BtnExit.PerformClick())
+                   m.mnuPartsPO.PerformClick()
+                   Assert.Equal({"Vendor Validation", "Parts Code Validation"}, Ui.Seen)
+                   ' The lines print in part code order.
+                   Assert.Equal("AF-20 BP-100 $90.00 $156.00", cDet)
+                   Dim t2 As DataTable = EditTable.SqlTable("SELECT P.VENDOR, D.PARTNO, D.QTY, D.TOTAL, D.COMPLETE FROM PO P JOIN PODET D ON D.PONUM = P.PONUM WHERE P.PONUM = 1 ORDER BY D.PODETID")
+                   Assert.Equal(2, t2.Rows.Count)
+                   Assert.Equal("PARTSRUS", t2.Rows(0)("VENDOR").ToString.Trim)
+                   Assert.Equal(90.0, CDbl(t2.Rows(0)("TOTAL")))
+                   Assert.Equal(66.0, CDbl(t2.Rows(1)("TOTAL")))
+                   Ui.ExitProgram(m)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ReceivingRefusesNoQuantityAVendorOrPONotOnFileAndAdjustsWithoutCost()
+        Ui.Run(Sub()
+                   Dim m As FrmMain = Ui.StartOn("SAMPLE.VDB5")
+                   For Each c In {New With {.Qty = "0", .Vend = "", .PO = ""}, New With {.Qty = "1", .Vend = "NOPE", .PO = ""}, New With {.Qty = "1", .Vend = "PARTSRUS", .PO = "99"}}
+                       Dim v = c
+                       Ui.Answer(Of FrmInAdj)(Sub(f)
+                                                  f.txtPartNo.Text = "BP-100"
+                                                  f.txtVendor.Text = v.Vend
+                                                  f.txtPONum.Text = v.PO
+                                                  f.txtQty.Text = v.Qty
+                                                  f.btnSave.PerformClick()
+                                              End Sub)
+                       Ui.AnswerBox("OK")
+                   Next
+                   Ui.Answer(Of FrmInAdj)(Sub(f)
+                                              f.txtPONum.Text = ""
+                                              f.cmbType.SelectedIndex = 1
+                                              f.txtQty.Text = "-2"
+                                              f.txtCost.Text = "1.00"
+                                              f.btnSave.PerformClick()
+                                          End Sub)
+                   Ui.AnswerBox("OK")
+                   Ui.Answer(Of FrmInAdj)(Sub(f) f.BtnExit.PerformClick())
+                   m.mnuPartsReceiveInAdj.PerformClick()
+                   Assert.Equal({"Quantity Validation", "Vendor Validation", "P.O. Validation", "Receive Parts Inventory"}, Ui.Seen)
+                   Assert.Equal(10L, Qty("BP-100"))
+                   Assert.Equal(0L, Qty("BP-100", "QtyIn"))
+                   Assert.Equal(45.0, DBFOpen.GetDoubleData(SysVar.TPartsTable, "Cost"))
+                   Assert.Equal("ADJUSTMENT", EditTable.SqlTable("SELECT TYPE FROM INADJ").Rows.Cast(Of DataRow).Single()(0).ToString.Trim)
+                   Ui.ExitProgram(m)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub PartHistoriesShowReceiptsAndSales()
+        Ui.Run(Sub()
+                   Dim m As FrmMain = Ui.StartOn("SAMPLE.VDB5")
+                   SysVar.TInvPartTable.Insert()
+                   SysVar.TInvPartTable.PutInt64("DetId", 1)
+                   SysVar.TInvPartTable.PutInt64("INVOICE", 5)
+                   SysVar.TInvPartTable.PutString("PartNo", "BP-100")
+                   SysVar.TInvPartTable.PutDateTime("InvDate", Today)
+                   SysVar.TInvPartTable.PutInt64("Qty", 2)
+                   SysVar.TInvPartTable.PutDouble("Total", 179.9)
+                   SysVar.TInvPartTable.Post()
+                   Dim cPurch As String = "", cSale As String = ""
+                   Receive("BP-100", "6")
+                   Ui.Answer(Of FrmParts)(Sub(f) f.mnuPurchaseHistory.PerformClick())
+                   Ui.Answer(Of PartPurchHist)(Sub(f)
+                                                   cPurch = String.Join(" ", f.DbGHist.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells("TYPE").Value.ToString.Trim & r.Cells("QTY").Value.ToString))
+                                                   f.BtnExit.PerformClick()
+                                               End Sub)
+                   Ui.Answer(Of FrmParts)(Sub(f) f.mnuSalesHistory.PerformClick())
+                   Ui.Answer(Of PartSaleHist)(Sub(f)
+                                                  cSale = String.Join(" ", f.DbGHist.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells("INVOICE").Value.ToString & ":" & r.Cells("QTY").Value.ToString))
+                                                  f.BtnExit.PerformClick()
+                                              End Sub)
+                   Ui.Answer(Of FrmParts)(Sub(f) f.BtnExit.PerformClick())
+                   m.mnuPartsInventory.PerformClick()
+                   Assert.Equal(18L, Qty("BP-100"))
+                   Assert.Equal("RECEIVED6", cPurch)
+                   Assert.Equal("5:2", cSale)
+                   Ui.ExitProgram(m)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub VendorOpenInvoicesPostReceiptsToPayables()
+        Ui.Run(Sub()
+                   Dim m As FrmMain = Ui.StartOn("SAMPLE.VDB5")
+                   SysVar.TSysValueTable.First()
+                   SysVar.TSysValueTable.PutBoolean("PoToPayable", True)
+                   SysVar.TSysValueTable.Post()
+                   Dim nOpen As Integer = -1
+                   Receive("BP-100", "2", "inv-7")
+                   Receive("BD-200", "1", "inv-7")
+                   Ui.Answer(Of FrmParts)(Sub(f) f.mnuVendorInvoice.PerformClick())
+                   Ui.Answer(Of FrmPVOpen)(Sub(f)
+                                               nOpen = f.DbGOpen.Rows.Count
+                                               f.txtApCode.Text = "NOPE"
+                                               f.btnPost.PerformClick()
+                                           End Sub)
+                   Ui.AnswerBox("OK")
+                   Ui.Answer(Of FrmPVOpen)(Sub(f)
+                                               f.txtApCode.Text = "PARTS"
+                                               f.txtGst.Text = "6.00"
+                                               f.btnPost.PerformClick()
+                                           End Sub)
+                   Ui.AnswerBox("Yes")
+                   Ui.Answer(Of FrmPVOpen)(Sub(f)
+                                               nOpen = nOpen * 10 + f.DbGOpen.Rows.Count
+                                               f.BtnExit.PerformClick()
+                                           End Sub)
+                   Ui.Answer(Of FrmParts)(Sub(f) f.BtnExit.PerformClick())
+                   m.mnuPartsInventory.PerformClick()
+                   Assert.Equal({"Receive Parts Inventory", "Receive Parts Inventory", "Payable Type Validation", "Vendor Open Invoices"}, Ui.Seen)
+                   Assert.Equal(10, nOpen)
+                   Dim t As DataTable = EditTable.SqlTable("SELECT VENDOR, INVOICENUM, AMOUNT, TOTAL, OUTSTAND FROM PAYABLE")
+                   Assert.Equal(1, t.Rows.Count)
+                   Assert.Equal("PARTSRUS INV-7", t.Rows(0)("VENDOR").ToString.Trim & " " & t.Rows(0)("INVOICENUM").ToString.Trim)
+                   Assert.Equal(120.0, CDbl(t.Rows(0)("AMOUNT")))
+                   Assert.Equal(126.0, CDbl(t.Rows(0)("OUTSTAND")))
+                   Assert.Equal(0L, CLng(EditTable.SqlTable("SELECT COUNT(*) FROM INADJ WHERE NOT PAYABLEPOSTED").Rows(0)(0)))
+                   Ui.ExitProgram(m)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub CrossReferencesAreAddedAndRemoved()
+        Ui.Run(Sub()
+                   Dim m As FrmMain = Ui.StartOn("SAMPLE.VDB5")
+                   Dim nShown As Integer = -1, nLoaded As Integer = -1
+                   Ui.Answer(Of FrmParts)(Sub(f)
+                                              Pick(f.DbGPart, "BP-100")
+                                              f.btnCrossRef.PerformClick()
+                                          End Sub)
+                   Ui.Answer(Of FrmCrossPart)(Sub(f)
+                                                  Pick(f.DbGPart, "BD-200")
+                                                  f.btnAdd.PerformClick()
+                                                  f.btnAdd.PerformClick()
+                                                  f.btnSave.PerformClick()
+                                              End Sub)
+                   Ui.AnswerBox("Yes")
+                   Ui.Answer(Of FrmParts)(Sub(f)
+                                              nShown = f.DBGCrossPart.Rows.Count
+                                              Pick(f.DbGPart, "BP-100")
+                                              f.btnCrossRef.PerformClick()
+                                          End Sub)
+                   Ui.Answer(Of FrmCrossPart)(Sub(f)
+                                                  nLoaded = f.DBGCrossRef.Rows.Count
+                                                  f.btnRemove.PerformClick()
+                                                  f.btnSave.PerformClick()
+                                              End Sub)
+                   Ui.Answer(Of FrmParts)(Sub(f) f.BtnExit.PerformClick())
+                   m.mnuPartsInventory.PerformClick()
+                   Assert.Equal({"Save Cross Reference List"}, Ui.Seen)
+                   Assert.Equal(1, nShown)
+                   Assert.Equal(1, nLoaded)
+                   Assert.Equal(0, EditTable.SqlTable("SELECT * FROM CROSSPART").Rows.Count)
                    Ui.ExitProgram(m)
                End Sub)
     End Sub
