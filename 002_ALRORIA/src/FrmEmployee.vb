@@ -220,7 +220,7 @@ Public Class FrmEmployee
         Me.Close()
     End Sub
 
-    Private Sub btnNotes_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnNotes.Click
+    Private Sub btnNotes_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnNotes.Click, mnuEmpNotes.Click
         Dim cCode As String = ""
         If DbGEmp.Bookmark < 0 Then
         Else

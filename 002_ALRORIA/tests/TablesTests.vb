@@ -220,4 +220,150 @@ Public Class TablesTests
                    Ui.ExitProgram(m)
                End Sub)
     End Sub
+
+    <Fact>
+    Public Sub AnEmployeesNoteIsWrittenAndPrintedAndKeepsHimOnFile()
+        Ui.Run(Sub()
+                   Dim m As FrmMain = Ui.StartOn("SAMPLE.VDB5")
+                   Dim cPrinted As String = Nothing
+                   Ui.Answer(Of FrmEmployee)(Sub(p)
+                                                 ' The list is by last name: MORGAN (MECH2) first.
+                                                 Ui.Answer(Of EmpNote)(Sub(n)
+                                                                           Ui.Answer(Of EditTable)(Sub(e)
+                                                                                                       Fill(e, "NOTES", "PASSED AIR BRAKE COURSE")
+                                                                                                       e.btnSave.PerformClick()
+                                                                                                   End Sub)
+                                                                           n.btnAdd.PerformClick()
+                                                                           n.BtnExit.PerformClick()
+                                                                       End Sub)
+                                                 p.mnuEmpNotes.PerformClick()
+                                                 Ui.Answer(Of PrEmpNotes)(Sub(r) r.btnPreview.PerformClick())
+                                                 Ui.Answer(Of PreviewNew)(Sub(v)
+                                                                              Dim doc As C1.C1Preview.C1PrintDocument = v.C1PInv.Document
+                                                                              Dim items As IEnumerable = doc.Body.Children.GetType().GetField("Items", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(doc.Body.Children)
+                                                                              Dim t As C1.C1Preview.RenderTable = items.Cast(Of Object).First
+                                                                              cPrinted = t.Cells(1, 0).Text & " " & t.Cells(1, 1).Text
+                                                                              v.btnExit.PerformClick()
+                                                                          End Sub)
+                                                 Ui.Answer(Of PrEmpNotes)(Sub(r) r.btnExit.PerformClick())
+                                                 p.mnuEmpPrintNotes.PerformClick()
+                                                 Ui.AnswerBox("Yes")
+                                                 Ui.AnswerBox("OK")
+                                                 p.btnDel.PerformClick()
+                                                 p.BtnExit.PerformClick()
+                                             End Sub)
+                   m.mnuTablesEmployee.PerformClick()
+                   Assert.Equal("PASSED AIR BRAKE COURSE", Value("SELECT NOTES FROM EMPNOTE WHERE STAFFID = 'MECH2'"))
+                   Assert.Equal(Format(Today, "MMM dd, yyyy") & " PASSED AIR BRAKE COURSE", cPrinted)
+                   Assert.Equal({"Delete Employee Record", "Delete Employee Record"}, Ui.Seen)
+                   Assert.Equal("MORGAN", Value("SELECT LASTNAME FROM STAFF WHERE ID = 'MECH2'"))
+                   Ui.ExitProgram(m)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub AnEmployeesHoursAreEnteredAndViewed()
+        Ui.Run(Sub()
+                   Dim m As FrmMain = Ui.StartOn("SAMPLE.VDB5")
+                   Dim nViewed As Integer = -1, lCanAdd As Boolean = True
+                   Ui.Answer(Of FrmEmployee)(Sub(p)
+                                                 Ui.Answer(Of EmpNH)(Sub(h)
+                                                                         Ui.Answer(Of EditTable)(Sub(e)
+                                                                                                     ' An invoice not on file is refused; hours by no invoice are kept.
+                                                                                                     Fill(e, "INVOICE", "999", "TOTAL", "120.50")
+                                                                                                     Ui.AnswerBox("OK")
+                                                                                                     e.btnSave.PerformClick()
+                                                                                                     Fill(e, "INVOICE", "")
+                                                                                                     e.btnSave.PerformClick()
+                                                                                                 End Sub)
+                                                                         h.btnAdd.PerformClick()
+                                                                         h.BtnExit.PerformClick()
+                                                                     End Sub)
+                                                 p.mnuEmpTime.PerformClick()
+                                                 Ui.Answer(Of VEmpHours)(Sub(v)
+                                                                             nViewed = v.DbGTable.Rows.Count
+                                                                             lCanAdd = v.btnAdd.Visible
+                                                                             v.BtnExit.PerformClick()
+                                                                         End Sub)
+                                                 p.mnuEmpHours.PerformClick()
+                                                 p.BtnExit.PerformClick()
+                                             End Sub)
+                   m.mnuTablesEmployee.PerformClick()
+                   Assert.Equal({"Employee Hours"}, Ui.Seen)
+                   Assert.Equal("120.5", Value("SELECT TOTAL FROM EMPHOURS WHERE EMPID = 'MECH2' AND INVOICE = 0"))
+                   Assert.Equal(1, nViewed)
+                   Assert.False(lCanAdd)
+                   Ui.ExitProgram(m)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ACustomersCreditApplicationIsKept()
+        Ui.Run(Sub()
+                   Dim m As FrmMain = Ui.StartOn("SAMPLE.VDB5")
+                   Dim cCompany As String = Nothing, cBank As String = Nothing, nLimit As Double
+                   Ui.Answer(Of FrmCust)(Sub(c)
+                                             c.txtFind.Text = "BA"
+                                             Ui.Answer(Of CustApp)(Sub(a)
+                                                                       ' A new application starts from the customer record.
+                                                                       cCompany = a.txtCompany.Text
+                                                                       a.txtBank.Text = "PRAIRIE CREDIT UNION"
+                                                                       a.C1NCrLimit.Value = 5000
+                                                                       a.ChkPORequired.Checked = True
+                                                                       a.btnSave.PerformClick()
+                                                                   End Sub)
+                                             Ui.Press(c, "Credit App.")
+                                             Ui.Answer(Of CustApp)(Sub(a)
+                                                                       cBank = a.txtBank.Text
+                                                                       nLimit = CDbl(a.C1NCrLimit.Value)
+                                                                       a.btnCancel.PerformClick()
+                                                                   End Sub)
+                                             Ui.Press(c, "Credit App.")
+                                             c.BtnExit.PerformClick()
+                                         End Sub)
+                   m.mnuCustomer.PerformClick()
+                   Assert.Equal("BAKER FARMS", cCompany)
+                   Assert.Equal("PRAIRIE CREDIT UNION", cBank)
+                   Assert.Equal(5000, nLimit)
+                   Assert.Equal("True", Value("SELECT PORequired FROM CUSTAPP WHERE CUST_ID = 'BAKER'"))
+                   Ui.ExitProgram(m)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub CollectionsAndACorrespondenceNoteOpenFromTheCustomer()
+        Ui.Run(Sub()
+                   Dim m As FrmMain = Ui.StartOn("SAMPLE.VDB5")
+                   Dim nColl As Integer = -1, cEMail As String = Nothing
+                   Ui.Answer(Of FrmCust)(Sub(c)
+                                             c.txtFind.Text = "AC"
+                                             Ui.Answer(Of FrmCollet)(Sub(f)
+                                                                         f.btnAdd.PerformClick()
+                                                                         f.btnSave.PerformClick()
+                                                                         nColl = f.DbGColl.Splits(0).Rows.Count
+                                                                         f.BtnExit.PerformClick()
+                                                                     End Sub)
+                                             Ui.Press(c, "Collections")
+                                             Ui.Answer(Of FrmCorrespond)(Sub(f)
+                                                                             ' No cellular provider on file: no SMS text; a note is saved.
+                                                                             cEMail = f.lblEmail.Text
+                                                                             f.CmbMsgType.Text = "SMS TEXT"
+                                                                             f.txtMessage.Text = "CALLED ABOUT THE ACCOUNT"
+                                                                             Ui.AnswerBox("OK")
+                                                                             f.btnSend.PerformClick()
+                                                                             f.CmbMsgType.Text = "NOTES"
+                                                                             f.btnSend.PerformClick()
+                                                                         End Sub)
+                                             Ui.Press(c, "Correspond")
+                                             c.BtnExit.PerformClick()
+                                         End Sub)
+                   m.mnuCustomer.PerformClick()
+                   Assert.Equal(1, nColl)
+                   Assert.Equal("ACME", Value("SELECT CUST_ID FROM COLLET"))
+                   Assert.Equal("pat@example.com", cEMail)
+                   Assert.Equal({"Send SMS Text"}, Ui.Seen)
+                   Assert.Equal("NOTES", Value("SELECT MSGTYPE FROM CUSTMSG WHERE CUST_ID = 'ACME' AND MSGTEXT = 'CALLED ABOUT THE ACCOUNT'"))
+                   Ui.ExitProgram(m)
+               End Sub)
+    End Sub
 End Class
