@@ -1,6 +1,8 @@
 ''' <summary>
-''' Receipts and payables from the program's start on SAMPLE.VDB5: a payment on an invoice made
-''' through Invoicing and its reversal; a payables invoice paid by cheque and the payment reversed.
+''' Receipts, receivables, collections and payables from the program's start on SAMPLE.VDB5, on an
+''' invoice made through Invoicing: a payment and its reversal, a credit card, the payment history,
+''' the receipt, bad debt, the collection letters and their refusals; payables types, invoices paid
+''' from the list or by cheque with the payment list printed, and the payment reversed.
 ''' </summary>
 Public Class ReceiptsTests
 
