@@ -63,4 +63,65 @@ Public Class EstimateTests
                    Ui.ExitProgram(m)
                End Sub)
     End Sub
+
+    <Fact>
+    Public Sub FindPrintAndInvoiceAnEstimate()
+        Ui.Run(Sub()
+                   Dim m As FrmMain = Ui.StartOn("SAMPLE.VDB5")
+                   Dim nFirst, nEst As Long
+                   Ui.Answer(Of FrmEst)(Sub(f)
+                                            nFirst = NewEstimate(f, "DELTA", "DELTA FREIGHT INC")
+                                            nEst = NewEstimate(f, "BAKER", "BAKER FARMS")
+                                            Ui.Answer(Of EstLab)(Sub(d) AddLines(d, "BRAKE", 1))
+                                            f.mnuLabour.PerformClick()
+                                            Ui.Answer(Of EstSch)(Sub(s)
+                                                                     s.CmbBy.SelectedIndex = 2
+                                                                     s.txtSch.Text = "DELTA"
+                                                                     s.btnFind.PerformClick()
+                                                                     s.btnOK.PerformClick()
+                                                                 End Sub)
+                                            f.mnuFind.PerformClick()
+                                            Assert.Equal(CStr(nFirst), f.lblEstimate.Text.Trim)
+                                            ' The search's order (by name) is now the browsing order: BAKER FARMS comes before DELTA.
+                                            f.mnuPrevious.PerformClick()
+                                            Assert.Equal(CStr(nEst), f.lblEstimate.Text.Trim)
+                                            Ui.Answer(Of PrEst)(Sub(p) p.btnPreview.PerformClick())
+                                            Ui.Answer(Of PreviewNew)(Sub(p) p.Close())
+                                            Ui.Answer(Of PrEst)(Sub(p) p.BtnExit.PerformClick())
+                                            f.mnuPrintEstimate.PerformClick()
+                                            Ui.AnswerBox("Yes")
+                                            Ui.AnswerBox("OK")
+                                            f.mnuInvoiceEstimate.PerformClick()
+                                            f.mnuEstimateExit.PerformClick()
+                                        End Sub)
+                   m.mnuEstimates.PerformClick()
+                   Dim nInv As Long = CLng(Head(nEst, "Invoice"))
+                   Assert.True(nInv > 0)
+                   Assert.True(SysVar.TInvoiceTable.Find("INVOICE:" & nInv, "INVOICE_INVOICE", False, False))
+                   Assert.Equal("BAKER", DBFOpen.GetStrData(SysVar.TInvoiceTable, "Cust_Id").ToString.Trim)
+                   Assert.Equal(Head(nEst, "Total"), DBFOpen.GetDoubleData(SysVar.TInvoiceTable, "Total"), 2)
+                   Assert.True(SysVar.TInvLabTable.Find("INVOICE:" & nInv, "INVLAB_INVOICE", False, False))
+                   Assert.Equal("BRAKE", DBFOpen.GetStrData(SysVar.TInvLabTable, "LabNo").ToString.Trim)
+                   Ui.ExitProgram(m)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub EstimatesDefaultsSetTheNextNumber()
+        Ui.Run(Sub()
+                   Dim m As FrmMain = Ui.StartOn("SAMPLE.VDB5")
+                   Ui.Answer(Of EstDefault)(Sub(d)
+                                                d.C1NEstNum.Value = 700
+                                                d.btnSave.PerformClick()
+                                            End Sub)
+                   m.mnuSystemEstimatesDefault.PerformClick()
+                   Ui.Answer(Of FrmEst)(Sub(f)
+                                            NewEstimate(f, "BAKER", "BAKER FARMS")
+                                            f.mnuEstimateExit.PerformClick()
+                                        End Sub)
+                   m.mnuEstimates.PerformClick()
+                   Assert.Equal(700L, SysVar.iEstimateNum)
+                   Ui.ExitProgram(m)
+               End Sub)
+    End Sub
 End Class

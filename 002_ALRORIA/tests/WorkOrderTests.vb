@@ -68,4 +68,97 @@ Public Class WorkOrderTests
                    Ui.ExitProgram(m)
                End Sub)
     End Sub
+
+    <Fact>
+    Public Sub SuppliesPrintBrowseFindAndInvoiceAWorkOrder()
+        Ui.Run(Sub()
+                   Dim m As FrmMain = Ui.StartOn("SAMPLE.VDB5")
+                   Dim nFirst, nWO, nInv As Long
+                   Ui.Answer(Of FrmWO)(Sub(w)
+                                           NewOrder(w, "ACME")
+                                           nFirst = SysVar.iWorkOrderNum
+                                           NewOrder(w, "BAKER")
+                                           nWO = SysVar.iWorkOrderNum
+                                           Ui.Answer(Of WOLab)(Sub(d) AddLines(d, "OIL", 1))
+                                           w.mnuWOLabour.PerformClick()
+                                           ' Shop supplies typed in: a word is refused, 12.50 is kept.
+                                           Ui.Answer(Function(f) f.GetType().Name <> "MessageBoxForm", Sub(f) TypeIn(f, "ABC"))
+                                           Ui.AnswerBox("OK")
+                                           w.mnuWOEditShopSupplies.PerformClick()
+                                           Ui.Answer(Function(f) f.GetType().Name <> "MessageBoxForm", Sub(f) TypeIn(f, "12.50"))
+                                           w.mnuWOEditShopSupplies.PerformClick()
+                                           Ui.Answer(Of PrWO)(Sub(p) p.btnPreview.PerformClick())
+                                           Ui.Answer(Of PreviewNew)(Sub(p)
+                                                                        Assert.True(p.C1PInv.Document IsNot Nothing)
+                                                                        p.Close()
+                                                                    End Sub)
+                                           Ui.Answer(Of PrWO)(Sub(p) p.BtnExit.PerformClick())
+                                           w.mnuWOPrintWORequest.PerformClick()
+                                           w.mnuWOPrevious.PerformClick()
+                                           Assert.Equal(CStr(nFirst), w.lblOrderNum.Text)
+                                           w.mnuWONext.PerformClick()
+                                           Assert.Equal(CStr(nWO), w.lblOrderNum.Text)
+                                           Ui.Answer(Of WOSch)(Sub(s)
+                                                                   s.CmbBy.SelectedIndex = 1
+                                                                   s.txtSch.Text = "AC"
+                                                                   s.btnFind.PerformClick()
+                                                                   s.btnOK.PerformClick()
+                                                               End Sub)
+                                           w.mnuWOFindWOSch.PerformClick()
+                                           Assert.Equal(CStr(nFirst), w.lblOrderNum.Text)
+                                           w.mnuWONext.PerformClick()
+                                           ' Invoice it, open the invoice, then a second try is refused.
+                                           Ui.AnswerBox("Yes")
+                                           Ui.AnswerBox("Yes")
+                                           Ui.Answer(Of FrmInv)(Sub(i)
+                                                                    nInv = CLng(i.lblInvoice.Text)
+                                                                    i.Close()
+                                                                End Sub)
+                                           w.mnuWOToInvoice.PerformClick()
+                                           Assert.Equal("INVOICED", w.lblInvoiced.Text)
+                                           Ui.AnswerBox("OK")
+                                           w.mnuWOToInvoice.PerformClick()
+                                           w.mnuWOExit.PerformClick()
+                                       End Sub)
+                   m.mnuWorkOrder.PerformClick()
+                   Assert.Equal(12.5, Head(nWO, "Supplies"), 2)
+                   Assert.Equal(CDbl(nInv), Head(nWO, "Invoice"))
+                   Dim nTotal As Double = Head(nWO, "Total")
+                   Assert.True(SysVar.TInvoiceTable.Find("INVOICE:" & nInv, "INVOICE_INVOICE", False, False))
+                   Assert.Equal(nWO, DBFOpen.GetInt64Data(SysVar.TInvoiceTable, "OrderNum"))
+                   Assert.Equal(nTotal, DBFOpen.GetDoubleData(SysVar.TInvoiceTable, "Total"), 2)
+                   Assert.True(SysVar.TInvLabTable.Find("INVOICE:" & nInv, "INVLAB_INVOICE", False, False))
+                   Assert.Equal("OIL", DBFOpen.GetStrData(SysVar.TInvLabTable, "LabNo").ToString.Trim)
+                   Assert.True(SysVar.TInvPartTable.Find("INVOICE:" & nInv, "INVPART_INVOICE", False, False))
+                   Assert.Equal("OF-10", DBFOpen.GetStrData(SysVar.TInvPartTable, "PartNo").ToString.Trim)
+                   Ui.ExitProgram(m)
+               End Sub)
+    End Sub
+
+    Private Shared Sub TypeIn(ByVal f As Form, ByVal cText As String)
+        For Each t As TextBox In f.Controls.OfType(Of TextBox)()
+            t.Text = cText
+        Next
+        Ui.Press(f, "OK")
+    End Sub
+
+    <Fact>
+    Public Sub WorkOrderDefaultsSetTheNextNumber()
+        Ui.Run(Sub()
+                   Dim m As FrmMain = Ui.StartOn("SAMPLE.VDB5")
+                   Ui.Answer(Of WODefault)(Sub(d)
+                                               d.C1NOrderNum.Value = 500
+                                               d.txtLegalWo.Text = "PAYMENT ON PICKUP"
+                                               d.btnSave.PerformClick()
+                                           End Sub)
+                   m.mnuSystemWODefault.PerformClick()
+                   Ui.Answer(Of FrmWO)(Sub(w)
+                                           NewOrder(w, "BAKER")
+                                           w.mnuWOExit.PerformClick()
+                                       End Sub)
+                   m.mnuWorkOrder.PerformClick()
+                   Assert.Equal(500L, SysVar.iWorkOrderNum)
+                   Ui.ExitProgram(m)
+               End Sub)
+    End Sub
 End Class
