@@ -81,6 +81,12 @@ Public Class WorkOrderTests
                                            nWO = SysVar.iWorkOrderNum
                                            Ui.Answer(Of WOLab)(Sub(d) AddLines(d, "OIL", 1))
                                            w.mnuWOLabour.PerformClick()
+                                           Ui.Answer(Of CustEdit)(Sub(c)
+                                                                      c.Controls.Find("ctlCONTACT", True)(0).Text = "ZOE"
+                                                                      c.btnSave.PerformClick()
+                                                                  End Sub)
+                                           w.mnuWOEditCustomer.PerformClick()
+                                           Assert.Equal("ZOE", w.lblContact.Text)
                                            ' Shop supplies typed in: a word is refused, 12.50 is kept.
                                            Ui.Answer(Function(f) f.GetType().Name <> "MessageBoxForm", Sub(f) TypeIn(f, "ABC"))
                                            Ui.AnswerBox("OK")
@@ -89,7 +95,7 @@ Public Class WorkOrderTests
                                            w.mnuWOEditShopSupplies.PerformClick()
                                            Ui.Answer(Of PrWO)(Sub(p) p.btnPreview.PerformClick())
                                            Ui.Answer(Of PreviewNew)(Sub(p)
-                                                                        Assert.True(p.C1PInv.Document IsNot Nothing)
+                                                                        Assert.True(p.C1PInv.Document.PageCount > 0)
                                                                         p.Close()
                                                                     End Sub)
                                            Ui.Answer(Of PrWO)(Sub(p) p.BtnExit.PerformClick())
@@ -107,6 +113,12 @@ Public Class WorkOrderTests
                                            w.mnuWOFindWOSch.PerformClick()
                                            Assert.Equal(CStr(nFirst), w.lblOrderNum.Text)
                                            w.mnuWONext.PerformClick()
+                                           Ui.Answer(Of EditTable)(Sub(ed)
+                                                                       ed.Controls.Find("ctlDEDUCTIBLE", True)(0).Text = "250"
+                                                                       ed.Controls.Find("ctlINSURED", True)(0).Text = "JANE DOE"
+                                                                       ed.btnSave.PerformClick()
+                                                                   End Sub)
+                                           w.mnuWODeductibleInsured.PerformClick()
                                            ' Invoice it, open the invoice, then a second try is refused.
                                            Ui.AnswerBox("Yes")
                                            Ui.AnswerBox("Yes")
@@ -126,6 +138,8 @@ Public Class WorkOrderTests
                    Dim nTotal As Double = Head(nWO, "Total")
                    Assert.True(SysVar.TInvoiceTable.Find("INVOICE:" & nInv, "INVOICE_INVOICE", False, False))
                    Assert.Equal(nWO, DBFOpen.GetInt64Data(SysVar.TInvoiceTable, "OrderNum"))
+                   Assert.Equal(250.0, DBFOpen.GetDoubleData(SysVar.TInvoiceTable, "Deductible"))
+                   Assert.Equal("JANE DOE", DBFOpen.GetStrData(SysVar.TInvoiceTable, "Insured").ToString.Trim)
                    Assert.Equal(nTotal, DBFOpen.GetDoubleData(SysVar.TInvoiceTable, "Total"), 2)
                    Assert.True(SysVar.TInvLabTable.Find("INVOICE:" & nInv, "INVLAB_INVOICE", False, False))
                    Assert.Equal("OIL", DBFOpen.GetStrData(SysVar.TInvLabTable, "LabNo").ToString.Trim)
@@ -140,6 +154,45 @@ Public Class WorkOrderTests
             t.Text = cText
         Next
         Ui.Press(f, "OK")
+    End Sub
+
+    <Fact>
+    Public Sub ShopSuppliesFollowTheRateUntilSwitchedOff()
+        Ui.Run(Sub()
+                   Dim m As FrmMain = Ui.StartOn("SAMPLE.VDB5")
+                   ' Shop supplies at 10 % of parts and labour, at most 25.00.
+                   SysVar.TSysValueTable.First()
+                   Assert.True(DBFOpen.LockRecord(SysVar.TSysValueTable, "System"))
+                   SysVar.TSysValueTable.PutDouble("SupRate", 10)
+                   SysVar.TSysValueTable.PutDouble("MaxSupDoll", 25)
+                   SysVar.TSysValueTable.PutBoolean("SupLabour", False)
+                   SysVar.TSysValueTable.Post()
+                   SysVar.TSysValueTable.Unlock(SysVar.TSysValueTable.CurrentRow.RowId)
+                   Dim nWO As Long, nWith As Double
+                   Ui.Answer(Of FrmWO)(Sub(w)
+                                           NewOrder(w, "BAKER")
+                                           nWO = SysVar.iWorkOrderNum
+                                           Ui.Answer(Of WOLab)(Sub(d) AddLines(d, "OIL", 1))
+                                           w.mnuWOLabour.PerformClick()
+                                           Assert.Equal(Format((Head(nWO, "Parts") + Head(nWO, "Labour")) * 0.1, "$###,###,##0.00"), w.lblSupplies.Text)
+                                           Ui.Answer(Of WOLab)(Sub(d) AddLines(d, "SHOP", 3))
+                                           w.mnuWOLabour.PerformClick()
+                                           Assert.Equal("$25.00", w.lblSupplies.Text)
+                                           nWith = Head(nWO, "Total")
+                                           ' Switching the automatic supplies off in the header takes them and their taxes out.
+                                           Ui.Answer(Of EditWD)(Sub(d)
+                                                                    d.ChkSupYn.Checked = False
+                                                                    d.btnSave.PerformClick()
+                                                                End Sub)
+                                           w.mnuWOEditWOHeader.PerformClick()
+                                           w.mnuWOExit.PerformClick()
+                                       End Sub)
+                   m.mnuWorkOrder.PerformClick()
+                   Assert.Equal(0.0, Head(nWO, "Supplies"))
+                   ' 25.00 plus GST 5 % and PST 6 % of it.
+                   Assert.Equal(nWith - 27.75, Head(nWO, "Total"), 2)
+                   Ui.ExitProgram(m)
+               End Sub)
     End Sub
 
     <Fact>
