@@ -84,6 +84,9 @@ Public Class EstimateTests
                                             Assert.Equal("ZOE", f.lblContact.Text)
                                             Ui.Answer(Of EstSch)(Sub(s)
                                                                      s.CmbBy.SelectedIndex = 2
+                                                                     s.txtSch.Text = "ZZZ"
+                                                                     Ui.AnswerBox("OK")
+                                                                     s.btnFind.PerformClick()
                                                                      s.txtSch.Text = "DELTA"
                                                                      s.btnFind.PerformClick()
                                                                      s.btnOK.PerformClick()
@@ -109,7 +112,7 @@ Public Class EstimateTests
                                             f.mnuEstimateExit.PerformClick()
                                         End Sub)
                    m.mnuEstimates.PerformClick()
-                   Assert.Equal({"Create New Invoice From Estimate Displayed", "Estimate Transfer to Invoice Complete", "Invoice Estimate"}, Ui.Seen)
+                   Assert.Equal({"Search Estimate", "Create New Invoice From Estimate Displayed", "Estimate Transfer to Invoice Complete", "Invoice Estimate"}, Ui.Seen)
                    Assert.Equal(1L, CLng(EditTable.SqlTable("SELECT COUNT(*) FROM INVOICE").Rows(0)(0)))
                    Dim nInv As Long = CLng(Head(nEst, "Invoice"))
                    Assert.True(nInv > 0)

@@ -112,7 +112,14 @@ Public Class WorkOrderTests
                                                                End Sub)
                                            w.mnuWOFindWOSch.PerformClick()
                                            Assert.Equal(CStr(nFirst), w.lblOrderNum.Text)
-                                           w.mnuWONext.PerformClick()
+                                           ' Quick search: a number not on file is refused and the order shown stays.
+                                           Ui.Answer(Function(f) f.GetType().Name <> "MessageBoxForm", Sub(f) TypeIn(f, "9999"))
+                                           Ui.AnswerBox("OK")
+                                           w.mnuWOFindQuickSearch.PerformClick()
+                                           Assert.Equal(CStr(nFirst), w.lblOrderNum.Text)
+                                           Ui.Answer(Function(f) f.GetType().Name <> "MessageBoxForm", Sub(f) TypeIn(f, CStr(nWO)))
+                                           w.mnuWOFindQuickSearch.PerformClick()
+                                           Assert.Equal(CStr(nWO), w.lblOrderNum.Text)
                                            Ui.Answer(Of EditTable)(Sub(ed)
                                                                        ed.Controls.Find("ctlDEDUCTIBLE", True)(0).Text = "250"
                                                                        ed.Controls.Find("ctlINSURED", True)(0).Text = "JANE DOE"
