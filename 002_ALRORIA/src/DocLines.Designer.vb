@@ -15,6 +15,7 @@ Partial Class DocLines
     Friend WithEvents btnAdd As System.Windows.Forms.Button
     Friend WithEvents btnDelete As System.Windows.Forms.Button
     Friend WithEvents btnOK As System.Windows.Forms.Button
+    Friend WithEvents btnTotals As System.Windows.Forms.Button
     Friend WithEvents lblTotal As System.Windows.Forms.Label
     Friend WithEvents ToolTip As System.Windows.Forms.ToolTip
 
@@ -29,6 +30,7 @@ Partial Class DocLines
         Me.btnAdd = New System.Windows.Forms.Button()
         Me.btnDelete = New System.Windows.Forms.Button()
         Me.btnOK = New System.Windows.Forms.Button()
+        Me.btnTotals = New System.Windows.Forms.Button()
         Me.lblTotal = New System.Windows.Forms.Label()
         Me.ToolTip = New System.Windows.Forms.ToolTip(Me.components)
         CType(Me.DgvLines, System.ComponentModel.ISupportInitialize).BeginInit()
@@ -114,6 +116,15 @@ Partial Class DocLines
         Me.btnOK.TabIndex = 4
         Me.btnOK.Text = "E&xit"
         '
+        'btnTotals
+        '
+        Me.btnTotals.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.btnTotals.Location = New System.Drawing.Point(616, 322)
+        Me.btnTotals.Name = "btnTotals"
+        Me.btnTotals.Size = New System.Drawing.Size(75, 25)
+        Me.btnTotals.TabIndex = 5
+        Me.btnTotals.Text = "&Totals"
+        '
         'lblTotal
         '
         Me.lblTotal.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
@@ -135,6 +146,7 @@ Partial Class DocLines
         Me.Controls.Add(Me.btnAdd)
         Me.Controls.Add(Me.btnDelete)
         Me.Controls.Add(Me.btnOK)
+        Me.Controls.Add(Me.btnTotals)
         Me.Controls.Add(Me.lblTotal)
         Me.KeyPreview = True
         Me.MinimizeBox = False

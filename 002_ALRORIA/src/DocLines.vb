@@ -52,6 +52,7 @@ Public Class DocLines
         ToolTip.SetToolTip(btnAdd, "Add the line")
         ToolTip.SetToolTip(btnDelete, "Delete the selected line")
         ToolTip.SetToolTip(btnOK, "Close and Exit")
+        btnTotals.Visible = lWO
         If cMode = "VIEW" Then
             For Each ctl As Control In New Control() {lblCode, txtCode, lblQty, NudQty, btnAdd, btnDelete}
                 ctl.Visible = False
@@ -102,6 +103,12 @@ Public Class DocLines
 
     Private Sub btnOK_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnOK.Click
         DialogResult = Windows.Forms.DialogResult.OK
+    End Sub
+
+    Private Sub btnTotals_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnTotals.Click
+        Dim Tot As New WOTot(nDoc)
+        Tot.ShowDialog(Me)
+        Tot.Dispose()
     End Sub
 
     Private Sub btnAdd_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnAdd.Click

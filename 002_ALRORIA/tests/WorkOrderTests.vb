@@ -37,6 +37,7 @@ Public Class WorkOrderTests
         Ui.Run(Sub()
                    Dim m As FrmMain = Ui.StartOn("SAMPLE.VDB5")
                    Dim nWO As Long = 0
+                   Dim cTotal As String = ""
                    Ui.Answer(Of FrmWO)(Sub(w)
                                            NewOrder(w, "BAKER")
                                            nWO = SysVar.iWorkOrderNum
@@ -47,11 +48,23 @@ Public Class WorkOrderTests
                                            Ui.AnswerBox("OK")
                                            Ui.AnswerBox("OK")
                                            w.mnuWOParts.PerformClick()
-                                           Ui.Answer(Of WOLab)(Sub(d) AddLines(d, "SHOP", 1.5))
+                                           Ui.Answer(Of WOLab)(Sub(d)
+                                                                   ' The totals window shows the order's totals after the line.
+                                                                   Ui.Answer(Of WOTot)(Sub(t)
+                                                                                           cTotal = t.lblTotal.Text
+                                                                                           t.Close()
+                                                                                       End Sub)
+                                                                   d.txtCode.Text = "SHOP"
+                                                                   d.NudQty.Value = 1.5
+                                                                   d.btnAdd.PerformClick()
+                                                                   d.btnTotals.PerformClick()
+                                                                   d.btnOK.PerformClick()
+                                                               End Sub)
                                            w.mnuWOLabour.PerformClick()
                                            w.mnuWOExit.PerformClick()
                                        End Sub)
                    m.mnuWorkOrder.PerformClick()
+                   Assert.Equal("$886.78", cTotal)
                    Assert.Equal({"Work Order " & nWO & " - Parts Detail", "Work Order " & nWO & " - Parts Detail"}, Ui.Seen)
                    ' Parts 219 + 2 x 199.95, labour 1.5 x 120; GST 5 %, PST 6 % on each line.
                    Assert.Equal(618.9, Head(nWO, "Parts"), 2)
