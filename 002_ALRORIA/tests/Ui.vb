@@ -12,6 +12,8 @@ Public Module Ui
     Private WithEvents Ticker As Windows.Forms.Timer
     ''' <summary>The titles of the message boxes answered so far.</summary>
     Public ReadOnly Seen As New List(Of String)
+    ''' <summary>The first failure inside an answer: the dialogs are then cancelled until the test ends.</summary>
+    Private AnswerFault As Exception
 
     Public Sub Run(ByVal body As Action)
         SyncLock Jobs
@@ -34,6 +36,7 @@ Public Module Ui
                      Try
                          Answers.Clear()
                          Seen.Clear()
+                         AnswerFault = Nothing
                          If Ticker Is Nothing Then Ticker = New Windows.Forms.Timer With {.Interval = 150}
                          Ticker.Start()
                          body()
@@ -48,6 +51,7 @@ Public Module Ui
                      End Try
                  End Sub)
         If Not done.Wait(120000) Then Throw New TimeoutException("The forms did not finish")
+        If AnswerFault IsNot Nothing Then failure = AnswerFault
         If failure IsNot Nothing Then Throw New Exception(failure.Message & " " & failure.StackTrace, failure)
     End Sub
 
@@ -89,11 +93,21 @@ Public Module Ui
             Press(top, "OK")
             Exit Sub
         End If
+        If AnswerFault IsNot Nothing Then
+            top.DialogResult = DialogResult.Cancel
+            Exit Sub
+        End If
         If Answers.Count = 0 Then Exit Sub
         ' The answer may open the next dialog: it runs after this tick, so the timer goes on.
         If Answers.Peek().Key(top) Then
             Dim act As Action(Of Form) = Answers.Dequeue().Value
-            top.BeginInvoke(Sub() act.Invoke(top))
+            top.BeginInvoke(Sub()
+                                Try
+                                    act.Invoke(top)
+                                Catch ex As Exception
+                                    If AnswerFault Is Nothing Then AnswerFault = ex
+                                End Try
+                            End Sub)
         End If
     End Sub
 
