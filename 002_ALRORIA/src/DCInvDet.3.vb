@@ -107,10 +107,11 @@ Partial Public Class DCInvDet
         SysVar.TInvoiceTable.Post()
         SysVar.TInvoiceTable.Unlock(SysVar.TInvoiceTable.CurrentRow.RowId)
         Dim nTrans As Long = SysFunc.ReturnNextTransNo()
+        Dim cTrType As String = IIf(cWhich = "DEBIT", "X", "Y")
         SysVar.TTransTable.Insert()
         SysVar.TTransTable.PutInt64("TransNo", nTrans)
         SysVar.TTransTable.PutString("Cust_Id", cCust)
-        SysVar.TTransTable.PutString("TransType", cWhich.Substring(0, 1))
+        SysVar.TTransTable.PutString("TransType", cTrType)
         SysVar.TTransTable.PutDateTime("TransDate", IIf(C1DTransDate.ValueIsDbNull, SysVar.dPostDate.Date, C1DTransDate.Value))
         SysVar.TTransTable.PutDateTime("InvDate", dInvDate)
         SysVar.TTransTable.PutInt64("Invoice", nInvNum)
@@ -130,7 +131,7 @@ Partial Public Class DCInvDet
         SysVar.TTransTable.Post()
         SysVar.TTransTable.Unlock(SysVar.TTransTable.CurrentRow.RowId)
         For i As Integer = 0 To 6
-            If aAmt(i) <> 0 Then DBFOpen.PostOffset(cCust, nTrans, nInvNum, aAmt(i) * -nSign, cWhich.Substring(0, 1), aLine(i))
+            If aAmt(i) <> 0 Then DBFOpen.PostOffset(cCust, nTrans, nInvNum, aAmt(i) * -nSign, cTrType, aLine(i))
         Next
         If cCust.Length > 0 Then SysFunc.UpdateCreditLimit(cCust)
         SysVar.iDispArList = True

@@ -475,10 +475,10 @@ Partial Public Class FrmInv
     Private Sub PostInvTrans(ByVal nInv As Long, ByVal nSign As Double)
         Dim cCust As String = DBFOpen.GetStrData(SysVar.TInvoiceTable, "Cust_Id").ToString.Trim.ToUpper
         Dim nTrans As Long = SysFunc.ReturnNextTransNo()
-        Dim aLine() As String = {"PARTS", "LABOUR", "SUPPLIES", "PST", "GST", "OTAX1", "OTAX2", "DISCOUNT"}
-        Dim aField() As String = {"Parts", "Labour", "Supplies", "Pst", "Gst", "OtherTax1", "OtherTax2", "Discount"}
-        Dim nAmt(7) As Double
-        For i As Integer = 0 To 7
+        Dim aLine() As String = {"PARTS", "LABOUR", "SUPPLIES", "PST", "GST", "OTAX1", "OTAX2", "INTEREST", "DISCOUNT"}
+        Dim aField() As String = {"Parts", "Labour", "Supplies", "Pst", "Gst", "OtherTax1", "OtherTax2", "Interest", "Discount"}
+        Dim nAmt(8) As Double
+        For i As Integer = 0 To 8
             nAmt(i) = DBFOpen.GetDoubleData(SysVar.TInvoiceTable, aField(i))
         Next
         SysVar.TTransTable.Insert()
@@ -503,8 +503,8 @@ Partial Public Class FrmInv
         SysVar.TTransTable.PutDateTime("ChgDate", Now)
         SysVar.TTransTable.Post()
         SysVar.TTransTable.Unlock(SysVar.TTransTable.CurrentRow.RowId)
-        For i As Integer = 0 To 7
-            If nAmt(i) <> 0 Then DBFOpen.PostOffset(cCust, nTrans, nInv, nAmt(i) * IIf(i = 7, 1.0, -1.0) * nSign, "I", aLine(i))
+        For i As Integer = 0 To 8
+            If nAmt(i) <> 0 Then DBFOpen.PostOffset(cCust, nTrans, nInv, nAmt(i) * IIf(i = 8, 1.0, -1.0) * nSign, "I", aLine(i))
         Next
     End Sub
 
@@ -660,6 +660,73 @@ Partial Public Class FrmInv
         Dim Pay As New PayInv(lblCust_Id.Text.Trim)
         Pay.ShowDialog(Me)
         Pay.Dispose()
+        ReFindInv(nInv)
+    End Sub
+
+    ''' <summary>
+    ''' Overdue charges on the invoice displayed: a closed on-account invoice still owing past its due
+    ''' date (as of the post date) takes interest at the rate entered on what it owes. The charge goes
+    ''' into the invoice's Interest, Total and OutStand, is posted to A/R as an invoice transaction
+    ''' with its INTEREST offset, and an INTEREST row records the invoice charged.
+    ''' </summary>
+    Private Sub mnuInvPaymentOnAccountOverdueChargesApply_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuInvPaymentOnAccountOverdueChargesApply.Click
+        Dim nInv As Long = CurInv()
+        If nInv <= 0 Or Not SysFunc.ScrAccess(5, "W") Then Exit Sub
+        If Not SysVar.TInvoiceTable.Find("INVOICE:" & nInv, "INVOICE_INVOICE", False, False) Then Exit Sub
+        Dim nOut As Double = DBFOpen.GetDoubleData(SysVar.TInvoiceTable, "OutStand")
+        If lblCust_Id.Text.Trim.Length = 0 Or lblPosted.Text.ToUpper <> "CLOSED" Or nOut <= 0.0 OrElse SysVar.TInvoiceTable.Get("DueDate").IsNull OrElse _
+           CDate(SysVar.TInvoiceTable.Get("DueDate").Value).Date >= SysVar.dPostDate.Date Then
+            MsgBox("Overdue Charges apply only to a Closed On-Account Invoice with an amount Outstanding past its Due Date.", MsgBoxStyle.Critical, "Overdue Charges")
+            Exit Sub
+        End If
+        Dim cRate As String = InputBox("Enter the Overdue Interest Rate (%) to charge on " & Format(nOut, "$###,###,##0.00") & ":", "Overdue Charges", "")
+        If cRate.Trim.Length = 0 Then Exit Sub
+        If Not IsNumeric(cRate) OrElse CDbl(cRate) <= 0.0 Then
+            MsgBox("Please Enter a valid Interest Rate.", MsgBoxStyle.Critical, "Overdue Charges")
+            Exit Sub
+        End If
+        Dim nInt As Double = Math.Round(nOut * CDbl(cRate) / 100.0, 2)
+        If MsgBox("Apply Overdue Charges of " & Format(nInt, "$###,###,##0.00") & " to Invoice Displayed?", MsgBoxStyle.YesNo, "Overdue Charges") = MsgBoxResult.No Then Exit Sub
+        If Not DBFOpen.LockRecord(SysVar.TInvoiceTable, "Invoice Header Record") Then Exit Sub
+        Dim cCust As String = DBFOpen.GetStrData(SysVar.TInvoiceTable, "Cust_Id").ToString.Trim.ToUpper
+        For Each cField As String In New String() {"Interest", "Total", "OutStand"}
+            SysVar.TInvoiceTable.PutDouble(cField, Math.Round(DBFOpen.GetDoubleData(SysVar.TInvoiceTable, cField) + nInt, 2))
+        Next
+        SysVar.TInvoiceTable.PutString("Status", "DUE")
+        SysVar.TInvoiceTable.PutString("UserId", SysVar.iUserId.ToString.Trim)
+        SysVar.TInvoiceTable.PutDateTime("ChgDate", Now)
+        SysVar.TInvoiceTable.Post()
+        SysVar.TInvoiceTable.Unlock(SysVar.TInvoiceTable.CurrentRow.RowId)
+        Dim nTrans As Long = SysFunc.ReturnNextTransNo()
+        SysVar.TTransTable.Insert()
+        SysVar.TTransTable.PutInt64("TransNo", nTrans)
+        SysVar.TTransTable.PutString("Cust_Id", cCust)
+        SysVar.TTransTable.PutString("TransType", "I")
+        SysVar.TTransTable.PutDateTime("TransDate", SysVar.dPostDate.Date)
+        If Not SysVar.TInvoiceTable.Get("InvDate").IsNull Then SysVar.TTransTable.PutDateTime("InvDate", CDate(SysVar.TInvoiceTable.Get("InvDate").Value))
+        SysVar.TTransTable.PutInt64("Invoice", nInv)
+        For Each cField As String In New String() {"Gst", "Pst", "OtherTax1", "OtherTax2", "Deductible"}
+            SysVar.TTransTable.PutDouble(cField, 0.0)
+        Next
+        SysVar.TTransTable.PutDouble("Total", nInt)
+        SysVar.TTransTable.PutBoolean("DedPay", False)
+        SysVar.TTransTable.PutString("PayType", " ")
+        SysVar.TTransTable.PutString("CheqNo", " ")
+        SysVar.TTransTable.PutBoolean("ReOpen", False)
+        SysVar.TTransTable.PutString("Notes", "Overdue Charges " & cRate.Trim & "%")
+        SysVar.TTransTable.PutString("UserId", SysVar.iUserId.ToString.Trim)
+        SysVar.TTransTable.PutDateTime("ChgDate", Now)
+        SysVar.TTransTable.Post()
+        SysVar.TTransTable.Unlock(SysVar.TTransTable.CurrentRow.RowId)
+        DBFOpen.PostOffset(cCust, nTrans, nInv, -nInt, "I", "INTEREST")
+        Dim nId As Long = SysFunc.NextId("INTEREST", "INTEREST_INTID", "IntId")
+        SysVar.TInterestTable.Insert()
+        SysVar.TInterestTable.PutInt64("IntId", nId)
+        SysVar.TInterestTable.PutInt64("Invoice", nInv)
+        SysVar.TInterestTable.Post()
+        SysVar.TInterestTable.Unlock(SysVar.TInterestTable.CurrentRow.RowId)
+        SysFunc.UpdateCreditLimit(cCust)
+        SysVar.iDispArList = True
         ReFindInv(nInv)
     End Sub
 

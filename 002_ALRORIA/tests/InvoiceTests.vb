@@ -16,10 +16,11 @@ Public Class InvoiceTests
     End Function
 
     ''' <summary>Queues the header of a new invoice for customer cCust (blank: a cash sale).</summary>
-    Private Shared Sub AnswerHead(ByVal cCust As String)
+    Private Shared Sub AnswerHead(ByVal cCust As String, Optional ByVal more As Action(Of InvHead) = Nothing)
         Ui.Answer(Of InvHead)(Sub(h)
                                   h.txtCust_Id.Text = cCust
                                   h.txtCompany.Text = If(cCust = "", "WALK IN", cCust & " CO")
+                                  If more IsNot Nothing Then more(h)
                                   h.btnSave.PerformClick()
                               End Sub)
     End Sub
@@ -46,13 +47,30 @@ Public Class InvoiceTests
                   End Sub)
     End Sub
 
+    ''' <summary>Types cText into the next input box titled cTitle and presses OK.</summary>
+    Private Shared Sub AnswerInput(ByVal cTitle As String, ByVal cText As String)
+        Ui.Answer(Function(f) f.Text = cTitle AndAlso f.Controls.OfType(Of TextBox).Any(),
+                  Sub(f)
+                      f.Controls.OfType(Of TextBox).First().Text = cText
+                      Ui.Press(f, "OK")
+                  End Sub)
+    End Sub
+
+    ''' <summary>Adds an hour of SHOP labour to the invoice shown and closes (posts) it.</summary>
+    Private Shared Sub LabourAndClose(ByVal f As FrmInv)
+        AnswerLine(Of InvLab)("SHOP", 1)
+        f.mnuInvLabour.PerformClick()
+        Ui.AnswerBox("Yes")
+        f.mnuInvStatusCloseDisplayedInvoice.PerformClick()
+    End Sub
+
     ''' <summary>
     ''' Opens the invoice screen on the empty sample, accepts its offer of a new invoice for cCust,
     ''' runs body on the screen, then closes it.
     ''' </summary>
-    Private Shared Sub OnNewInvoice(ByVal m As FrmMain, ByVal cCust As String, ByVal body As Action(Of FrmInv))
+    Private Shared Sub OnNewInvoice(ByVal m As FrmMain, ByVal cCust As String, ByVal body As Action(Of FrmInv), Optional ByVal head As Action(Of InvHead) = Nothing)
         Ui.AnswerBox("Yes")
-        AnswerHead(cCust)
+        AnswerHead(cCust, head)
         Ui.Answer(Of FrmInv)(Sub(f)
                                  body(f)
                                  f.mnuInvExit.PerformClick()
@@ -296,6 +314,300 @@ Public Class InvoiceTests
                    m.mnuTablesLabourRates.PerformClick()
                    Assert.Contains("Delete Labour Rate Record", Ui.Seen)
                    Assert.Equal("1", Value("SELECT COUNT(*) FROM LABOUR WHERE LABNO = 'OIL'"))
+                   Ui.ExitProgram(m)
+               End Sub)
+    End Sub
+
+    Private Shared Function Balance(ByVal cCust As String) As Double
+        Return CDbl(Value("SELECT BALANCE FROM CUSTOMER WHERE CUST_ID = '" & cCust & "'"))
+    End Function
+
+    <Fact>
+    Public Sub OverdueChargesAddInterestToAPastDueInvoice()
+        Ui.Run(Sub()
+                   Dim m As FrmMain = Ui.StartOn("SAMPLE.VDB5")
+                   Dim nInv As Long, nTot As Double, cShown As String = Nothing
+                   OnNewInvoice(m, "BAKER", Sub(f)
+                                                nInv = CLng(f.lblInvoice.Text)
+                                                LabourAndClose(f)
+                                                nTot = Inv("TOTAL", nInv)
+                                                AnswerInput("Overdue Charges", "2")
+                                                Ui.AnswerBox("Yes")
+                                                f.mnuInvPaymentOnAccountOverdueChargesApply.PerformClick()
+                                                cShown = f.lblInterest.Text
+                                            End Sub, Sub(h) h.C1DDueDate.Value = Today.AddDays(-31))
+                   Dim nInt As Double = Math.Round(nTot * 0.02, 2)
+                   Assert.Equal(nInt, Inv("INTEREST", nInv), 2)
+                   Assert.Equal(Format(nInt, "$#,###,##0.00"), cShown)
+                   Assert.Equal(nTot + nInt, Inv("OUTSTAND", nInv), 2)
+                   ' The charge is an A/R transaction of its own, with its offset, and the customer owes it.
+                   Assert.Equal(nTot + nInt, CDbl(Value("SELECT SUM(TOTAL) FROM TRANS WHERE INVOICE = " & nInv)), 2)
+                   Assert.Equal(-nInt, CDbl(Value("SELECT AMOUNT FROM OFFSET WHERE LINETYPE = 'INTEREST' AND INVOICE = " & nInv)), 2)
+                   Assert.Equal(nTot + nInt, Balance("BAKER"), 2)
+                   Assert.Equal("1", Value("SELECT COUNT(*) FROM INTEREST WHERE INVOICE = " & nInv))
+                   Ui.ExitProgram(m)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ShopSuppliesAreEnteredByHand()
+        Ui.Run(Sub()
+                   Dim m As FrmMain = Ui.StartOn("SAMPLE.VDB5")
+                   Dim nInv As Long
+                   OnNewInvoice(m, "BAKER", Sub(f)
+                                                nInv = CLng(f.lblInvoice.Text)
+                                                AnswerLine(Of InvLab)("SHOP", 1)
+                                                f.mnuInvLabour.PerformClick()
+                                                AnswerInput("Shop Supplies", "25")
+                                                f.mnuInvEditShopSupplies.PerformClick()
+                                            End Sub)
+                   Assert.Equal(25.0, Inv("SUPPLIES", nInv), 2)
+                   Assert.Equal(145.0, Inv("SUBTOT", nInv), 2)
+                   Assert.Equal(Math.Round(145.0 * SysFunc.GetGSTPercent(Today), 2), Inv("GST", nInv), 2)
+                   Assert.Equal(Inv("SUBTOT", nInv) + Inv("GST", nInv) + Inv("PST", nInv), Inv("TOTAL", nInv), 2)
+                   Ui.ExitProgram(m)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub InvoicesAreFoundByVehicleDetailLabourAndPartCode()
+        Ui.Run(Sub()
+                   Dim m As FrmMain = Ui.StartOn("SAMPLE.VDB5")
+                   Dim aSeen As New List(Of String), aWant As New List(Of String)
+                   OnNewInvoice(m, "ACME", Sub(f)
+                                               Dim cFirst As String = f.lblInvoice.Text
+                                               AnswerHead("BAKER")
+                                               f.mnuInvNew.PerformClick()
+                                               AnswerLine(Of InvPart)("BP-100", 1)
+                                               f.mnuInvParts.PerformClick()
+                                               AnswerLine(Of InvLab)("DIAG", 1)
+                                               f.mnuInvLabour.PerformClick()
+                                               aWant.AddRange({cFirst, f.lblInvoice.Text, f.lblInvoice.Text})
+                                               For Each a In {Tuple.Create(f.mnuInvFindSearchByDetail, "unit 9"), Tuple.Create(f.mnuInvFindSearchByLabourCode, "diag"),
+                                                              Tuple.Create(f.mnuInvFindSearchByPartCode, "bp-1")}
+                                                   Dim cText As String = a.Item2
+                                                   Ui.Answer(Of InvSch)(Sub(s)
+                                                                            s.txtSearch.Text = cText
+                                                                            s.btnSearch.PerformClick()
+                                                                            s.btnOK.PerformClick()
+                                                                        End Sub)
+                                                   a.Item1.PerformClick()
+                                                   aSeen.Add(f.lblInvoice.Text)
+                                                   f.mnuInvPrevious.PerformClick()
+                                               Next
+                                           End Sub, Sub(h) h.txtUnitNo.Text = "UNIT 9")
+                   Assert.Equal(aWant, aSeen)
+                   Ui.ExitProgram(m)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ABadDebtIsMarkedAndRemoved()
+        Ui.Run(Sub()
+                   Dim m As FrmMain = Ui.StartOn("SAMPLE.VDB5")
+                   Dim nInv As Long, lShown As Boolean, nBal As Double
+                   OnNewInvoice(m, "BAKER", Sub(f)
+                                                nInv = CLng(f.lblInvoice.Text)
+                                                LabourAndClose(f)
+                                                Ui.Answer(Of BadDebt)(Sub(b) b.btnSave.PerformClick())
+                                                f.mnuInvStatusMarkRemoveInvoiseDisplayedAsBadDebt.PerformClick()
+                                                lShown = f.lblBadDebt.Visible
+                                                nBal = Balance("BAKER")
+                                                Ui.Answer(Of BadDebt)(Sub(b) b.btnSave.PerformClick())
+                                                f.mnuInvStatusMarkRemoveInvoiseDisplayedAsBadDebt.PerformClick()
+                                            End Sub)
+                   ' Marked, the invoice leaves the customer's balance; removed, it comes back.
+                   Assert.True(lShown)
+                   Assert.Equal(0.0, nBal, 2)
+                   Assert.False(CBool(Value("SELECT BADDEBT FROM INVOICE WHERE INVOICE = " & nInv)))
+                   Assert.Equal("", Value("SELECT ASOFBD FROM INVOICE WHERE INVOICE = " & nInv))
+                   Assert.Equal(Inv("TOTAL", nInv), Balance("BAKER"), 2)
+                   Ui.ExitProgram(m)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub TheEnvelopeIsAddressedToTheCustomer()
+        Ui.Run(Sub()
+                   Dim m As FrmMain = Ui.StartOn("SAMPLE.VDB5")
+                   Dim cName As String = Nothing, cAttn As String = Nothing
+                   OnNewInvoice(m, "BAKER", Sub(f)
+                                                Ui.Answer(Of FrmEnv)(Sub(v)
+                                                                         ' The print dialog is cancelled: the envelope is laid out before it.
+                                                                         Ui.Answer(Function(d) d IsNot v, Sub(d) Ui.Press(d, "Cancel"))
+                                                                         v.btnPrint.PerformClick()
+                                                                         cName = v.C1RepEnv.Fields("Name").Text
+                                                                         cAttn = v.C1RepEnv.Fields("CONTACT").Text
+                                                                         v.btnExit.PerformClick()
+                                                                     End Sub)
+                                                f.mnuInvPrintAddressOnEnvelope.PerformClick()
+                                            End Sub)
+                   Assert.Equal("BAKER FARMS", cName)
+                   Assert.Equal("Attn: SAM BAKER", cAttn)
+                   Ui.ExitProgram(m)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub TheCustomersOutstandingInvoicesArePreviewed()
+        Ui.Run(Sub()
+                   Dim m As FrmMain = Ui.StartOn("SAMPLE.VDB5")
+                   Dim nInv As Long, cText As String = Nothing
+                   OnNewInvoice(m, "BAKER", Sub(f)
+                                                nInv = CLng(f.lblInvoice.Text)
+                                                LabourAndClose(f)
+                                                AnswerPast(Of PrCRunTot)(Sub(p)
+                                                                            AnswerPast(Of PreviewNew)(Sub(v)
+                                                                                                         cText = CStr(GetType(Reports14Tests).GetMethod("DocText", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).Invoke(Nothing, {v.C1PInv.Document}))
+                                                                                                         v.btnExit.PerformClick()
+                                                                                                     End Sub)
+                                                                            p.btnPreview.PerformClick()
+                                                                            p.btnExit.PerformClick()
+                                                                        End Sub)
+                                                f.mnuInvPrintAllOutstanding.PerformClick()
+                                            End Sub)
+                   Assert.Contains(CStr(nInv), cText)
+                   Assert.Contains(Format(Inv("TOTAL", nInv), "$###,###,##0.00"), cText)
+                   Ui.ExitProgram(m)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub TheInvoiceIsEMailedOnlyThroughAnOutgoingServer()
+        Ui.Run(Sub()
+                   Dim m As FrmMain = Ui.StartOn("SAMPLE.VDB5")
+                   Dim cTo As String = Nothing, cAttach As String = Nothing
+                   OnNewInvoice(m, "ACME", Sub(f)
+                                               AnswerLine(Of InvPart)("AF-20", 1)
+                                               f.mnuInvParts.PerformClick()
+                                               AnswerPast(Of PrInvoice)(Sub(p)
+                                                                           Ui.AnswerBox("Yes")
+                                                                           AnswerPast(Of EMail)(Sub(x)
+                                                                                                   cTo = x.txtEMailTo.Text
+                                                                                                   cAttach = x.txtAttach.Text
+                                                                                                   Ui.AnswerBox("OK")
+                                                                                                   x.btnEmail.PerformClick()
+                                                                                                   x.BtnExit.PerformClick()
+                                                                                               End Sub)
+                                                                           p.btnEMail.PerformClick()
+                                                                           p.BtnExit.PerformClick()
+                                                                       End Sub)
+                                               f.mnuInvPrintInvoice.PerformClick()
+                                           End Sub)
+                   ' The invoice goes out as a PDF to the customer; with no server set the send is refused.
+                   Assert.Equal("pat@example.com", cTo)
+                   Assert.True(New IO.FileInfo(cAttach).Length > 0)
+                   Assert.Contains("Missing Outgoing Server Name", Ui.Seen)
+                   Ui.ExitProgram(m)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub DeductibleAndInsuredAreKeptOnTheInvoice()
+        Ui.Run(Sub()
+                   Dim m As FrmMain = Ui.StartOn("SAMPLE.VDB5")
+                   Dim nInv As Long
+                   OnNewInvoice(m, "BAKER", Sub(f)
+                                                nInv = CLng(f.lblInvoice.Text)
+                                                Ui.Answer(Of FrmDed)(Sub(d)
+                                                                         d.txtInsured.Text = "FARM MUTUAL"
+                                                                         d.C1NDeductible.Value = 500
+                                                                         d.btnSave.PerformClick()
+                                                                     End Sub)
+                                                f.mnuInvDeductibleInsured.PerformClick()
+                                            End Sub)
+                   Assert.Equal("FARM MUTUAL", Value("SELECT INSURED FROM INVOICE WHERE INVOICE = " & nInv))
+                   Assert.Equal(500.0, Inv("DEDUCTIBLE", nInv), 2)
+                   Ui.ExitProgram(m)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ADebitNoteRaisesWhatIsOwed()
+        Ui.Run(Sub()
+                   Dim m As FrmMain = Ui.StartOn("SAMPLE.VDB5")
+                   Dim nInv As Long
+                   OnNewInvoice(m, "BAKER", Sub(f)
+                                                nInv = CLng(f.lblInvoice.Text)
+                                                LabourAndClose(f)
+                                            End Sub)
+                   Dim nTot As Double = Inv("TOTAL", nInv)
+                   Ui.Answer(Of SchQInv)(Sub(s)
+                                             s.C1NSchInv.Value = nInv
+                                             s.btnOK.PerformClick()
+                                         End Sub)
+                   Ui.AnswerBox("Yes")
+                   Ui.Answer(Of DCInvDet)(Sub(d)
+                                              d.C1NPartsAdj.Value = 10
+                                              d.txtNotes.Text = "CORE CHARGE"
+                                              Ui.AnswerBox("Yes")
+                                              d.btnSave.PerformClick()
+                                          End Sub)
+                   m.mnuReceiptsDBCR.PerformClick()
+                   Assert.Equal(10.0, Inv("DEBIT", nInv), 2)
+                   Assert.Equal(nTot + 10.0, Inv("OUTSTAND", nInv), 2)
+                   ' A debit note is an "X" transaction, as the statements and receipts read it.
+                   Assert.Equal("X", Value("SELECT TRANSTYPE FROM TRANS WHERE TOTAL = 10 AND INVOICE = " & nInv))
+                   Assert.Equal(nTot + 10.0, Balance("BAKER"), 2)
+                   Ui.ExitProgram(m)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub InvoiceJobsRefuseWhatTheyCannotDo()
+        Ui.Run(Sub()
+                   Dim m As FrmMain = Ui.StartOn("SAMPLE.VDB5")
+                   Dim nInv As Long
+                   OnNewInvoice(m, "BAKER", Sub(f)
+                                                nInv = CLng(f.lblInvoice.Text)
+                                                ' Not closed yet; not from a work order; a bad amount of supplies; no search text.
+                                                Ui.AnswerBox("OK")
+                                                f.mnuInvPaymentOnAccountOverdueChargesApply.PerformClick()
+                                                Ui.AnswerBox("OK")
+                                                f.mnuInvPrintWorkOrder.PerformClick()
+                                                AnswerInput("Shop Supplies", "ABC")
+                                                Ui.AnswerBox("OK")
+                                                f.mnuInvEditShopSupplies.PerformClick()
+                                                Ui.Answer(Of InvSch)(Sub(s)
+                                                                         Ui.AnswerBox("OK")
+                                                                         s.btnSearch.PerformClick()
+                                                                         s.btnCancel.PerformClick()
+                                                                     End Sub)
+                                                f.mnuInvFindSearchByPartCode.PerformClick()
+                                                ' Closed: a bad interest rate; a bad debt with no date.
+                                                LabourAndClose(f)
+                                                AnswerInput("Overdue Charges", "ABC")
+                                                Ui.AnswerBox("OK")
+                                                f.mnuInvPaymentOnAccountOverdueChargesApply.PerformClick()
+                                                Ui.Answer(Of BadDebt)(Sub(b)
+                                                                          b.C1DAsOfBD.ValueIsDbNull = True
+                                                                          Ui.AnswerBox("OK")
+                                                                          b.btnSave.PerformClick()
+                                                                          b.btnCancel.PerformClick()
+                                                                      End Sub)
+                                                f.mnuInvStatusMarkRemoveInvoiseDisplayedAsBadDebt.PerformClick()
+                                                ' A cash sale has no on-account list.
+                                                AnswerHead("")
+                                                f.mnuInvNew.PerformClick()
+                                                Ui.AnswerBox("OK")
+                                                f.mnuInvPrintAllOutstanding.PerformClick()
+                                            End Sub, Sub(h) h.C1DDueDate.Value = Today.AddDays(-31))
+                   ' A credit note with nothing in it.
+                   Ui.Answer(Of SchQInv)(Sub(s)
+                                             s.C1NSchInv.Value = nInv
+                                             s.btnOK.PerformClick()
+                                         End Sub)
+                   Ui.AnswerBox("No")
+                   Ui.Answer(Of DCInvDet)(Sub(d)
+                                              Ui.AnswerBox("OK")
+                                              d.btnSave.PerformClick()
+                                              d.btnCancel.PerformClick()
+                                          End Sub)
+                   m.mnuReceiptsDBCR.PerformClick()
+                   Assert.Equal({"Invoice", "Overdue Charges", "Print Work Order", "Shop Supplies", "Search Invoice", "Close Invoice", "Overdue Charges",
+                                 "Mark Invoices as Bad Debt", "Print Outstanding Invoices", "Debit / Credit Note", "Credit Note - Invoice " & nInv}, Ui.Seen)
+                   Assert.Equal(0.0, Inv("INTEREST", nInv) + Inv("SUPPLIES", nInv) + Inv("CREDIT", nInv), 2)
+                   Assert.False(CBool(Value("SELECT BADDEBT FROM INVOICE WHERE INVOICE = " & nInv)))
                    Ui.ExitProgram(m)
                End Sub)
     End Sub
