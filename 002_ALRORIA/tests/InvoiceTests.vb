@@ -326,7 +326,7 @@ Public Class InvoiceTests
     Public Sub OverdueChargesAddInterestToAPastDueInvoice()
         Ui.Run(Sub()
                    Dim m As FrmMain = Ui.StartOn("SAMPLE.VDB5")
-                   Dim nInv As Long, nTot As Double, cShown As String = Nothing
+                   Dim nInv As Long, nTot, nTrans, nBal As Double, cShown As String = Nothing
                    OnNewInvoice(m, "BAKER", Sub(f)
                                                 nInv = CLng(f.lblInvoice.Text)
                                                 LabourAndClose(f)
@@ -335,16 +335,23 @@ Public Class InvoiceTests
                                                 Ui.AnswerBox("Yes")
                                                 f.mnuInvPaymentOnAccountOverdueChargesApply.PerformClick()
                                                 cShown = f.lblInterest.Text
+                                                nTrans = CDbl(Value("SELECT SUM(TOTAL) FROM TRANS WHERE INVOICE = " & nInv))
+                                                nBal = Balance("BAKER")
+                                                Ui.AnswerBox("Yes")
+                                                f.mnuInvStatusReOpenClosedInvoice.PerformClick()
                                             End Sub, Sub(h) h.C1DDueDate.Value = Today.AddDays(-31))
                    Dim nInt As Double = Math.Round(nTot * 0.02, 2)
                    Assert.Equal(nInt, Inv("INTEREST", nInv), 2)
                    Assert.Equal(Format(nInt, "$#,###,##0.00"), cShown)
                    Assert.Equal(nTot + nInt, Inv("OUTSTAND", nInv), 2)
                    ' The charge is an A/R transaction of its own, with its offset, and the customer owes it.
-                   Assert.Equal(nTot + nInt, CDbl(Value("SELECT SUM(TOTAL) FROM TRANS WHERE INVOICE = " & nInv)), 2)
+                   Assert.Equal(nTot + nInt, nTrans, 2)
+                   Assert.Equal(nTot + nInt, nBal, 2)
                    Assert.Equal(-nInt, CDbl(Value("SELECT AMOUNT FROM OFFSET WHERE LINETYPE = 'INTEREST' AND INVOICE = " & nInv)), 2)
-                   Assert.Equal(nTot + nInt, Balance("BAKER"), 2)
                    Assert.Equal("1", Value("SELECT COUNT(*) FROM INTEREST WHERE INVOICE = " & nInv))
+                   ' Re-opened, the invoice's posting is reversed with its interest.
+                   Assert.Equal(0.0, CDbl(Value("SELECT SUM(TOTAL) FROM TRANS WHERE INVOICE = " & nInv)), 2)
+                   Assert.Equal(0.0, CDbl(Value("SELECT SUM(AMOUNT) FROM OFFSET WHERE INVOICE = " & nInv)), 2)
                    Ui.ExitProgram(m)
                End Sub)
     End Sub
