@@ -561,6 +561,45 @@ Public Class InvoiceTests
     End Sub
 
     <Fact>
+    Public Sub TheWorkOrderOfAnInvoiceIsPrintedFromIt()
+        Ui.Run(Sub()
+                   Dim m As FrmMain = Ui.StartOn("SAMPLE.VDB5")
+                   Dim cText As String = Nothing
+                   Ui.Answer(Of FrmWO)(Sub(w)
+                                           Ui.Answer(Of EditWD)(Sub(d)
+                                                                    d.txtCust_Id.Text = "BAKER"
+                                                                    d.txtCompany.Text = "BAKER FARMS"
+                                                                    d.btnSave.PerformClick()
+                                                                End Sub)
+                                           Ui.Answer(Of WODet)(Sub(d)
+                                                                   d.txtJobs.Text = "REPLACE FRONT BRAKES"
+                                                                   d.btnSave.PerformClick()
+                                                               End Sub)
+                                           w.mnuWONew.PerformClick()
+                                           Ui.AnswerBox("Yes")
+                                           Ui.AnswerBox("Yes")
+                                           Ui.Answer(Of FrmInv)(Sub(f)
+                                                                    AnswerPast(Of PrWO)(Sub(p)
+                                                                                           AnswerPast(Of PreviewNew)(Sub(v)
+                                                                                                                        cText = CStr(GetType(Reports14Tests).GetMethod("DocText", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).Invoke(Nothing, {v.C1PInv.Document}))
+                                                                                                                        v.btnExit.PerformClick()
+                                                                                                                    End Sub)
+                                                                                           p.btnPreview.PerformClick()
+                                                                                           p.BtnExit.PerformClick()
+                                                                                       End Sub)
+                                                                    f.mnuInvPrintWorkOrder.PerformClick()
+                                                                    f.mnuInvExit.PerformClick()
+                                                                End Sub)
+                                           w.mnuWOToInvoice.PerformClick()
+                                           w.mnuWOExit.PerformClick()
+                                       End Sub)
+                   m.mnuWorkOrder.PerformClick()
+                   Assert.Contains("REPLACE FRONT BRAKES", cText)
+                   Ui.ExitProgram(m)
+               End Sub)
+    End Sub
+
+    <Fact>
     Public Sub InvoiceJobsRefuseWhatTheyCannotDo()
         Ui.Run(Sub()
                    Dim m As FrmMain = Ui.StartOn("SAMPLE.VDB5")
