@@ -494,17 +494,25 @@ Public Class InvoiceTests
                                                                                                    cAttach = x.txtAttach.Text
                                                                                                    Ui.AnswerBox("OK")
                                                                                                    x.btnEmail.PerformClick()
-                                                                                                   x.BtnExit.PerformClick()
+                                                                                                   ' A server no one answers on: with a sender, the send fails, says so, and the form closes.
+                                                                                                   SysVar.TSysValueTable.First()
+                                                                                                   SysVar.TSysValueTable.PutString("EMailServer", "127.0.0.1")
+                                                                                                   SysVar.TSysValueTable.Post()
+                                                                                                   Ui.AnswerBox("OK")
+                                                                                                   x.btnEmail.PerformClick()
+                                                                                                   x.txtFrom.Text = "shop@example.com"
+                                                                                                   Ui.AnswerBox("OK")
+                                                                                                   x.btnEmail.PerformClick()
                                                                                                End Sub)
                                                                            p.btnEMail.PerformClick()
                                                                            p.BtnExit.PerformClick()
                                                                        End Sub)
                                                f.mnuInvPrintInvoice.PerformClick()
                                            End Sub)
-                   ' The invoice goes out as a PDF to the customer; with no server set the send is refused.
+                   ' The invoice goes out as a PDF to the customer; the send is refused without a server or a sender.
                    Assert.Equal("pat@example.com", cTo)
                    Assert.True(New IO.FileInfo(cAttach).Length > 0)
-                   Assert.Contains("Missing Outgoing Server Name", Ui.Seen)
+                   Assert.Equal({"Invoice", "E-Mail Invoice", "Missing Outgoing Server Name", "Missing From Email Address", "ALRORIA"}, Ui.Seen)
                    Ui.ExitProgram(m)
                End Sub)
     End Sub
