@@ -2,7 +2,8 @@ Imports C1.C1Preview
 
 ''' <summary>
 ''' The invoice, receivables, tax and hours reports (Reports menu), each previewed from its menu item
-''' on the sample data with invoices, and a bad debt made through the invoice screen.
+''' on the sample data with invoices, and a bad debt made through the invoice screen; the payment
+''' reports after a payment; the refusals of the report forms of the Reports menu (issues 14 and 15).
 ''' </summary>
 Public Class Reports14Tests
 
@@ -149,5 +150,208 @@ Public Class Reports14Tests
                End Sub)
         Assert.True(nPages >= 1)
         Assert.Contains(cExpect, cText)
+    End Sub
+
+    ''' <summary>Leaves a field as the user does: its Leave and Validating handlers run; False when refused.</summary>
+    Private Shared Function Leave(ByVal c As Control) As Boolean
+        Dim ce As New System.ComponentModel.CancelEventArgs
+        GetType(Control).GetMethod("OnLeave", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
+        GetType(Control).GetMethod("OnValidating", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, {ce})
+        Return Not ce.Cancel
+    End Function
+
+    ''' <summary>
+    ''' The paid invoice, receipts and deposit reports: an invoice closed on the invoice screen is paid on the
+    ''' payment screen with more than it owes, the rest saved to the customer's deposit file.
+    ''' </summary>
+    <Theory>
+    <InlineData("mnuReportsInvoicePaidListByCustomer", "ACME HAULING LTD  ACME")>
+    <InlineData("mnuReportsRecieptsList", "-$266.40")>
+    <InlineData("mnuReportsReceiptsSummary", "CHQ-300")>
+    <InlineData("mnuReportsDeposits", "$33.60")>
+    Public Sub ReportPreviewsThePayment(ByVal cMenu As String, ByVal cExpect As String)
+        Dim cText As String = Nothing, nPages As Integer
+        Ui.Run(Sub()
+                   Dim m As FrmMain = Ui.StartOn("SAMPLE.VDB5")
+                   MakeInvoices(m, {"ACME", "ACME HAULING LTD", "SHOP", "C"})
+                   Ui.Answer(Of PayInv)(Sub(f)
+                                            f.txtSchCustCode.Text = "ACME"
+                                            Assert.True(Leave(f.txtSchCustCode))
+                                            f.txtCheqNo.Text = "CHQ-300"
+                                            f.C1NAmount.Value = 300.0
+                                            f.btnDistribute.PerformClick()
+                                            f.btnPayAll.PerformClick()
+                                            Ui.AnswerBox("Yes")
+                                            Ui.AnswerBox("Yes")
+                                            Ui.AnswerBox("No")
+                                            f.btnPost.PerformClick()
+                                            f.BtnExit.PerformClick()
+                                        End Sub)
+                   m.mnuReceiptsApplyPayments.PerformClick()
+                   cText = Preview(m, cMenu, nPages, "")
+                   Ui.ExitProgram(m)
+               End Sub)
+        Assert.True(nPages >= 1)
+        Assert.Contains(cExpect, cText)
+    End Sub
+
+    ''' <summary>
+    ''' Opens the report form of each menu item in turn; act sets its boxes and returns the control whose
+    ''' Validating runs (Nothing: its Preview is pressed). Returns "menu: text" of the message box each form
+    ''' answers with, or "menu: PREVIEW" where it previews instead. Forms for which act returns the form
+    ''' itself are left out.
+    ''' </summary>
+    Private Shared Function Refusals(ByVal aMenu() As String, ByVal act As Func(Of Form, String, Control)) As List(Of String)
+        Dim aSeen As New List(Of String)
+        Ui.Run(Sub()
+                   Dim m As FrmMain = Ui.StartOn("SAMPLE.VDB5")
+                   For Each cItem As String In aMenu
+                       Dim cMenu As String = cItem.Split(" "c)(0)
+                       Ui.Answer(Function(f) f.Name <> "FrmMain" AndAlso f.Controls.Find("btnPreview", True).Length > 0,
+                                 Sub(f)
+                                     Dim c As Control = act(f, cItem)
+                                     If c IsNot f Then
+                                         Ui.Answer(Function(b) b.GetType().Name = "MessageBoxForm" OrElse TypeOf b Is PreviewNew,
+                                                   Sub(b)
+                                                       If TypeOf b Is PreviewNew Then
+                                                           aSeen.Add(cItem & ": PREVIEW")
+                                                           CType(b, PreviewNew).btnExit.PerformClick()
+                                                       Else
+                                                           aSeen.Add(cItem & ": " & CStr(b.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(b)))
+                                                           Ui.Press(b, If(b.Controls.OfType(Of Button).Any(Function(x) x.Text = "OK"), "OK", "No"))
+                                                       End If
+                                                   End Sub)
+                                         If c Is Nothing Then Click(f, "btnPreview") Else Leave(c)
+                                     End If
+                                     Click(f, "btnExit")
+                                 End Sub)
+                       CType(m.GetType().GetProperty(cMenu, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance).GetValue(m), ToolStripItem).PerformClick()
+                   Next
+                   Ui.ExitProgram(m)
+               End Sub)
+        Return aSeen
+    End Function
+
+    ''' <summary>
+    ''' The date boxes of the report forms (issues 14 and 15): an empty To or From date, or a From date after
+    ''' the To date, is refused with the form's message and nothing is previewed. The aging reports have an
+    ''' as-of date only.
+    ''' </summary>
+    <Theory>
+    <InlineData("C1DToDate", "(Date|Paid)!")>
+    <InlineData("C1DFromDate", "(Date|Paid)!")>
+    <InlineData("", "Range!")>
+    Public Sub ReportFormsRefuseAMissingOrReversedDate(ByVal cEmpty As String, ByVal cEnds As String)
+        Dim aMenu() As String = {"mnuReportsStatements", "mnuReportsInvListClosed", "mnuReportsInvListClosedInvNum", "mnuReportsInvoiceListOpen",
+            "mnuReportsInvoiceListDueDate", "mnuReportsInvoiceListByCustomerUnit", "mnuReportsInvoiceListByGLCode", "mnuReportsInvoicePaidListByCustomer",
+            "mnuReportsAgedAr", "mnuReportsSalesSummary", "mnuReportsSubLetJobs", "mnuReportsInvoiceCostProfit", "mnuReportsSalesSummaryTaxes",
+            "mnuReportsRecieptsList", "mnuReportsReceiptsSummary", "mnuReportsBadDebtListbyCust", "mnuReportsHoursList", "mnuReportsHoursCost",
+            "mnuReportsInvLabCode", "mnuReportsWorkOrderList", "mnuReportsWorkOrderDetailList", "mnuReportsQWOList", "mnuReportsPartsPurchasebyVendor",
+            "mnuReportsPartsTransaction", "mnuReportsPartsSalesList", "mnuReportsPartsPOList", "mnuReportsPartsCoreTrans", "mnuReportsDecalInspection",
+            "mnuReportsMVExpiry", "mnuReportsDecalExpiryFromVehicle", "mnuReportsScheduleMaint", "mnuPayablesReportsOutstandingList",
+            "mnuPayablesReportsOutDueList", "mnuPayablesReportListbyInvDate", "mnuPayablesReportsListbyAcctype", "mnuPayablesReportsPaidList"}
+        Dim aAsOf() As String = {"mnuReportsAgedAr", "mnuPayablesReportsOutstandingList"}
+        Dim aSeen As List(Of String) = Refusals(aMenu, Function(f, cMenu)
+                                                           If cEmpty <> "C1DToDate" AndAlso aAsOf.Contains(cMenu) Then Return f
+                                                           If Not aAsOf.Contains(cMenu) Then CType(f.Controls.Find("C1DFromDate", True)(0), C1.Win.C1Input.C1DateEdit).Value = Today.AddDays(1)
+                                                           CType(f.Controls.Find("C1DToDate", True)(0), C1.Win.C1Input.C1DateEdit).Value = Today
+                                                           If cEmpty.Length > 0 Then CType(f.Controls.Find(cEmpty, True)(0), C1.Win.C1Input.C1DateEdit).Value = DBNull.Value
+                                                           Return Nothing
+                                                       End Function)
+        Assert.Equal(aMenu.Length - If(cEmpty = "C1DToDate", 0, aAsOf.Length), aSeen.Count)
+        Assert.All(aSeen, Sub(s) Assert.Matches(": Error in .*" & cEnds & "$", s))
+    End Sub
+
+    ''' <summary>
+    ''' The code boxes of the report forms (issues 14 and 15): a customer, vendor, name, category or part code
+    ''' not on file is refused as the box is left (or, on the plain lists, as the report is asked for).
+    ''' </summary>
+    <Fact>
+    Public Sub ReportFormsRefuseACodeNotOnFile()
+        Dim aMenu() As String = {"mnuReportsStatements txtCust_Code", "mnuReportsStatements txtCustName", "mnuReportsInvListClosed txtCust_Code",
+            "mnuReportsInvoiceListOpen txtCust_Code", "mnuReportsInvoiceListDueDate txtCust_Code", "mnuReportsInvoiceListByCustomerUnit txtCust_Code",
+            "mnuReportsInvoicePaidListByCustomer txtCust_Code", "mnuReportsAgedAr txtCust_Code", "mnuReportsSalesSummary txtCust_Code",
+            "mnuReportsOutInvoicebyCust txtCust_Code", "mnuReportsInvoiceCostProfit txtCust_Code", "mnuReportsSalesSummaryTaxes txtCust_Code",
+            "mnuReportsRecieptsList txtCust_Code", "mnuReportsReceiptsSummary txtCust_Code", "mnuReportsBadDebtListbyCust txtCust_Code",
+            "mnuReportsDeposits txtCust_Code", "mnuReportsSubLetJobs txtVendor", "mnuReportsWorkOrderList txtCust_Code",
+            "mnuReportsWorkOrderDetailList txtCust_Code", "mnuReportsQWOList txtCust_Code", "mnuReportsPartsPurchasebyVendor txtVendor",
+            "mnuReportsPartsCategory txtCatCode", "mnuReportsPartsReorderList txtVendor1", "mnuReportsPartsTransaction txtCode",
+            "mnuReportsPartsSalesList txtCode", "mnuReportsPartsPOList txtCode", "mnuReportsPartsCoreList txtCode", "mnuReportsPartsCoreTrans txtCode",
+            "mnuReportsPartsOutstandingCore txtCode", "mnuReportsDecalInspection txtCode", "mnuReportsMVExpiry txtCust_Code",
+            "mnuReportsDecalExpiryFromVehicle txtCust_Code", "mnuReportsVehicleLeinHolders txtCust_Code", "mnuReportsScheduleMaint txtCust_Code",
+            "mnuPayablesReportsOutstandingList txtVendor", "mnuPayablesReportsOutDueList txtVendor", "mnuPayablesReportListbyInvDate txtVendor",
+            "mnuPayablesReportsPaidList txtVendor"}
+        Dim aSeen As List(Of String) = Refusals(aMenu, Function(f, cItem)
+                                                           Dim c As Control = f.Controls.Find(cItem.Split(" "c)(1), True)(0)
+                                                           c.Text = "NO SUCH"
+                                                           Return If(c.Name = "txtCode", Nothing, c)
+                                                       End Function)
+        Assert.Equal(aMenu.Length, aSeen.Count)
+        Assert.All(aSeen, Sub(s) Assert.Matches(": .* NOT on [Ff]ile[.!]$", s))
+    End Sub
+
+    ''' <summary>Statements for all customers where no invoice is on file: nothing qualifies, and the form says so.</summary>
+    <Fact>
+    Public Sub StatementsSayWhenThereIsNothingToPrint()
+        Ui.Run(Sub()
+                   Dim m As FrmMain = Ui.StartOn("SAMPLE.VDB5")
+                   Ui.Answer(Of PrState)(Sub(f)
+                                             Ui.AnswerBox("Yes")
+                                             Ui.AnswerBox("OK")
+                                             Click(f, "btnPreview")
+                                             Click(f, "btnExit")
+                                         End Sub)
+                   m.mnuReportsStatements.PerformClick()
+                   Assert.Equal({"Print Statements", "Preview Statement"}, Ui.Seen)
+                   Ui.ExitProgram(m)
+               End Sub)
+    End Sub
+
+    ''' <summary>The reorder list takes each vendor once: the same vendor in a second box is refused and cleared.</summary>
+    <Fact>
+    Public Sub ReorderListRefusesAVendorChosenTwice()
+        Ui.Run(Sub()
+                   Dim m As FrmMain = Ui.StartOn("SAMPLE.VDB5")
+                   Ui.Answer(Of PrReOrder)(Sub(f)
+                                               f.txtVendor1.Text = "PARTSRUS"
+                                               Leave(f.txtVendor1)
+                                               f.txtVendor2.Text = "PARTSRUS"
+                                               Ui.AnswerBox("OK")
+                                               Leave(f.txtVendor2)
+                                               Assert.Equal({"Vendor Verification"}, Ui.Seen)
+                                               Assert.Equal("", f.txtVendor2.Text)
+                                               Assert.NotEqual("", f.lblVendor1.Text)
+                                               Click(f, "btnExit")
+                                           End Sub)
+                   m.mnuReportsPartsReorderList.PerformClick()
+                   Ui.ExitProgram(m)
+               End Sub)
+    End Sub
+
+    ''' <summary>The invoice screen's Print All Outstanding previews the customer's closed invoices still due.</summary>
+    <Fact>
+    Public Sub CustomerOutstandingInvoicesPreviewFromTheInvoiceScreen()
+        Dim cText As String = Nothing, nPages As Integer
+        Ui.Run(Sub()
+                   Dim m As FrmMain = Ui.StartOn("SAMPLE.VDB5")
+                   MakeInvoices(m, {"ACME", "ACME HAULING LTD", "SHOP", "C"})
+                   Ui.Answer(Of FrmInv)(Sub(f)
+                                            Ui.Answer(Of PrCRunTot)(Sub(p)
+                                                                        Ui.Answer(Of PreviewNew)(Sub(v)
+                                                                                                     nPages = v.C1PInv.Document.PageCount
+                                                                                                     cText = DocText(v.C1PInv.Document)
+                                                                                                     v.btnExit.PerformClick()
+                                                                                                 End Sub)
+                                                                        Click(p, "btnPreview")
+                                                                        Click(p, "btnExit")
+                                                                    End Sub)
+                                            f.mnuInvPrintAllOutstanding.PerformClick()
+                                            f.mnuInvExit.PerformClick()
+                                        End Sub)
+                   m.mnuInvoicing.PerformClick()
+                   Ui.ExitProgram(m)
+               End Sub)
+        Assert.True(nPages >= 1)
+        Assert.Contains("$266.40", cText)
     End Sub
 End Class
