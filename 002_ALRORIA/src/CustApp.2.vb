@@ -33,6 +33,9 @@ Partial Public Class CustApp
         Text = "Customer Credit Application - " & cCustId
         Dim tFrom As VistaDB.DDA.IVistaDBTable = SysVar.TCustAppTable
         Dim lApp As Boolean = tFrom.Find("CUST_ID:" & SysFunc.PrepareStr(SysFunc.FillInSpace(cCustId, 20)), "CUSTAPP_CUSTID", False, False)
+        ' An application on file can be printed.
+        btnPrint1.Enabled = lApp
+        btnPrint2.Enabled = lApp
         If Not lApp Then
             tFrom = SysVar.TCustomerTable
             If Not tFrom.Find("CUST_ID:" & SysFunc.PrepareStr(SysFunc.FillInSpace(cCustId, 20)), "CUSTOMER_CUSTID", False, False) Then Exit Sub

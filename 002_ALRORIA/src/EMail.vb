@@ -22,7 +22,7 @@ Public Class EMail
 	''' Every argument must be non-Nothing, because each one is read with ToString. Pass an empty
 	''' string for an unused copy address.
 	''' </summary>
-	Friend Sub New(ByVal cTo As String, ByVal cC1 As String, ByVal cC2 As String, ByVal cSub As String, ByVal cAtt As String, ByVal cMess As String)
+	Friend Sub New(ByVal cTo As String, ByVal cC1 As String, ByVal cC2 As String, ByVal cMess As String, ByVal cAtt As String, ByVal cSub As String)
 		Me.New()
 		cToEmail = cTo.ToString
 		cCEmail1 = cC1.ToString

@@ -179,7 +179,7 @@ Public Class PrPo
             Subj = "Re: P.O: " & Str(nPoNum).ToString.Trim & "   P.O Attached in PDF format"
             Body = "Re: P.O: " & Str(nPoNum).ToString.Trim
 
-            Dim SmtpClnt As New EMail(EMailAddr.ToString, " ", " ", Subj, "PO.PDF", Body.ToString)
+            Dim SmtpClnt As New EMail(EMailAddr.ToString, " ", " ", Body.ToString, "PO.PDF", Subj)
             SmtpClnt.ShowDialog()
             SmtpClnt.Dispose()
             Me.Refresh()

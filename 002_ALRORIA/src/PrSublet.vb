@@ -197,7 +197,7 @@ Public Class PrSublet
         ' Str puts a leading space before a positive number, so Str(1234) gives " 1234". Trim
         ' removes it.
         Dim cBody As String = "Re: Invoice Sublet Job Request: " & Str(nInvoice).ToString.Trim
-        Dim aModalForm As New EMail(cVendorEMail.ToString, " ", " ", cSubject, "SUBLET.PDF", cBody.ToString)
+        Dim aModalForm As New EMail(cVendorEMail.ToString, " ", " ", cBody.ToString, "SUBLET.PDF", cSubject)
         aModalForm.ShowDialog()
         aModalForm.Dispose()
         Me.Refresh()

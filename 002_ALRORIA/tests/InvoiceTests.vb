@@ -483,7 +483,7 @@ Public Class InvoiceTests
     Public Sub TheInvoiceIsEMailedOnlyThroughAnOutgoingServer()
         Ui.Run(Sub()
                    Dim m As FrmMain = Ui.StartOn("SAMPLE.VDB5")
-                   Dim cTo As String = Nothing, cAttach As String = Nothing
+                   Dim cTo As String = Nothing, cAttach As String = Nothing, cSubject As String = Nothing
                    OnNewInvoice(m, "ACME", Sub(f)
                                                AnswerLine(Of InvPart)("AF-20", 1)
                                                f.mnuInvParts.PerformClick()
@@ -492,6 +492,7 @@ Public Class InvoiceTests
                                                                            AnswerPast(Of EMail)(Sub(x)
                                                                                                    cTo = x.txtEMailTo.Text
                                                                                                    cAttach = x.txtAttach.Text
+                                                                                                   cSubject = x.txtSubject.Text
                                                                                                    Ui.AnswerBox("OK")
                                                                                                    x.btnEmail.PerformClick()
                                                                                                    ' A server no one answers on: with a sender, the send fails, says so, and the form closes.
@@ -512,6 +513,7 @@ Public Class InvoiceTests
                    ' The invoice goes out as a PDF to the customer; the send is refused without a server or a sender.
                    Assert.Equal("pat@example.com", cTo)
                    Assert.True(New IO.FileInfo(cAttach).Length > 0)
+                   Assert.StartsWith("Re: Invoice Number", cSubject)
                    Assert.Equal({"Invoice", "E-Mail Invoice", "Missing Outgoing Server Name", "Missing From Email Address", "ALRORIA"}, Ui.Seen)
                    Ui.ExitProgram(m)
                End Sub)

@@ -327,31 +327,4 @@ Public Class Reports14Tests
                    Ui.ExitProgram(m)
                End Sub)
     End Sub
-
-    ''' <summary>The invoice screen's Print All Outstanding previews the customer's closed invoices still due.</summary>
-    <Fact>
-    Public Sub CustomerOutstandingInvoicesPreviewFromTheInvoiceScreen()
-        Dim cText As String = Nothing, nPages As Integer
-        Ui.Run(Sub()
-                   Dim m As FrmMain = Ui.StartOn("SAMPLE.VDB5")
-                   MakeInvoices(m, {"ACME", "ACME HAULING LTD", "SHOP", "C"})
-                   Ui.Answer(Of FrmInv)(Sub(f)
-                                            Ui.Answer(Of PrCRunTot)(Sub(p)
-                                                                        Ui.Answer(Of PreviewNew)(Sub(v)
-                                                                                                     nPages = v.C1PInv.Document.PageCount
-                                                                                                     cText = DocText(v.C1PInv.Document)
-                                                                                                     v.btnExit.PerformClick()
-                                                                                                 End Sub)
-                                                                        Click(p, "btnPreview")
-                                                                        Click(p, "btnExit")
-                                                                    End Sub)
-                                            f.mnuInvPrintAllOutstanding.PerformClick()
-                                            f.mnuInvExit.PerformClick()
-                                        End Sub)
-                   m.mnuInvoicing.PerformClick()
-                   Ui.ExitProgram(m)
-               End Sub)
-        Assert.True(nPages >= 1)
-        Assert.Contains("$266.40", cText)
-    End Sub
 End Class

@@ -301,7 +301,7 @@ Public Class TablesTests
     Public Sub ACustomersCreditApplicationIsKept()
         Ui.Run(Sub()
                    Dim m As FrmMain = Ui.StartOn("SAMPLE.VDB5")
-                   Dim cCompany As String = Nothing, cBank As String = Nothing, nLimit As Double
+                   Dim cCompany As String = Nothing, cBank As String = Nothing, nLimit As Double, nPages As Integer
                    Ui.Answer(Of FrmCust)(Sub(c)
                                              c.txtFind.Text = "BA"
                                              Ui.Answer(Of CustApp)(Sub(a)
@@ -316,6 +316,12 @@ Public Class TablesTests
                                              Ui.Answer(Of CustApp)(Sub(a)
                                                                        cBank = a.txtBank.Text
                                                                        nLimit = CDbl(a.C1NCrLimit.Value)
+                                                                       ' Once on file it prints: the screen print previews the page.
+                                                                       Ui.Answer(Of PrScreen)(Sub(p)
+                                                                                                  nPages = p.Pdoc.PageCount
+                                                                                                  p.btnExit.PerformClick()
+                                                                                              End Sub)
+                                                                       a.btnPrint1.PerformClick()
                                                                        a.btnCancel.PerformClick()
                                                                    End Sub)
                                              Ui.Press(c, "Credit App.")
@@ -325,6 +331,7 @@ Public Class TablesTests
                    Assert.Equal("BAKER FARMS", cCompany)
                    Assert.Equal("PRAIRIE CREDIT UNION", cBank)
                    Assert.Equal(5000, nLimit)
+                   Assert.Equal(1, nPages)
                    Assert.Equal("True", Value("SELECT PORequired FROM CUSTAPP WHERE CUST_ID = 'BAKER'"))
                    Ui.ExitProgram(m)
                End Sub)
