@@ -161,8 +161,8 @@ Public Class ChgLabNo
 
                 Dim cSqlStr1 As String = Nothing
                 Dim dAdapter As VistaDBDataAdapter = New VistaDBDataAdapter
-                ' Estimate, invoice and work order lines are renamed first; the LABOUR row itself
-                ' is renamed last.
+                ' Estimate, invoice and work order lines and the labour's parts are renamed first;
+                ' the LABOUR row itself is renamed last.
                 cSqlStr1 = "UPDATE ESTLAB SET " &
                       "LABNO = @ToLabNo " &
                       "WHERE LABNO = @FromLabNo"
@@ -196,6 +196,11 @@ Public Class ChgLabNo
 
                 dAdapter3.UpdateCommand = UpdCommand3
                 dAdapter3.UpdateCommand.ExecuteNonQuery()
+
+                Dim UpdLabPart As New VistaDBCommand("UPDATE LABPART SET LABNO = @ToLabNo WHERE LABNO = @FromLabNo", VistaDBConnection1)
+                UpdLabPart.Parameters.AddWithValue("@ToLabNo", cToLabNo.ToString)
+                UpdLabPart.Parameters.AddWithValue("@FromLabNo", cFromLabNo.ToString)
+                UpdLabPart.ExecuteNonQuery()
 
                 Dim cSqlStr4 As String = Nothing
                 Dim dAdapter4 As VistaDBDataAdapter = New VistaDBDataAdapter

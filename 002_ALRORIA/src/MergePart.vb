@@ -298,6 +298,11 @@ Public Class MergePart
                 CrossCpartDT.UpdateCommand.Parameters.AddWithValue("@FromPartNo", iStrFromPartNo.ToString)
                 CrossCpartDT.UpdateCommand.ExecuteNonQuery()
 
+                Dim LabPartCmd As New VistaDBCommand("UPDATE LABPART SET PARTNO = @ToPartNo WHERE PARTNO = @FromPartNo", iSQLConnect)
+                LabPartCmd.Parameters.AddWithValue("@ToPartNo", iStrToPartNo.ToString)
+                LabPartCmd.Parameters.AddWithValue("@FromPartNo", iStrFromPartNo.ToString)
+                LabPartCmd.ExecuteNonQuery()
+
                 Dim CropPartDT As New VistaDBDataAdapter()
                 CropPartDT.UpdateCommand = New VistaDBCommand("UPDATE WOPART SET PARTNO = @ToPartNo WHERE PARTNO = @FromPartNo", iSQLConnect)
                 CropPartDT.UpdateCommand.Parameters.AddWithValue("@ToPartNo", iStrToPartNo.ToString)

@@ -279,6 +279,11 @@ Public Class MergeUnitNo
             oVistaDBAdapter.UpdateCommand = oCmdVistaDB
             oVistaDBAdapter.UpdateCommand.ExecuteNonQuery()
 
+            oCmdVistaDB = New VistaDBCommand("UPDATE TRDOC SET TRUCKID = @ToId WHERE TRUCKID = @FromId", VistaDBCon)
+            oCmdVistaDB.Parameters.AddWithValue("@ToId", ioUnitTo)
+            oCmdVistaDB.Parameters.AddWithValue("@FromId", ioUnitFrom)
+            oCmdVistaDB.ExecuteNonQuery()
+
             'Close VistaDB
             VistaDBCon.Close()
             oVistaDBAdapter.Dispose()
@@ -288,7 +293,7 @@ Public Class MergeUnitNo
         End Try
         VistaDBCon = Nothing
 
-        ' The FROM vehicle is removed only after its rows in all eight tables have been moved to
+        ' The FROM vehicle is removed only after its rows in all nine tables have been moved to
         ' the TO vehicle.
         If SysVar.TTruckTable.Find("TRUCKID:" & ioUnitFrom, "TRUCK_TRUCKID", False, False) = True Then
             ' The record is deleted only while the lock is held, and Post writes the deletion
