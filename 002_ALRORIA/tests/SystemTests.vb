@@ -176,7 +176,7 @@ Public Class SystemTests
     End Sub
 
     <Fact>
-    Public Sub CompanyAndEMailDefaultsAreSaved()
+    Public Sub CompanyEMailAndPartsDefaultsAreSaved()
         Ui.Run(Sub()
                    Dim m As FrmMain = Ui.StartOn("SAMPLE.VDB5")
                    Ui.Answer(Of SysDefault)(Sub(f)
@@ -196,6 +196,12 @@ Public Class SystemTests
                                               End Sub)
                    m.mnuSystemEMailDef.PerformClick()
                    Assert.Equal("127.0.0.1|2525", Q("SELECT TRIM(EMAILSERVER) || '|' || SMTPPORT FROM SYSVALUE"))
+                   Ui.Answer(Of PartDefault)(Sub(f)
+                                                 CType(f.Controls.Find("ctlPoToPayable", True)(0), CheckBox).Checked = True
+                                                 f.btnSave.PerformClick()
+                                             End Sub)
+                   m.mnuSystemPartsDefault.PerformClick()
+                   Assert.Equal("True", Q("SELECT POTOPAYABLE FROM SYSVALUE"))
                    Ui.ExitProgram(m)
                End Sub)
     End Sub
@@ -234,10 +240,13 @@ Public Class SystemTests
                                                         f.C1DToDate.Value = dEnd
                                                         If dEnd.Year = 2020 Then Ui.AnswerBox("OK")
                                                         f.btnSave.PerformClick()
-                                                        If f.Visible Then f.btnExit.PerformClick()
+                                                        If f.DialogResult = DialogResult.None Then f.btnExit.PerformClick()
                                                     End Sub)
-                       ' Today is outside the saved period: the program says so.
-                       If dEnd.Year = 2021 Then Ui.AnswerBox("OK")
+                       ' Today is outside the saved period: the program says so and offers the screen again.
+                       If dEnd.Year = 2021 Then
+                           Ui.AnswerBox("OK")
+                           Ui.Answer(Of FrmFiscalDates)(Sub(f) f.btnExit.PerformClick())
+                       End If
                        m.mnuSystemPostingPeriod.PerformClick()
                        If dEnd.Year = 2020 Then Assert.Equal(cBefore, Q(cPeriod))
                    Next
