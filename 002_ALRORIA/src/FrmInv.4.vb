@@ -664,6 +664,36 @@ Partial Public Class FrmInv
     End Sub
 
     ''' <summary>
+    ''' Credit card authorization form for the invoice displayed: the customer, the invoice and its
+    ''' total, and blank lines for the card holder to fill in and sign.
+    ''' </summary>
+    Private Sub mnuInvPaymentOnAccountCCForm_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuInvPaymentOnAccountCCForm.Click
+        Dim nInv As Long = CurInv()
+        If nInv <= 0 Or Not SysFunc.ScrAccess(6, "WV") Then Exit Sub
+        Dim Pdoc As New C1.C1Preview.C1PrintDocument
+        Dim tbl As New C1.C1Preview.RenderTable(Pdoc)
+        Dim cItems() As String = {"Customer:", lblCompany.Text.Trim, "Invoice #:", Str(nInv).Trim, "Amount:", lblTotal.Text.Trim, _
+                                  "Card Type:", "", "Card Number:", "", "Expiry Date:", "", "Name on Card:", "", "Signature:", "", "Date:", ""}
+        tbl.Cells(0, 0).SpanCols = 2
+        tbl.Cells(0, 0).Text = "CREDIT CARD AUTHORIZATION" & vbCrLf & "I authorize " & SysVar.iClientName & " to charge the amount below to my credit card."
+        tbl.Cells(0, 0).Style.FontBold = True
+        tbl.Cols(0).Width = 1.5
+        For i As Integer = 0 To cItems.Length \ 2 - 1
+            tbl.Cells(i + 1, 0).Text = cItems(i * 2)
+            tbl.Cells(i + 1, 0).Style.FontBold = True
+            tbl.Cells(i + 1, 1).Text = cItems(i * 2 + 1)
+            tbl.Cells(i + 1, 1).Style.Borders.Bottom = C1.C1Preview.LineDef.Default
+        Next
+        tbl.CellStyle.FontSize = 12
+        tbl.CellStyle.Padding.All = "3mm"
+        Pdoc.Body.Children.Add(tbl)
+        Dim View As New PreviewNew(Pdoc, "Print Credit Card Authorization Form", False)
+        View.ShowDialog(Me)
+        View.Dispose()
+        ReFindInv(nInv)
+    End Sub
+
+    ''' <summary>
     ''' Overdue charges on the invoice displayed: a closed on-account invoice still owing past its due
     ''' date (as of the post date) takes interest at the rate entered on what it owes. The charge goes
     ''' into the invoice's Interest, Total and OutStand, is posted to A/R as an invoice transaction

@@ -480,6 +480,27 @@ Public Class InvoiceTests
     End Sub
 
     <Fact>
+    Public Sub TheCreditCardAuthorizationFormNamesTheInvoiceAndItsTotal()
+        Ui.Run(Sub()
+                   Dim m As FrmMain = Ui.StartOn("SAMPLE.VDB5")
+                   Dim nInv As Long, cText As String = Nothing
+                   OnNewInvoice(m, "BAKER", Sub(f)
+                                                nInv = CLng(f.lblInvoice.Text)
+                                                LabourAndClose(f)
+                                                AnswerPast(Of PreviewNew)(Sub(v)
+                                                                             cText = CStr(GetType(Reports14Tests).GetMethod("DocText", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).Invoke(Nothing, {v.C1PInv.Document}))
+                                                                             v.btnExit.PerformClick()
+                                                                         End Sub)
+                                                f.mnuInvPaymentOnAccountCCForm.PerformClick()
+                                            End Sub)
+                   Assert.Contains("Invoice #: " & nInv, cText)
+                   Assert.Contains("Amount: " & Format(Inv("TOTAL", nInv), "$###,###,##0.00"), cText)
+                   Assert.Contains("Card Number:", cText)
+                   Ui.ExitProgram(m)
+               End Sub)
+    End Sub
+
+    <Fact>
     Public Sub TheInvoiceIsEMailedOnlyThroughAnOutgoingServer()
         Ui.Run(Sub()
                    Dim m As FrmMain = Ui.StartOn("SAMPLE.VDB5")
