@@ -43,6 +43,17 @@ Partial Public Class EditWD
         Loop
     End Sub
 
+    ''' <summary>The button beside Make opens the vehicle makes; the list is read again after.</summary>
+    Private Sub btnMake_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnMake.Click
+        Dim cMake As String = C1CMake.Text
+        Dim Mk As New FrmTrMake
+        Mk.ShowDialog(Me)
+        Mk.Dispose()
+        C1CMake.ClearItems()
+        LoadMakeList()
+        C1CMake.Text = cMake
+    End Sub
+
     Private Sub LoadMakeList()
         C1CMake.AddItemTitles("MAKE")
         C1CMake.AddItem(Space(20))

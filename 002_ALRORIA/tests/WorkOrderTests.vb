@@ -83,6 +83,35 @@ Public Class WorkOrderTests
     End Sub
 
     <Fact>
+    Public Sub AMakeAddedFromTheOrderHeaderJoinsItsList()
+        Ui.Run(Sub()
+                   Dim m As FrmMain = Ui.StartOn("SAMPLE.VDB5")
+                   Dim nBefore, nAfter As Integer
+                   Ui.Answer(Of FrmWO)(Sub(w)
+                                           Ui.Answer(Of EditWD)(Sub(d)
+                                                                    nBefore = d.C1CMake.ListCount
+                                                                    Ui.Answer(Of FrmTrMake)(Sub(t)
+                                                                                                Ui.Answer(Of EditTable)(Sub(e)
+                                                                                                                            e.Controls.Find("ctlMAKE", True)(0).Text = "ZEDMOBILE"
+                                                                                                                            e.btnSave.PerformClick()
+                                                                                                                        End Sub)
+                                                                                                t.btnAdd.PerformClick()
+                                                                                                t.BtnExit.PerformClick()
+                                                                                            End Sub)
+                                                                    d.btnMake.PerformClick()
+                                                                    nAfter = d.C1CMake.ListCount
+                                                                    d.btnCancel.PerformClick()
+                                                                End Sub)
+                                           w.mnuWONew.PerformClick()
+                                           w.mnuWOExit.PerformClick()
+                                       End Sub)
+                   m.mnuWorkOrder.PerformClick()
+                   Assert.Equal(nBefore + 1, nAfter)
+                   Ui.ExitProgram(m)
+               End Sub)
+    End Sub
+
+    <Fact>
     Public Sub SuppliesPrintBrowseFindAndInvoiceAWorkOrder()
         Ui.Run(Sub()
                    Dim m As FrmMain = Ui.StartOn("SAMPLE.VDB5")
