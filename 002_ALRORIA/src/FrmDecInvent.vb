@@ -408,6 +408,8 @@ Public Class FrmDecInvent
         ' Matches cCode against the grid's first column, starting after the current row and
         ' wrapping around.
         Dim n As Integer = DbGDecals.Splits(0).Rows.Count
+        ' The grid may hold no row (an assigned decal while only unused ones are listed).
+        If n = 0 Then Exit Sub
         Dim Row2, Row As Integer
         Row2 = DbGDecals.Row
         ' Worked example: with n = 5 rows and the current row at 3, rows 4, 0, 1 and 2 are checked

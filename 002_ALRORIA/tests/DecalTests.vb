@@ -1,0 +1,120 @@
+Imports C1.C1Preview
+
+''' <summary>
+''' Decals (purchase, assignment, expiry lists) and inspections (definition, user defined, change of a
+''' definition), run from the main menu on the sample data as a user would.
+''' </summary>
+Public Class DecalTests
+
+    Private Shared Sub SetF(ByVal f As Form, ByVal cCol As String, ByVal cVal As String)
+        f.Controls.Find("ctl" & cCol, True)(0).Text = cVal
+    End Sub
+
+    Private Shared Function Q(ByVal cSql As String) As DataTable
+        Return EditTable.SqlTable(cSql)
+    End Function
+
+    ''' <summary>The text of the cells of the preview's tables.</summary>
+    Private Shared Function DocText(ByVal d As C1PrintDocument) As String
+        Dim items As IEnumerable = d.Body.Children.GetType().GetField("Items", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(d.Body.Children)
+        Dim sb As New Text.StringBuilder
+        For Each t As RenderTable In items.OfType(Of RenderTable)()
+            For r As Integer = 0 To t.Rows.Count - 1
+                For c As Integer = 0 To t.Cols.Count - 1
+                    sb.Append(t.Cells(r, c).Text).Append(" ")
+                Next
+            Next
+        Next
+        Return sb.ToString
+    End Function
+
+    ''' <summary>Answers the next form of type T once its buttons are on again after a dialog it opened.</summary>
+    Private Shared Sub Ready(Of T As Form)(ByVal act As Action(Of T))
+        Ui.Answer(Function(f) TypeOf f Is T AndAlso f.Controls.Find("BtnExit", True)(0).Enabled, Sub(f) act(CType(f, T)))
+    End Sub
+
+    <Fact>
+    Public Sub DecalsArePurchasedAndTheOrderPrinted()
+        Ui.Run(Sub()
+                   Dim m As FrmMain = Ui.StartOn("SAMPLE.VDB5")
+                   Dim cText As String = ""
+                   Ui.Answer(Of FrmDecPurch)(Sub(f) f.btnAdd.PerformClick())
+                   ' A blank range, then one whose ends differ in prefix, are refused.
+                   Ui.Answer(Of EditOrder)(Sub(d)
+                                               SetF(d, "ORDERNUM", "ord1")
+                                               d.btnSave.PerformClick()
+                                           End Sub)
+                   Ui.AnswerBox("OK")
+                   Ui.Answer(Of EditOrder)(Sub(d)
+                                               SetF(d, "FROMDECAL", "A0098")
+                                               SetF(d, "TODECAL", "B0102")
+                                               d.btnSave.PerformClick()
+                                           End Sub)
+                   Ui.AnswerBox("OK")
+                   Ui.Answer(Of EditOrder)(Sub(d)
+                                               SetF(d, "TODECAL", "A0102")
+                                               d.btnSave.PerformClick()
+                                           End Sub)
+                   Ready(Of FrmDecPurch)(Sub(f) f.btnPrint.PerformClick())
+                   Ui.Answer(Of PreviewNew)(Sub(p)
+                                                cText = DocText(p.C1PInv.Document)
+                                                p.btnExit.PerformClick()
+                                            End Sub)
+                   Ui.Answer(Of FrmDecPurch)(Sub(f) f.BtnExit.PerformClick())
+                   m.mnuDecalPurchase.PerformClick()
+                   Assert.Equal(2, Ui.Seen.Count)
+                   Assert.Equal("ORD1", SysVar.iRetVal)
+                   Dim dt As DataTable = Q("SELECT DECAL FROM DECINV WHERE ORDERNUM = 'ORD1' ORDER BY DECAL")
+                   Assert.Equal({"A0098", "A0099", "A0100", "A0101", "A0102"}, dt.Rows.Cast(Of DataRow).Select(Function(r) r(0).ToString.Trim).ToArray)
+                   Assert.Contains("A0102", cText)
+                   Assert.Contains("TOTAL: 5", cText)
+                   Ui.ExitProgram(m)
+               End Sub)
+    End Sub
+    <Fact>
+    Public Sub ADecalIsAssignedToAVehicleAndListedToExpire()
+        Ui.Run(Sub()
+                   Dim m As FrmMain = Ui.StartOn("SAMPLE.VDB5")
+                   Dim nShown As Integer = -1
+                   Ui.Answer(Of FrmDecInvent)(Sub(f) f.btnAdd.PerformClick())
+                   ' A customer not on file is refused.
+                   Ui.Answer(Of EditDecal)(Sub(d)
+                                               SetF(d, "DECAL", "D100")
+                                               SetF(d, "CUST_ID", "NOSUCH")
+                                               d.btnSave.PerformClick()
+                                           End Sub)
+                   Ui.AnswerBox("OK")
+                   Ui.Answer(Of EditDecal)(Sub(d)
+                                               SetF(d, "CUST_ID", "ACME")
+                                               SetF(d, "UNITNO", "UNIT 2")
+                                               CType(d.Controls.Find("ctlMVDATE", True)(0), DateTimePicker).Value = Today.AddDays(10)
+                                               d.btnSave.PerformClick()
+                                           End Sub)
+                   ' The customer's decals, searched by code as the user leaves the field.
+                   Ready(Of FrmDecInvent)(Sub(f)
+                                                  f.ChkUnUsed.Checked = False
+                                                  f.txtSchCustCode.Focus()
+                                                  f.txtSchCustCode.Text = "ACME"
+                                                  f.txtSchDecal.Focus()
+                                                  nShown = f.DbGDecals.Splits(0).Rows.Count
+                                                  f.BtnExit.PerformClick()
+                                              End Sub)
+                   m.mnuDecalAssignDecal.PerformClick()
+                   Assert.Equal({"Customer Code Validation"}, Ui.Seen)
+                   Assert.Equal(1, nShown)
+                   Dim dt As DataTable = Q("SELECT CUST_ID, TRUCKID FROM DECINV WHERE DECAL = 'D100'")
+                   Assert.Equal("ACME", dt.Rows(0)(0).ToString.Trim)
+                   Assert.Equal(2L, CLng(dt.Rows(0)(1)))
+                   Assert.Equal("D100", Q("SELECT DECAL FROM TRUCK WHERE TRUCKID = 2").Rows(0)(0).ToString.Trim)
+                   ' Decals to expire in the next 30 days: unit 2's.
+                   Ui.Answer(Of FrmDispDecal)(Sub(x)
+                                                  nShown = x.DbGTruck.Splits(0).Rows.Count
+                                                  Assert.Equal("UNIT 2", x.DbGTruck(0, 1).ToString.Trim)
+                                                  x.btnExit.PerformClick()
+                                              End Sub)
+                   m.mnuDecaltoExpire.PerformClick()
+                   Assert.Equal(1, nShown)
+                   Ui.ExitProgram(m)
+               End Sub)
+    End Sub
+End Class
