@@ -16,7 +16,12 @@ Public Class DecalTests
 
     ''' <summary>The text of the cells of the preview's tables.</summary>
     Private Shared Function DocText(ByVal d As C1PrintDocument) As String
-        Dim items As IEnumerable = d.Body.Children.GetType().GetField("Items", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(d.Body.Children)
+        Const cPriv As Reflection.BindingFlags = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
+        Dim items As New List(Of Object)(CType(d.Body.Children.GetType().GetField("Items", cPriv).GetValue(d.Body.Children), IEnumerable).Cast(Of Object))
+        ' Blocks rendered one by one (StartDoc/RenderBlock).
+        For Each b In CType(d.GetType().GetField("_blocks", cPriv).GetValue(d), IEnumerable)
+            items.Add(b.Item1)
+        Next
         Dim sb As New Text.StringBuilder
         For Each t As RenderTable In items.OfType(Of RenderTable)()
             For r As Integer = 0 To t.Rows.Count - 1
@@ -114,6 +119,62 @@ Public Class DecalTests
                                               End Sub)
                    m.mnuDecaltoExpire.PerformClick()
                    Assert.Equal(1, nShown)
+                   Ui.ExitProgram(m)
+               End Sub)
+    End Sub
+    <Fact>
+    Public Sub AnInspectionIsDefinedDoneAndPrinted()
+        Ui.Run(Sub()
+                   Dim m As FrmMain = Ui.StartOn("SAMPLE.VDB5")
+                   Dim cText As String = ""
+                   Dim nDet As Integer = -1
+                   ' Two detail lines; a blank one and one already on file are refused.
+                   Dim aDet() As String = {"Brakes", "Tires", "", "Tires"}
+                   For i As Integer = 0 To 3
+                       Dim cDet As String = aDet(i)
+                       Ui.Answer(Of FrmInsTab)(Sub(t) t.btnAdd.PerformClick())
+                       Ui.Answer(Of EditTable)(Sub(d)
+                                                   SetF(d, "DETDATA", cDet)
+                                                   d.btnSave.PerformClick()
+                                               End Sub)
+                       If i >= 2 Then
+                           Ui.AnswerBox("OK")
+                           Ui.Answer(Of EditTable)(Sub(d) d.btnCancel.PerformClick())
+                       End If
+                   Next
+                   Ui.Answer(Of FrmInsTab)(Sub(t) t.BtnExit.PerformClick())
+                   m.mnuInspectionInspectionDefinition.PerformClick()
+                   Assert.Equal(2, Ui.Seen.Count)
+                   Assert.Equal("Tires", Q("SELECT DETDATA FROM INSTAB WHERE LINENUM = 2").Rows(0)(0).ToString.Trim)
+                   Assert.Equal(2, Q("SELECT * FROM INSTAB").Rows.Count)
+                   ' An inspection of unit 2: a blank customer is refused; the new one gets the two lines.
+                   Ui.Answer(Of FrmInspect)(Sub(f) f.btnAdd.PerformClick())
+                   Ui.Answer(Of EditTable)(Sub(d) d.btnSave.PerformClick())
+                   Ui.AnswerBox("OK")
+                   Ui.Answer(Of EditTable)(Sub(d)
+                                               SetF(d, "CUST_ID", "ACME")
+                                               SetF(d, "UNITNO", "UNIT 2")
+                                               SetF(d, "INSTYPE", "SAFETY")
+                                               d.btnSave.PerformClick()
+                                           End Sub)
+                   Ui.Answer(Of FrmInspect)(Sub(f) Ui.Press(f, "Details"))
+                   Ui.Answer(Of FrmTable)(Sub(d)
+                                              nDet = d.DbGTable.Rows.Count
+                                              d.BtnExit.PerformClick()
+                                          End Sub)
+                   Ui.Answer(Of FrmInspect)(Sub(f) Ui.Press(f, "Print"))
+                   Ui.Answer(Of PrInspect)(Sub(p) p.btnPreview.PerformClick())
+                   Ui.Answer(Of PreviewNew)(Sub(p)
+                                                cText = DocText(p.C1PInv.Document)
+                                                p.btnExit.PerformClick()
+                                            End Sub)
+                   Ui.Answer(Of PrInspect)(Sub(p) p.BtnExit.PerformClick())
+                   Ui.Answer(Of FrmInspect)(Sub(f) f.BtnExit.PerformClick())
+                   m.mnuInspectionUserDefinedInspection.PerformClick()
+                   Assert.Equal("Customer Code Validation", Ui.Seen(2))
+                   Assert.Equal(2L, CLng(Q("SELECT TRUCKID FROM INSPECT WHERE INSID = 1").Rows(0)(0)))
+                   Assert.Equal(2, nDet)
+                   Assert.Contains("Tires", cText)
                    Ui.ExitProgram(m)
                End Sub)
     End Sub
