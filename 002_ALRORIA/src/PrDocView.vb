@@ -15,13 +15,13 @@ Public Class PrDocView
                 ' Any earlier file is removed first, so the preview never shows an older document.
                 ' Truck and customer documents each use their own file.
                 If File.Exists(SysFunc.ReturnUserDataPath.ToString & "DOC.Bmp") Then File.Delete(SysFunc.ReturnUserDataPath.ToString & "DOC.Bmp")
-                SysVar.TTrDocTable.GetToFile("DocImage", SysFunc.ReturnUserDataPath.ToString & "DOC.BMP")
+                SysVar.TTrDocTable.GetToFile("DocImage", SysFunc.ReturnUserDataPath.ToString & "DOC.Bmp")
                 ViewRepDoc()
             End If
         Else
             If SysVar.TCustDocTable.Find("DOCID:" & nDocId, "CUSTDOC_DOCID", False, False) Then
                 If File.Exists(SysFunc.ReturnUserDataPath.ToString & "DOC2.Bmp") Then File.Delete(SysFunc.ReturnUserDataPath.ToString & "DOC2.Bmp")
-                SysVar.TCustDocTable.GetToFile("DocImage", SysFunc.ReturnUserDataPath.ToString & "DOC2.BMP")
+                SysVar.TCustDocTable.GetToFile("DocImage", SysFunc.ReturnUserDataPath.ToString & "DOC2.Bmp")
                 ViewRepDoc()
             End If
         End If

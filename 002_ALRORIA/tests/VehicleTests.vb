@@ -263,4 +263,55 @@ Public Class VehicleTests
                    Ui.ExitProgram(m)
                End Sub)
     End Sub
+    <Fact>
+    Public Sub ADocumentIsAttachedToTheVehicleAndViewed()
+        Ui.Run(Sub()
+                   Dim m As FrmMain = Ui.StartOn("SAMPLE.VDB5")
+                   AddDocs()
+                   Dim cFile As String = IO.Path.Combine(Ui.NewFolder().TrimEnd("\"c), "scan.bmp")
+                   Using b As New Drawing.Bitmap(40, 30)
+                       b.Save(cFile, Drawing.Imaging.ImageFormat.Bmp)
+                   End Using
+                   Dim FileDialog = Sub(cName As String)
+                                        Ui.Answer(Function(x) x.Text = "Document Image",
+                                                  Sub(x)
+                                                      If cName = "" Then Ui.Press(x, "Cancel") : Exit Sub
+                                                      ' The file name box: the one combo that is typed into.
+                                                      x.Controls.OfType(Of ComboBox)().First(Function(c) c.GetType() Is GetType(ComboBox) AndAlso c.DropDownStyle = ComboBoxStyle.DropDown).Text = cName
+                                                      Ui.Press(x, "Open")
+                                                  End Sub)
+                                    End Sub
+                   Dim nPages As Integer = 0
+                   OnInvoice(m, Function(f) f.mnuInvVehicleDocuments,
+                             Sub()
+                                 Ui.Answer(Of FrmTrDoc)(Sub(x) x.btnAdd.PerformClick())
+                                 ' A blank description, then no image chosen, are refused.
+                                 Ui.Answer(Of EditTable)(Sub(x) x.btnSave.PerformClick())
+                                 Ui.AnswerBox("OK")
+                                 Ui.Answer(Of EditTable)(Sub(x)
+                                                             Ctl(x, "ctlDOCDESC").Text = "REGISTRATION"
+                                                             x.btnSave.PerformClick()
+                                                         End Sub)
+                                 FileDialog("")
+                                 Ui.AnswerBox("OK")
+                                 Ui.Answer(Of EditTable)(Sub(x) x.btnSave.PerformClick())
+                                 FileDialog(cFile)
+                                 Ui.Answer(Of FrmTrDoc)(Sub(x)
+                                                            Assert.Equal(1, x.DbGTable.Rows.Count)
+                                                            Ui.Press(x, "View Doc.")
+                                                        End Sub)
+                                 Ui.Answer(Of PreviewNew)(Sub(x)
+                                                              nPages = x.C1PInv.Document.PageCount
+                                                              x.btnExit.PerformClick()
+                                                          End Sub)
+                                 Ui.Answer(Of FrmTrDoc)(Sub(x) x.BtnExit.PerformClick())
+                             End Sub)
+                   Assert.Equal(2, Ui.Seen.Count)
+                   Dim t As DataTable = EditTable.SqlTable("SELECT TRUCKID, DOCDESC, DOCIMAGE FROM TRDOC")
+                   Assert.Equal(1L, CLng(t.Rows(0)("TRUCKID")))
+                   Assert.Equal(IO.File.ReadAllBytes(cFile), CType(t.Rows(0)("DOCIMAGE"), Byte()))
+                   Assert.Equal(1, nPages)
+                   Ui.ExitProgram(m)
+               End Sub)
+    End Sub
 End Class
