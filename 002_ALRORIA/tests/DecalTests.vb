@@ -178,4 +178,75 @@ Public Class DecalTests
                    Ui.ExitProgram(m)
                End Sub)
     End Sub
+    <Fact>
+    Public Sub AnInspectionDetailIsRenamedInTheDefinitionAndTheInspections()
+        Ui.Run(Sub()
+                   Dim m As FrmMain = Ui.StartOn("SAMPLE.VDB5")
+                   For Each c As String In {"Brakes", "Tires"}
+                       SysVar.TInsTabTable.Insert()
+                       SysVar.TInsTabTable.PutInt64("LINENUM", If(c = "Tires", 2, 1))
+                       SysVar.TInsTabTable.PutString("DETDATA", c)
+                       SysVar.TInsTabTable.Post()
+                   Next
+                   SysVar.TInsDetTable.Insert()
+                   SysVar.TInsDetTable.PutInt64("INSDETID", 1)
+                   SysVar.TInsDetTable.PutInt64("INSID", 1)
+                   SysVar.TInsDetTable.PutString("DETDATA", "Tires")
+                   SysVar.TInsDetTable.Post()
+                   ' A new name already on file is refused; then the change is confirmed twice.
+                   Ui.Answer(Of ChangeInsDef)(Sub(ch)
+                                                  ch.CmbDetData.SelectedIndex = ch.CmbDetData.FindString("Tires")
+                                                  ch.txtToDetData.Text = "Brakes"
+                                                  ch.btnChange.PerformClick()
+                                              End Sub)
+                   Ui.AnswerBox("OK")
+                   Ui.Answer(Of ChangeInsDef)(Sub(ch)
+                                                  ch.txtToDetData.Text = "Tyres"
+                                                  ch.btnChange.PerformClick()
+                                              End Sub)
+                   Ui.AnswerBox("Yes")
+                   Ui.AnswerBox("Yes")
+                   Ui.AnswerBox("OK")
+                   Ui.Answer(Of ChangeInsDef)(Sub(ch) ch.btnExit.PerformClick())
+                   m.mnuGlobalChangeChangeInspectionDefinition.PerformClick()
+                   Assert.Equal("Vehicle Inspection Definition Detail Validation", Ui.Seen(0))
+                   Assert.Equal(1, Q("SELECT * FROM INSDET WHERE DETDATA = 'Tyres'").Rows.Count)
+                   Assert.Equal(2L, CLng(Q("SELECT LINENUM FROM INSTAB WHERE DETDATA = 'Tyres'").Rows(0)(0)))
+                   Ui.ExitProgram(m)
+               End Sub)
+    End Sub
+    <Fact>
+    Public Sub DecalExpiriesAreListedByDateRangeAndCustomer()
+        Ui.Run(Sub()
+                   Dim m As FrmMain = Ui.StartOn("SAMPLE.VDB5")
+                   Dim nShown As Integer = -1
+                   Dim cUnit As String = ""
+                   For Each n As Integer In {1, 3}
+                       Assert.True(SysVar.TTruckTable.Find("TRUCKID:" & n, "TRUCK_TRUCKID", False, False))
+                       SysVar.TTruckTable.PutDateTime("MvDate", Today.AddDays(5))
+                       SysVar.TTruckTable.Post()
+                   Next
+                   ' An unknown customer and a range ending before it starts are refused.
+                   Ui.Answer(Of FrmDispDecal)(Sub(x)
+                                                  x.C1DToDate.Value = Today.AddDays(30)
+                                                  x.txtCust_Code.Focus()
+                                                  x.txtCust_Code.Text = "NOSUCH"
+                                                  x.btnLoad.Focus()
+                                                  x.txtCust_Code.Text = "BAKER"
+                                                  x.btnLoad.PerformClick()
+                                                  nShown = x.DbGTruck.Splits(0).Rows.Count
+                                                  cUnit = x.DbGTruck(0, 1).ToString.Trim
+                                                  x.C1DFromDate.Value = Today.AddDays(40)
+                                                  x.btnLoad.PerformClick()
+                                                  x.btnExit.PerformClick()
+                                              End Sub)
+                   Ui.AnswerBox("OK")
+                   Ui.AnswerBox("OK")
+                   m.mnuDecalExpiryRange.PerformClick()
+                   Assert.Equal({"Customer Code Validation", "Decal Date Range Validation"}, Ui.Seen)
+                   Assert.Equal(1, nShown)
+                   Assert.Equal("PICKUP", cUnit)
+                   Ui.ExitProgram(m)
+               End Sub)
+    End Sub
 End Class
