@@ -405,7 +405,7 @@ Public Class FrmDecInvent
     End Sub
 
     Private Sub HighlightRec(ByVal cCode As String)
-        ' Matches cCode against the grid's first column, starting after the current row and
+        ' Matches cCode against the grid's decal column (index 1), starting after the current row and
         ' wrapping around.
         Dim n As Integer = DbGDecals.Splits(0).Rows.Count
         ' The grid may hold no row (an assigned decal while only unused ones are listed).
