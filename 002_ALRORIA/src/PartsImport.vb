@@ -1,17 +1,18 @@
 ''' <summary>
-''' Import Parts List from Excel File (System menu): a comma-separated file saved from Excel whose
-''' first line names the PARTS columns. A part on file is updated; a new part is added with its
-''' opening quantity, active and taxed as PartEdit adds one.
+''' Import Parts List from Excel File (System menu): the first sheet of an Excel file (.xls/.xlsx,
+''' read with ExcelDataReader) or a CSV file, whose first row names the PARTS columns. A part on
+''' file is updated; a new part is added with its opening quantity, active and taxed as PartEdit
+''' adds one.
 ''' </summary>
 Public Class PartsImport
     Private Const TEXT_COLS As String = "PARTNO DESCRIPT MAKE UNIT LOCATION CATCODE VENDOR FACTPARTNO BARCODE"
     Private Const MONEY_COLS As String = "COST PRICE PRICE2 PRICE3 FLEETPRICE"
 
     Private Sub PartsImport_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        lblMsg.Text = "Save the Excel sheet as CSV (comma delimited). Its first line names the columns: PARTNO and any of " & _
+        lblMsg.Text = "Select the Excel file (.xls, .xlsx) or CSV file. The first row of its first sheet names the columns: PARTNO and any of " & _
                       TEXT_COLS.Substring(7) & " " & MONEY_COLS & " QTY (quantity of a new part)."
-        ToolTip.SetToolTip(txtFile, "CSV File to Import. Press ... to Browse")
-        ToolTip.SetToolTip(btnBrowse, "Browse for the CSV File")
+        ToolTip.SetToolTip(txtFile, "Excel or CSV File to Import. Press ... to Browse")
+        ToolTip.SetToolTip(btnBrowse, "Browse for the Excel or CSV File")
         ToolTip.SetToolTip(btnImport, "Import the Parts of the File into the Parts Inventory")
         ToolTip.SetToolTip(btnExit, "Close and Exit Import Parts")
         Cursor.Current = Cursors.Default
@@ -29,7 +30,7 @@ Public Class PartsImport
     End Sub
 
     Private Sub btnBrowse_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnBrowse.Click
-        Dim fDlg As New OpenFileDialog With {.Title = "Select Parts List File", .Filter = "CSV Files (*.csv;*.txt)|*.csv;*.txt|All Files (*.*)|*.*"}
+        Dim fDlg As New OpenFileDialog With {.Title = "Select Parts List File", .Filter = "Excel Files (*.xls;*.xlsx;*.csv)|*.xls;*.xlsx;*.csv|All Files (*.*)|*.*"}
         If fDlg.ShowDialog(Me) = DialogResult.OK Then txtFile.Text = fDlg.FileName
         fDlg.Dispose()
     End Sub
@@ -41,13 +42,12 @@ Public Class PartsImport
         Dim nAdd, nUpd, nSkip, nLine As Integer
         lstResult.Items.Clear()
         If Not IO.File.Exists(txtFile.Text.Trim) Then
-            MsgBox("File not found. Please Select the CSV File to Import!", MsgBoxStyle.Critical, Text)
+            MsgBox("File not found. Please Select the Excel File to Import!", MsgBoxStyle.Critical, Text)
             Exit Sub
         End If
-        Using oCsv As New FileIO.TextFieldParser(txtFile.Text.Trim)
-            oCsv.SetDelimiters(",")
-            oCsv.HasFieldsEnclosedInQuotes = True
-            aHead = If(oCsv.ReadFields(), New String() {})
+        Using oFile As IO.FileStream = IO.File.OpenRead(txtFile.Text.Trim), _
+              oXl As ExcelDataReader.IExcelDataReader = If(IO.Path.GetExtension(txtFile.Text.Trim).ToUpper = ".CSV", ExcelDataReader.ExcelReaderFactory.CreateCsvReader(oFile), ExcelDataReader.ExcelReaderFactory.CreateReader(oFile))
+            aHead = If(oXl.Read(), Fields(oXl), New String() {})
             For i As Integer = 0 To aHead.Length - 1
                 aHead(i) = aHead(i).Trim.ToUpper
                 If aHead(i) <> "QTY" And Array.IndexOf(Split(TEXT_COLS & " " & MONEY_COLS), aHead(i)) < 0 Then
@@ -56,14 +56,14 @@ Public Class PartsImport
                 End If
             Next
             If Array.IndexOf(aHead, "PARTNO") < 0 Then
-                MsgBox("The first line of the file must name the PARTNO column.", MsgBoxStyle.Critical, Text)
+                MsgBox("The first row of the file must name the PARTNO column.", MsgBoxStyle.Critical, Text)
                 Exit Sub
             End If
             If MsgBox("Import the Parts of " & txtFile.Text.Trim & "?", MsgBoxStyle.YesNo, Text) <> MsgBoxResult.Yes Then Exit Sub
             Cursor.Current = Cursors.WaitCursor
             nLine = 1
-            Do While Not oCsv.EndOfData
-                aRow = oCsv.ReadFields()
+            Do While oXl.Read()
+                aRow = Fields(oXl)
                 nLine += 1
                 If aRow Is Nothing OrElse aRow.Length < aHead.Length Then Continue Do
                 cPno = aRow(Array.IndexOf(aHead, "PARTNO")).Trim.ToUpper
@@ -112,4 +112,13 @@ Public Class PartsImport
         lstResult.Items.Add(nAdd & " Parts added, " & nUpd & " updated, " & nSkip & " skipped.")
         Cursor.Current = Cursors.Default
     End Sub
+
+    ''' <summary>The cells of the reader's current row as text.</summary>
+    Private Shared Function Fields(ByVal oXl As ExcelDataReader.IExcelDataReader) As String()
+        Dim aRow(oXl.FieldCount - 1) As String
+        For i As Integer = 0 To aRow.Length - 1
+            aRow(i) = Convert.ToString(oXl.GetValue(i))
+        Next
+        Return aRow
+    End Function
 End Class

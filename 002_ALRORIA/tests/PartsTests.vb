@@ -79,6 +79,54 @@ Public Class PartsTests
     End Sub
 
     <Fact>
+    Public Sub ImportFromExcelUpdatesAPartOnFileAndAddsANewOne()
+        Ui.Run(Sub()
+                   Dim m As FrmMain = Ui.StartOn("SAMPLE.VDB5")
+                   Dim cResult As String = ""
+                   Ui.Answer(Of PartsImport)(Sub(f)
+                                                 f.txtFile.Text = IO.Path.Combine(Application.StartupPath, "Parts.xlsx")
+                                                 f.btnImport.PerformClick()
+                                             End Sub)
+                   Ui.AnswerBox("Yes")
+                   Ui.Answer(Of PartsImport)(Sub(f)
+                                                 cResult = f.lstResult.Items(f.lstResult.Items.Count - 1).ToString
+                                                 f.btnExit.PerformClick()
+                                             End Sub)
+                   m.mnuSystemSPPartsImport.PerformClick()
+                   Assert.Equal("1 Parts added, 1 updated, 0 skipped.", cResult)
+                   Assert.Equal(12L, Qty("BP-100"))
+                   Assert.Equal("BRAKE PADS FRONT", DBFOpen.GetStrData(SysVar.TPartsTable, "Descript").Trim)
+                   Assert.Equal(92.5, DBFOpen.GetDoubleData(SysVar.TPartsTable, "Price"))
+                   Assert.Equal(5L, Qty("WB-1"))
+                   Assert.Equal(5L, Qty("WB-1", "InitQty"))
+                   Assert.Equal(12.5, DBFOpen.GetDoubleData(SysVar.TPartsTable, "Price"))
+                   Assert.True(DBFOpen.GetBooleanData(SysVar.TPartsTable, "Active"))
+                   Ui.ExitProgram(m)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ImportRefusesNoFileAndAFileWithoutPartNo()
+        Ui.Run(Sub()
+                   Dim m As FrmMain = Ui.StartOn("SAMPLE.VDB5")
+                   Dim cCsv As String = Ui.NewFolder() & "parts.csv"
+                   IO.File.WriteAllText(cCsv, "DESCRIPT,PRICE" & vbCrLf & "WIPER BLADE,12.50" & vbCrLf)
+                   Ui.Answer(Of PartsImport)(Sub(f) f.btnImport.PerformClick())
+                   Ui.AnswerBox("OK")
+                   Ui.Answer(Of PartsImport)(Sub(f)
+                                                 f.txtFile.Text = cCsv
+                                                 f.btnImport.PerformClick()
+                                             End Sub)
+                   Ui.AnswerBox("OK")
+                   Ui.Answer(Of PartsImport)(Sub(f) f.btnExit.PerformClick())
+                   m.mnuSystemSPPartsImport.PerformClick()
+                   Assert.Equal({"Import Parts List from Excel File", "Import Parts List from Excel File"}, Ui.Seen)
+                   Assert.Equal(0L, CLng(EditTable.SqlTable("SELECT COUNT(*) FROM PARTS WHERE DESCRIPT = 'WIPER BLADE'").Rows(0)(0)))
+                   Ui.ExitProgram(m)
+               End Sub)
+    End Sub
+
+    <Fact>
     Public Sub PartsCategoryAddsACategory()
         Ui.Run(Sub()
                    Dim m As FrmMain = Ui.StartOn("SAMPLE.VDB5")
