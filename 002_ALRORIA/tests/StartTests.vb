@@ -83,6 +83,28 @@ Public Class StartTests
     End Sub
 
     <Fact>
+    Public Sub CreateNewMakesABlankFileAndOpensIt()
+        Ui.Run(Sub()
+                   Dim m As FrmMain = Ui.StartOn("SAMPLE.VDB5")
+                   Dim cDir As String = Ui.NewFolder()
+                   Ui.Answer(Of NewSet)(Sub(f)
+                                            f.txtPath.Text = cDir.TrimEnd("\"c)
+                                            f.txtFileName.Text = "SHOP2"
+                                            f.btnSave.PerformClick()
+                                        End Sub)
+                   Ui.Answer(Of SelVdb)(Sub(f) f.btnNext.PerformClick())
+                   Ui.LogIn()
+                   SysVar.iLoginSuccess = False
+                   m.mnuFileCreateNew.PerformClick()
+                   Assert.True(SysVar.iLoginSuccess)
+                   Assert.Equal(cDir & "SHOP2.VDB5", SysVar.iDataFilePath & SysVar.iDataFileName)
+                   Assert.Equal(0, SysVar.TCustomerTable.RowCount)
+                   Assert.True(SysVar.TPassWdTable.Find("LOGINID:'ADMINSYS'", "LOGINID", False, False))
+                   Ui.ExitProgram(m)
+               End Sub)
+    End Sub
+
+    <Fact>
     Public Sub ReIndexAndBackupCloseAndReopenTheFile()
         Ui.Run(Sub()
                    Dim m As FrmMain = Ui.StartOn("SAMPLE.VDB5")
