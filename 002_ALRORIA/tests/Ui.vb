@@ -86,7 +86,7 @@ Public Module Ui
 
     Private Sub Ticker_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles Ticker.Tick
         Dim top As Form = Application.OpenForms.Cast(Of Form).LastOrDefault(Function(f) f.Visible)
-        If top Is Nothing OrElse Not top.Modal Then Exit Sub
+        If top Is Nothing OrElse Not top.Modal OrElse Not top.Enabled OrElse Not FromDialogLoop() Then Exit Sub
         ' Mono's print preview says so where the machine has no printer; it is no answer of a test's.
         Dim boxText As Reflection.FieldInfo = top.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
         If boxText IsNot Nothing AndAlso Convert.ToString(boxText.GetValue(top)).StartsWith("No printers") Then
@@ -110,6 +110,28 @@ Public Module Ui
                             End Sub)
         End If
     End Sub
+
+    ''' <summary>
+    ''' True when the tick comes from the top dialog's own message loop: one loop runs for each dialog
+    ''' shown, and none of the program's code stands between the tick and the innermost loop. Else a
+    ''' dialog that has closed is still unwinding, or the program is pumping messages in the middle of
+    ''' its work, and the code that makes the dialog below ready (enabling its buttons) has yet to run.
+    ''' </summary>
+    Private Function FromDialogLoop() As Boolean
+        Dim nLoops As Integer = 0
+        Dim lProgram As Boolean = False
+        For Each fr As StackFrame In New StackTrace().GetFrames()
+            Dim m As Reflection.MethodBase = fr.GetMethod()
+            If m Is Nothing OrElse m.DeclaringType Is Nothing Then Continue For
+            If m.DeclaringType Is GetType(Application) AndAlso m.Name = "RunLoop" Then
+                If nLoops = 0 AndAlso lProgram Then Return False
+                nLoops += 1
+            ElseIf m.DeclaringType.Assembly Is GetType(FrmMain).Assembly Then
+                lProgram = True
+            End If
+        Next
+        Return nLoops = Application.OpenForms.Cast(Of Form).Count(Function(f) f.Visible AndAlso f.Modal)
+    End Function
 
     ''' <summary>Lets the forms run until the condition holds.</summary>
     Public Sub Pump(ByVal until As Func(Of Boolean), Optional ByVal seconds As Integer = 60)
