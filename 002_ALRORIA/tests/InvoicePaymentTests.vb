@@ -1,0 +1,249 @@
+''' <summary>
+''' The invoice screen's Payment, Deductible and View items on the sample company: a payment on the
+''' invoice shown and its reversal, the invoice's transactions, the customer's balance, the cost
+''' breakdown, the deductible invoice print, the vehicle's invoices, and their refusals.
+''' </summary>
+Public Class InvoicePaymentTests
+
+    Private Shared Function Value(ByVal cSql As String, ParamArray a() As Object) As String
+        Dim dt As DataTable = EditTable.SqlTable(cSql, a)
+        If dt.Rows.Count = 0 Then Return Nothing
+        Return dt.Rows(0)(0).ToString.Trim
+    End Function
+
+    ''' <summary>Queues the header of a new invoice for cCust (blank: a cash sale); more fills in more.</summary>
+    Private Shared Sub AnswerHead(ByVal cCust As String, Optional ByVal more As Action(Of InvHead) = Nothing)
+        Ui.Answer(Of InvHead)(Sub(h)
+                                  h.txtCust_Id.Text = cCust
+                                  h.txtCompany.Text = If(cCust = "", "WALK IN", cCust & " CO")
+                                  If more IsNot Nothing Then more(h)
+                                  h.btnSave.PerformClick()
+                              End Sub)
+    End Sub
+
+    ''' <summary>Adds nQty of part or labour cCode through form T (InvPart, InvLab) opened by item.</summary>
+    Private Shared Sub AddLine(Of T As Form)(ByVal item As ToolStripMenuItem, ByVal cCode As String, ByVal nQty As Double)
+        Ui.Answer(Of T)(Sub(f)
+                            f.Controls.Find("txtCode", True)(0).Text = cCode
+                            CType(f.Controls.Find("C1NQty", True)(0), C1.Win.C1Input.C1NumericEdit).Value = nQty
+                            Ui.Press(f, "Add")
+                            Ui.Press(f, "Exit")
+                        End Sub)
+        item.PerformClick()
+    End Sub
+
+    ''' <summary>An hour of SHOP labour on the invoice shown, then it is closed (posted).</summary>
+    Private Shared Sub LabourAndClose(ByVal f As FrmInv)
+        AddLine(Of InvLab)(f.mnuInvLabour, "SHOP", 1)
+        Ui.AnswerBox("Yes")
+        f.mnuInvStatusCloseDisplayedInvoice.PerformClick()
+    End Sub
+
+    ''' <summary>Opens Invoicing on the empty sample, takes its offer of a new invoice for cCust, runs body on it.</summary>
+    Private Shared Sub OnNewInvoice(ByVal m As FrmMain, ByVal cCust As String, ByVal body As Action(Of FrmInv), Optional ByVal head As Action(Of InvHead) = Nothing)
+        Ui.AnswerBox("Yes")
+        AnswerHead(cCust, head)
+        Ui.Answer(Of FrmInv)(Sub(f)
+                                 body(f)
+                                 f.mnuInvExit.PerformClick()
+                             End Sub)
+        m.mnuInvoicing.PerformClick()
+    End Sub
+
+    ''' <summary>Presses caption on the next message box and keeps its text in aText.</summary>
+    Private Shared Sub AnswerText(ByVal caption As String, ByVal aText As List(Of String))
+        Ui.Answer(Function(f) f.GetType().Name = "MessageBoxForm",
+                  Sub(f)
+                      aText.Add(CStr(f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f)))
+                      Ui.Press(f, caption)
+                  End Sub)
+    End Sub
+
+    ''' <summary>Pays nAmt on the customer PayInv opens with; it is posted without a receipt.</summary>
+    Private Shared Sub AnswerPay(ByVal nAmt As Double, ByVal cCust As List(Of String))
+        Ui.Answer(Of PayInv)(Sub(p)
+                                 cCust.Add(p.txtSchCustCode.Text)
+                                 p.C1NAmount.Value = nAmt
+                                 p.btnDistribute.PerformClick()
+                                 p.btnPayAll.PerformClick()
+                                 Ui.AnswerBox("Yes")
+                                 Ui.AnswerBox("No")
+                                 p.btnPost.PerformClick()
+                                 p.BtnExit.PerformClick()
+                             End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub APaymentOnTheInvoiceShownIsPostedAndReversed()
+        Ui.Run(Sub()
+                   Dim m As FrmMain = Ui.StartOn("SAMPLE.VDB5")
+                   Dim nInv As Long, aCust As New List(Of String), cPaid As String = Nothing, nRev As Integer = -1
+                   OnNewInvoice(m, "ACME", Sub(f)
+                                               nInv = CLng(f.lblInvoice.Text)
+                                               LabourAndClose(f)
+                                               AnswerPay(60.0, aCust)
+                                               f.mnuInvPaymentOnAccountPaymentOnInvoice.PerformClick()
+                                               cPaid = Value("SELECT AMT_PAID FROM INVOICE WHERE INVOICE = @I", "@I", nInv)
+                                               Ui.Answer(Of PayRev)(Sub(r)
+                                                                        aCust.Add(r.txtSchCustCode.Text)
+                                                                        Ui.AnswerBox("Yes")
+                                                                        Ui.AnswerBox("OK")
+                                                                        r.btnReverse.PerformClick()
+                                                                        nRev = r.DbGCash.Rows.Count
+                                                                        r.BtnExit.PerformClick()
+                                                                    End Sub)
+                                               f.mnuInvPaymentCashCustomersReversePayment.PerformClick()
+                                           End Sub)
+                   Assert.Equal({"ACME", "ACME"}, aCust)
+                   Assert.Equal("60", cPaid)
+                   Assert.Equal(0, nRev)
+                   Assert.Equal("0", Value("SELECT AMT_PAID FROM INVOICE WHERE INVOICE = @I", "@I", nInv))
+                   Assert.Equal("0", Value("SELECT COUNT(*) FROM CASH"))
+                   Ui.ExitProgram(m)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub AllTransactionsListTheInvoiceAndItsPaymentWhoseDetailShows()
+        Ui.Run(Sub()
+                   Dim m As FrmMain = Ui.StartOn("SAMPLE.VDB5")
+                   Dim nInv As Long, aTypes As New List(Of String), nDetInv As Long, cDetType As String = Nothing
+                   OnNewInvoice(m, "ACME", Sub(f)
+                                               nInv = CLng(f.lblInvoice.Text)
+                                               LabourAndClose(f)
+                                               AnswerPay(60.0, New List(Of String))
+                                               f.mnuInvPaymentOnAccountPaymentOnInvoice.PerformClick()
+                                               Ui.Answer(Of InvSch)(Sub(s)
+                                                                        For Each r As DataGridViewRow In s.DgvList.Rows
+                                                                            aTypes.Add(r.Cells("TRANSTYPE").Value.ToString.Trim)
+                                                                            If aTypes.Last = "P" Then s.DgvList.CurrentCell = r.Cells(0)
+                                                                        Next
+                                                                        Ui.Answer(Of VPayDet)(Sub(v)
+                                                                                                  nDetInv = CLng(v.DbGPayDet.Columns("INVOICE").Value)
+                                                                                                  cDetType = v.DbGPayDet.Columns("TRANSTYPE").Value.ToString.Trim
+                                                                                                  v.BtnExit.PerformClick()
+                                                                                              End Sub)
+                                                                        s.btnOK.PerformClick()
+                                                                    End Sub)
+                                               f.mnuInvPaymentAllTransactions.PerformClick()
+                                           End Sub)
+                   Assert.Equal({"I", "P"}, aTypes.OrderBy(Function(c) c))
+                   Assert.Equal(nInv, nDetInv)
+                   Assert.Equal("P", cDetType)
+                   Ui.ExitProgram(m)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub TheCustomersOutstandingBalanceIsShown()
+        Ui.Run(Sub()
+                   Dim m As FrmMain = Ui.StartOn("SAMPLE.VDB5")
+                   Dim aText As New List(Of String), cTotal As String = Nothing
+                   OnNewInvoice(m, "ACME", Sub(f)
+                                               LabourAndClose(f)
+                                               cTotal = f.lblTotal.Text
+                                               AnswerText("OK", aText)
+                                               f.mnuInvPaymentCustomerTotalOutstanding.PerformClick()
+                                           End Sub)
+                   Assert.Equal({"Customer Total Outstanding Balance: " & cTotal}, aText)
+                   Ui.ExitProgram(m)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub TheCostBreakdownShowsTheSaleAndCostOfTheParts()
+        Ui.Run(Sub()
+                   Dim m As FrmMain = Ui.StartOn("SAMPLE.VDB5")
+                   Dim cSale As String = Nothing, cCost As String = Nothing
+                   OnNewInvoice(m, "BAKER", Sub(f)
+                                                AddLine(Of InvPart)(f.mnuInvParts, "BP-100", 2)
+                                                Ui.Answer(Of InvCost)(Sub(c)
+                                                                          cSale = c.lblParts.Text
+                                                                          cCost = c.lblPartCost.Text
+                                                                          c.BtnExit.PerformClick()
+                                                                      End Sub)
+                                                f.mnuInvPaymentCustomerTotalCostMargin.PerformClick()
+                                            End Sub)
+                   Assert.Equal("$179.90", cSale)
+                   Assert.Equal("$90.00", cCost)
+                   Ui.ExitProgram(m)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub TheDeductibleInvoicePrintsTheDeductible()
+        Ui.Run(Sub()
+                   Dim m As FrmMain = Ui.StartOn("SAMPLE.VDB5")
+                   Dim cText As String = Nothing
+                   OnNewInvoice(m, "BAKER", Sub(f)
+                                                Ui.Answer(Of FrmDed)(Sub(d)
+                                                                         d.C1NDeductible.Value = 500
+                                                                         d.btnSave.PerformClick()
+                                                                     End Sub)
+                                                f.mnuInvDeductibleInsured.PerformClick()
+                                                Ui.Answer(Of PrInvoice)(Sub(p)
+                                                                            Ui.Answer(Of PreviewNew)(Sub(v)
+                                                                                                         cText = CStr(GetType(Reports14Tests).GetMethod("DocText", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).Invoke(Nothing, {v.C1PInv.Document}))
+                                                                                                         v.btnExit.PerformClick()
+                                                                                                     End Sub)
+                                                                            p.btnPreview.PerformClick()
+                                                                            p.BtnExit.PerformClick()
+                                                                        End Sub)
+                                                f.mnuInvDeductiblePrintDeductibleInvoice.PerformClick()
+                                            End Sub, Sub(h) h.ChkInsInv.Checked = True)
+                   Assert.Contains("Deductible:  $500.00", cText)
+                   Ui.ExitProgram(m)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub TheVehicleInvoiceHistoryListsTheInvoicesOfTheVehicleShown()
+        Ui.Run(Sub()
+                   Dim m As FrmMain = Ui.StartOn("SAMPLE.VDB5")
+                   Dim nInv As Long, aList As New List(Of Long), aText As New List(Of String)
+                   OnNewInvoice(m, "ACME", Sub(f)
+                                               nInv = CLng(f.lblInvoice.Text)
+                                               ' A second invoice, of no vehicle: its history is empty.
+                                               AnswerHead("BAKER")
+                                               f.mnuInvNew.PerformClick()
+                                               AnswerText("OK", aText)
+                                               Ui.Answer(Of InvSch)(Sub(s) s.btnCancel.PerformClick())
+                                               f.mnuInvViewVehicleInvoiceHistory.PerformClick()
+                                               Ui.Answer(Of InvSch)(Sub(s)
+                                                                        For Each r As DataGridViewRow In s.DgvList.Rows
+                                                                            aList.Add(CLng(r.Cells("INVOICE").Value))
+                                                                        Next
+                                                                        s.btnCancel.PerformClick()
+                                                                    End Sub)
+                                               f.mnuInvPrevious.PerformClick()
+                                               f.mnuInvViewVehicleInvoiceHistory.PerformClick()
+                                           End Sub, Sub(h)
+                                                        h.txtUnitNo.Text = "UNIT 9"
+                                                        h.txtVeh_Id.Text = "1FUJA6CV12LJ00009"
+                                                        h.txtPlateNo.Text = "XYZ999"
+                                                    End Sub)
+                   Assert.Equal({"Nothing on file for the search entered."}, aText)
+                   Assert.Equal({nInv}, aList)
+                   Ui.ExitProgram(m)
+               End Sub)
+    End Sub
+
+    ''' <summary>A payment needs a closed invoice; the outstanding balance, an on-account customer.</summary>
+    <Fact>
+    Public Sub PaymentOnAnOpenInvoiceAndTheBalanceOfACashSaleAreRefused()
+        Ui.Run(Sub()
+                   Dim m As FrmMain = Ui.StartOn("SAMPLE.VDB5")
+                   Dim aText As New List(Of String)
+                   OnNewInvoice(m, "", Sub(f)
+                                           AnswerText("OK", aText)
+                                           f.mnuInvPaymentOnAccountPaymentOnInvoice.PerformClick()
+                                           AnswerText("OK", aText)
+                                           f.mnuInvPaymentCustomerTotalOutstanding.PerformClick()
+                                       End Sub)
+                   Assert.Equal({"Close (Post) the Invoice before entering a Payment.", "Invoice Displayed is not for an On-Account customer."}, aText)
+                   Assert.Equal("0", Value("SELECT COUNT(*) FROM CASH"))
+                   Ui.ExitProgram(m)
+               End Sub)
+    End Sub
+
+End Class
