@@ -657,9 +657,16 @@ Partial Public Class FrmInv
             MsgBox("Close (Post) the Invoice before entering a Payment.", MsgBoxStyle.Critical, "Payment")
             Exit Sub
         End If
-        Dim Pay As New PayInv(lblCust_Id.Text.Trim)
-        Pay.ShowDialog(Me)
-        Pay.Dispose()
+        If sender Is mnuInvPaymentOnAccountReceipts Then
+            Dim Pay As New PayInv(lblCust_Id.Text.Trim)
+            Pay.ShowDialog(Me)
+            Pay.Dispose()
+        Else
+            ' Payment on the invoice displayed, on-account or cash sale; Deductible Payment marks it.
+            Dim Pay As New PayOneInv(nInv, sender Is mnuInvDeductiblePayment)
+            Pay.ShowDialog(Me)
+            Pay.Dispose()
+        End If
         ReFindInv(nInv)
     End Sub
 
@@ -764,6 +771,7 @@ Partial Public Class FrmInv
         Dim nInv As Long = CurInv()
         If nInv <= 0 Or Not SysFunc.ScrAccess(5, "W") Then Exit Sub
         Dim Rev As New PayRev(lblCust_Id.Text.Trim)
+        Rev.txtSchCustCode.ReadOnly = (lblCust_Id.Text.Trim.Length = 0)
         Rev.ShowDialog(Me)
         Rev.Dispose()
         ReFindInv(nInv)

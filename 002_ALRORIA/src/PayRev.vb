@@ -14,6 +14,11 @@ Public Class PayRev
         btnReverse.Visible = True
     End Sub
 
+    ' A cash sale has no customer code: the screen, its code fixed blank, lists the cash sales' payments.
+    Private Sub PayRev_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        If txtSchCustCode.ReadOnly Then LoadData()
+    End Sub
+
     Private Sub btnReverse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnReverse.Click
         Dim nTrans As Long = CurTrans()
         If nTrans = 0 OrElse Not SysFunc.ScrAccess(5, "W") Then Exit Sub

@@ -1,6 +1,6 @@
 ''' <summary>
 ''' The invoice screen's Payment, Deductible and View items on the sample company: a payment on the
-''' invoice shown and its reversal, the invoice's transactions, the customer's balance, the cost
+''' invoice shown (on account, cash sale, deductible) and its reversal, the invoice's transactions, the customer's balance, the cost
 ''' breakdown, the deductible invoice print, the vehicle's invoices, and their refusals.
 ''' </summary>
 Public Class InvoicePaymentTests
@@ -59,19 +59,31 @@ Public Class InvoicePaymentTests
                   End Sub)
     End Sub
 
-    ''' <summary>Pays nAmt on the customer PayInv opens with; it is posted without a receipt.</summary>
-    Private Shared Sub AnswerPay(ByVal nAmt As Double, ByVal cCust As List(Of String))
-        Ui.Answer(Of PayInv)(Sub(p)
-                                 cCust.Add(p.txtSchCustCode.Text)
-                                 p.C1NAmount.Value = nAmt
-                                 p.btnDistribute.PerformClick()
-                                 p.btnPayAll.PerformClick()
-                                 Ui.AnswerBox("Yes")
-                                 Ui.AnswerBox("No")
-                                 p.btnPost.PerformClick()
-                                 p.BtnExit.PerformClick()
-                             End Sub)
+    ''' <summary>Pays nAmt through PayOneInv, opened by item; it is posted without a receipt.</summary>
+    Private Shared Sub PayOne(ByVal item As ToolStripMenuItem, ByVal nAmt As Double)
+        Ui.Answer(Of PayOneInv)(Sub(p)
+                                    p.C1NAmount.Value = nAmt
+                                    Ui.AnswerBox("Yes")
+                                    Ui.AnswerBox("No")
+                                    p.btnPost.PerformClick()
+                                End Sub)
+        item.PerformClick()
     End Sub
+
+    ''' <summary>Reverses the payment PayRev (the reversal item) highlights; returns the payments it lists after.</summary>
+    Private Shared Function Reverse(ByVal f As FrmInv, ByVal aCust As List(Of String)) As Integer
+        Dim nRev As Integer = -1
+        Ui.Answer(Of PayRev)(Sub(r)
+                                 aCust.Add(r.txtSchCustCode.Text)
+                                 Ui.AnswerBox("Yes")
+                                 Ui.AnswerBox("OK")
+                                 r.btnReverse.PerformClick()
+                                 nRev = r.DbGCash.Rows.Count
+                                 r.BtnExit.PerformClick()
+                             End Sub)
+        f.mnuInvPaymentCashCustomersReversePayment.PerformClick()
+        Return nRev
+    End Function
 
     <Fact>
     Public Sub APaymentOnTheInvoiceShownIsPostedAndReversed()
@@ -81,24 +93,50 @@ Public Class InvoicePaymentTests
                    OnNewInvoice(m, "ACME", Sub(f)
                                                nInv = CLng(f.lblInvoice.Text)
                                                LabourAndClose(f)
-                                               AnswerPay(60.0, aCust)
-                                               f.mnuInvPaymentOnAccountPaymentOnInvoice.PerformClick()
+                                               PayOne(f.mnuInvPaymentOnAccountPaymentOnInvoice, 60.0)
                                                cPaid = Value("SELECT AMT_PAID FROM INVOICE WHERE INVOICE = @I", "@I", nInv)
-                                               Ui.Answer(Of PayRev)(Sub(r)
-                                                                        aCust.Add(r.txtSchCustCode.Text)
-                                                                        Ui.AnswerBox("Yes")
-                                                                        Ui.AnswerBox("OK")
-                                                                        r.btnReverse.PerformClick()
-                                                                        nRev = r.DbGCash.Rows.Count
-                                                                        r.BtnExit.PerformClick()
-                                                                    End Sub)
-                                               f.mnuInvPaymentCashCustomersReversePayment.PerformClick()
+                                               nRev = Reverse(f, aCust)
                                            End Sub)
-                   Assert.Equal({"ACME", "ACME"}, aCust)
+                   Assert.Equal({"ACME"}, aCust)
                    Assert.Equal("60", cPaid)
                    Assert.Equal(0, nRev)
                    Assert.Equal("0", Value("SELECT AMT_PAID FROM INVOICE WHERE INVOICE = @I", "@I", nInv))
                    Assert.Equal("0", Value("SELECT COUNT(*) FROM CASH"))
+                   Ui.ExitProgram(m)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ACashSaleIsPaidInFullAndItsReversalLeavesItDue()
+        Ui.Run(Sub()
+                   Dim m As FrmMain = Ui.StartOn("SAMPLE.VDB5")
+                   Dim nInv As Long, aCust As New List(Of String), cPaid As String = Nothing, nRev As Integer = -1, cOut As String = Nothing
+                   OnNewInvoice(m, "", Sub(f)
+                                           nInv = CLng(f.lblInvoice.Text)
+                                           LabourAndClose(f)
+                                           cOut = Value("SELECT OUTSTAND FROM INVOICE WHERE INVOICE = @I", "@I", nInv)
+                                           PayOne(f.mnuInvPaymentCashCustomersPayment, CDbl(cOut))
+                                           cPaid = Value("SELECT STATUS FROM INVOICE WHERE INVOICE = @I", "@I", nInv) & " " & Value("SELECT OUTSTAND FROM INVOICE WHERE INVOICE = @I", "@I", nInv)
+                                           nRev = Reverse(f, aCust)
+                                       End Sub)
+                   Assert.Equal("PAID 0", cPaid)
+                   Assert.Equal({""}, aCust)
+                   Assert.Equal(0, nRev)
+                   Assert.Equal("DUE " & cOut, Value("SELECT STATUS FROM INVOICE WHERE INVOICE = @I", "@I", nInv) & " " & Value("SELECT OUTSTAND FROM INVOICE WHERE INVOICE = @I", "@I", nInv))
+                   Assert.Equal("0", Value("SELECT COUNT(*) FROM CASH"))
+                   Ui.ExitProgram(m)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ADeductiblePaymentIsMarkedDeductible()
+        Ui.Run(Sub()
+                   Dim m As FrmMain = Ui.StartOn("SAMPLE.VDB5")
+                   OnNewInvoice(m, "BAKER", Sub(f)
+                                                LabourAndClose(f)
+                                                PayOne(f.mnuInvDeductiblePayment, 20.0)
+                                            End Sub)
+                   Assert.Equal("1", Value("SELECT COUNT(*) FROM CASH WHERE CUST_ID = @C AND AMOUNT = 20 AND DEDPAY = 1", "@C", "BAKER"))
                    Ui.ExitProgram(m)
                End Sub)
     End Sub
@@ -111,8 +149,7 @@ Public Class InvoicePaymentTests
                    OnNewInvoice(m, "ACME", Sub(f)
                                                nInv = CLng(f.lblInvoice.Text)
                                                LabourAndClose(f)
-                                               AnswerPay(60.0, New List(Of String))
-                                               f.mnuInvPaymentOnAccountPaymentOnInvoice.PerformClick()
+                                               PayOne(f.mnuInvPaymentOnAccountPaymentOnInvoice, 60.0)
                                                Ui.Answer(Of InvSch)(Sub(s)
                                                                         For Each r As DataGridViewRow In s.DgvList.Rows
                                                                             aTypes.Add(r.Cells("TRANSTYPE").Value.ToString.Trim)
@@ -228,7 +265,7 @@ Public Class InvoicePaymentTests
                End Sub)
     End Sub
 
-    ''' <summary>A payment needs a closed invoice; the outstanding balance, an on-account customer.</summary>
+    ''' <summary>A payment needs a closed invoice and an amount above 0 up to what is outstanding; the outstanding balance, an on-account customer.</summary>
     <Fact>
     Public Sub PaymentOnAnOpenInvoiceAndTheBalanceOfACashSaleAreRefused()
         Ui.Run(Sub()
@@ -239,8 +276,19 @@ Public Class InvoicePaymentTests
                                            f.mnuInvPaymentOnAccountPaymentOnInvoice.PerformClick()
                                            AnswerText("OK", aText)
                                            f.mnuInvPaymentCustomerTotalOutstanding.PerformClick()
+                                           LabourAndClose(f)
+                                           Ui.Answer(Of PayOneInv)(Sub(p)
+                                                                       For Each nAmt As Double In {0.0, CDbl(p.C1NAmount.Value) + 0.01}
+                                                                           p.C1NAmount.Value = nAmt
+                                                                           AnswerText("OK", aText)
+                                                                           p.btnPost.PerformClick()
+                                                                       Next
+                                                                       p.BtnExit.PerformClick()
+                                                                   End Sub)
+                                           f.mnuInvPaymentCashCustomersPayment.PerformClick()
                                        End Sub)
-                   Assert.Equal({"Close (Post) the Invoice before entering a Payment.", "Invoice Displayed is not for an On-Account customer."}, aText)
+                   Assert.Equal({"Close (Post) the Invoice before entering a Payment.", "Invoice Displayed is not for an On-Account customer.",
+                                 "No Payment Amount entered! Please Enter amount of Payment", "Amount Entered greater then Amount Outstanding!"}, aText)
                    Assert.Equal("0", Value("SELECT COUNT(*) FROM CASH"))
                    Ui.ExitProgram(m)
                End Sub)
