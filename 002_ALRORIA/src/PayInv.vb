@@ -154,7 +154,7 @@ Public Class PayInv
         CmbMonth.Enabled = False
         CmbYear.Enabled = False
         btnCard.Enabled = False
-        LoadPayType()
+        LoadPayType(CmbPayType)
         CreateInvTable()
         If cCustCode.ToString().Trim().Length > 0 Then
             cCustCode = SysFunc.FillInSpace(cCustCode.ToString(), 20)
@@ -168,7 +168,7 @@ Public Class PayInv
         End If
         Cursor.Current = Cursors.Default
     End Sub
-    Private Sub LoadPayType()
+    Friend Shared Sub LoadPayType(ByVal CmbPayType As ComboBox)
         Dim nTypeFnd As Long = 0
         Dim nCount As Long = 0
         SysVar.TPayTypeTable.ActiveIndex = "PAYTYPE_PAYTYPE"

@@ -25,26 +25,6 @@ Public Class PayOneInv
         lDedPay = lDed
     End Sub
 
-    Private Sub LoadPayType()
-        Dim nTypeFnd As Long = 0
-        Dim nCount As Long = 0
-        SysVar.TPayTypeTable.ActiveIndex = "PAYTYPE_PAYTYPE"
-        SysVar.TPayTypeTable.First()
-        Do Until SysVar.TPayTypeTable.EndOfTable = True
-            If DBFOpen.GetStrData(SysVar.TPayTypeTable, "PayType").ToString().Trim().ToUpper() = "CHEQUE" Then
-                nTypeFnd = nCount
-            End If
-            CmbPayType.Items.Add(DBFOpen.GetStrData(SysVar.TPayTypeTable, "PayType").ToString())
-            nCount += 1
-            SysVar.TPayTypeTable.Next()
-        Loop
-        If nTypeFnd > 0 Then
-            CmbPayType.SelectedIndex = CInt(nTypeFnd)
-        Else
-            CmbPayType.Items.Add(Space(20))
-        End If
-    End Sub
-
     Private Sub PayOneInv_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ToolTip.SetToolTip(CmbPayType, "Select Type of Payment received")
         ToolTip.SetToolTip(txtNotes, "Enter comments regarding this payment")
@@ -70,7 +50,7 @@ Public Class PayOneInv
         C1NAmount.Value = nOutStand
         C1DCheqDate.Value = Date.Now.Date
         C1DPayDate.Value = SysVar.dPostDate.Date
-        LoadPayType()
+        PayInv.LoadPayType(CmbPayType)
 
         Cursor.Current = Cursors.Default
     End Sub

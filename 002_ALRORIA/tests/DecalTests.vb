@@ -1,5 +1,3 @@
-Imports C1.C1Preview
-
 ''' <summary>
 ''' Decals (purchase, assignment, expiry lists) and inspections (definition, user defined, change of a
 ''' definition), run from the main menu on the sample data as a user would.
@@ -12,25 +10,6 @@ Public Class DecalTests
 
     Private Shared Function Q(ByVal cSql As String) As DataTable
         Return EditTable.SqlTable(cSql)
-    End Function
-
-    ''' <summary>The text of the cells of the preview's tables.</summary>
-    Private Shared Function DocText(ByVal d As C1PrintDocument) As String
-        Const cPriv As Reflection.BindingFlags = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
-        Dim items As New List(Of Object)(CType(d.Body.Children.GetType().GetField("Items", cPriv).GetValue(d.Body.Children), IEnumerable).Cast(Of Object))
-        ' Blocks rendered one by one (StartDoc/RenderBlock).
-        For Each b In CType(d.GetType().GetField("_blocks", cPriv).GetValue(d), IEnumerable)
-            items.Add(b.Item1)
-        Next
-        Dim sb As New Text.StringBuilder
-        For Each t As RenderTable In items.OfType(Of RenderTable)()
-            For r As Integer = 0 To t.Rows.Count - 1
-                For c As Integer = 0 To t.Cols.Count - 1
-                    sb.Append(t.Cells(r, c).Text).Append(" ")
-                Next
-            Next
-        Next
-        Return sb.ToString
     End Function
 
     ''' <summary>Answers the next form of type T once its buttons are on again after a dialog it opened.</summary>
@@ -62,7 +41,7 @@ Public Class DecalTests
                                            End Sub)
                    Ready(Of FrmDecPurch)(Sub(f) f.btnPrint.PerformClick())
                    Ui.Answer(Of PreviewNew)(Sub(p)
-                                                cText = DocText(p.C1PInv.Document)
+                                                cText = Reports14Tests.DocText(p.C1PInv.Document)
                                                 p.btnExit.PerformClick()
                                             End Sub)
                    Ui.Answer(Of FrmDecPurch)(Sub(f) f.BtnExit.PerformClick())
@@ -165,7 +144,7 @@ Public Class DecalTests
                    Ui.Answer(Of FrmInspect)(Sub(f) Ui.Press(f, "Print"))
                    Ui.Answer(Of PrInspect)(Sub(p) p.btnPreview.PerformClick())
                    Ui.Answer(Of PreviewNew)(Sub(p)
-                                                cText = DocText(p.C1PInv.Document)
+                                                cText = Reports14Tests.DocText(p.C1PInv.Document)
                                                 p.btnExit.PerformClick()
                                             End Sub)
                    Ui.Answer(Of PrInspect)(Sub(p) p.BtnExit.PerformClick())

@@ -220,7 +220,7 @@ Public Class InvoicePaymentTests
                                                 f.mnuInvDeductibleInsured.PerformClick()
                                                 Ui.Answer(Of PrInvoice)(Sub(p)
                                                                             Ui.Answer(Of PreviewNew)(Sub(v)
-                                                                                                         cText = CStr(GetType(Reports14Tests).GetMethod("DocText", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).Invoke(Nothing, {v.C1PInv.Document}))
+                                                                                                         cText = Reports14Tests.DocText(v.C1PInv.Document)
                                                                                                          v.btnExit.PerformClick()
                                                                                                      End Sub)
                                                                             p.btnPreview.PerformClick()

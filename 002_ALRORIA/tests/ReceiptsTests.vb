@@ -87,7 +87,7 @@ Public Class ReceiptsTests
     Private Shared Function Preview(ByVal b As Button) As String
         Dim cText As String = ""
         Ui.Answer(Of PreviewNew)(Sub(p)
-                                     cText = CStr(GetType(Reports15Tests).GetMethod("DocText", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).Invoke(Nothing, {p.C1PInv.Document}))
+                                     cText = Reports15Tests.DocText(p.C1PInv.Document)
                                      p.btnExit.PerformClick()
                                  End Sub)
         b.PerformClick()

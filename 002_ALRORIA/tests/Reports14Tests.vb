@@ -8,7 +8,7 @@ Imports C1.C1Preview
 Public Class Reports14Tests
 
     ''' <summary>Text of the report body: the cells of its tables and its text blocks.</summary>
-    Private Shared Function DocText(ByVal o As Object) As String
+    Friend Shared Function DocText(ByVal o As Object) As String
         Dim sb As New Text.StringBuilder
         If TypeOf o Is C1PrintDocument Then
             Dim items = o.Body.Children.GetType().GetField("Items", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(o.Body.Children)

@@ -111,7 +111,7 @@ Public Class Reports15Tests
     End Sub
 
     ' The text of the document's header and body: table cells, texts and the tables inside cells.
-    Private Shared Function DocText(ByVal doc As C1.C1Preview.C1PrintDocument) As String
+    Friend Shared Function DocText(ByVal doc As C1.C1Preview.C1PrintDocument) As String
         Dim items = CType(doc.Body.Children.GetType().GetField("Items", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(doc.Body.Children), IEnumerable)
         Dim sb As New Text.StringBuilder(ObjText(doc.PageLayout.PageHeader))
         For Each o In items
