@@ -47,6 +47,10 @@ Public Module Ui
                          For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
                              f.Dispose()
                          Next
+                         ' The test's fonts and bitmaps are finalized now, while no thread draws: libgdiplus is
+                         ' not safe when its finalizer frees a font while this thread lays out text.
+                         GC.Collect()
+                         GC.WaitForPendingFinalizers()
                          done.Set()
                      End Try
                  End Sub)
