@@ -15,15 +15,15 @@ for cls in $(grep -ho "^Public Class [A-Za-z0-9]*Tests\b" 002_ALRORIA/tests/*.vb
         pid=$!
         # Mono may fault natively in libgdiplus while finalizing fonts, and its crash reporter or its
         # finalizers may then hang: the class is stopped once it has its summary or has crashed.
-        for ((t = 0; t < 1800; t++)); do
+        for ((t = 0; t < 900; t++)); do
             kill -0 $pid 2>/dev/null || break
-            grep -qE "Total: [0-9]+|Native Crash Reporting" $log && { ((t < 1790)) && t=1790; }
+            grep -qE "Total: [0-9]+|Native Crash Reporting" $log && { ((t < 890)) && t=890; }
             sleep 1
         done
         kill -KILL -- -$pid 2>/dev/null; wait $pid 2>/dev/null
         cat $log
         sum=$(grep -E "Total: [0-9]+" $log | tail -1)
-        [ -n "$sum" ] && break
+        [ -n "$sum" ] || ((SECONDS > 3600)) && break
         echo; echo "$cls: Mono stopped before the summary (try $try)"
     done
     [ -z "$sum" ] && { failed=$((failed + 1)); continue; }
