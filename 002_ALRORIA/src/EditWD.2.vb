@@ -33,34 +33,47 @@ Partial Public Class EditWD
     End Sub
 
     Private Sub LoadGLCode()
-        C1CGLCode.AddItemTitles("GL CODE;DESCRIPTION")
-        C1CGLCode.AddItem(Space(10) & ";" & Space(40))
+        LoadGLCode(C1CGLCode)
+    End Sub
+
+    Friend Shared Sub LoadGLCode(ByVal cmb As C1.Win.C1List.C1Combo)
+        cmb.AddItemTitles("GL CODE;DESCRIPTION")
+        cmb.AddItem(Space(10) & ";" & Space(40))
         SysVar.TGCodeTable.ActiveIndex = "GCODE_GLCODE"
         SysVar.TGCodeTable.First()
         Do While Not SysVar.TGCodeTable.EndOfTable
-            C1CGLCode.AddItem(DBFOpen.GetStrData(SysVar.TGCodeTable, "GlCode").ToString & ";" & DBFOpen.GetStrData(SysVar.TGCodeTable, "Descript").ToString)
+            cmb.AddItem(DBFOpen.GetStrData(SysVar.TGCodeTable, "GlCode").ToString & ";" & DBFOpen.GetStrData(SysVar.TGCodeTable, "Descript").ToString)
             SysVar.TGCodeTable.Next()
         Loop
     End Sub
 
     ''' <summary>The button beside Make opens the vehicle makes; the list is read again after.</summary>
     Private Sub btnMake_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnMake.Click
-        Dim cMake As String = C1CMake.Text
+        EditMakes(Me, C1CMake)
+    End Sub
+
+    ''' <summary>Opens the vehicle makes over owner, then reads cmb's list again and keeps its text.</summary>
+    Friend Shared Sub EditMakes(ByVal owner As Form, ByVal cmb As C1.Win.C1List.C1Combo)
+        Dim cMake As String = cmb.Text
         Dim Mk As New FrmTrMake
-        Mk.ShowDialog(Me)
+        Mk.ShowDialog(owner)
         Mk.Dispose()
-        C1CMake.ClearItems()
-        LoadMakeList()
-        C1CMake.Text = cMake
+        cmb.ClearItems()
+        LoadMakeList(cmb)
+        cmb.Text = cMake
     End Sub
 
     Private Sub LoadMakeList()
-        C1CMake.AddItemTitles("MAKE")
-        C1CMake.AddItem(Space(20))
+        LoadMakeList(C1CMake)
+    End Sub
+
+    Friend Shared Sub LoadMakeList(ByVal cmb As C1.Win.C1List.C1Combo)
+        cmb.AddItemTitles("MAKE")
+        cmb.AddItem(Space(20))
         SysVar.TTrMakeTable.ActiveIndex = "TRMAKE_MAKE"
         SysVar.TTrMakeTable.First()
         Do While Not SysVar.TTrMakeTable.EndOfTable
-            C1CMake.AddItem(DBFOpen.GetStrData(SysVar.TTrMakeTable, "Make").ToString.Trim)
+            cmb.AddItem(DBFOpen.GetStrData(SysVar.TTrMakeTable, "Make").ToString.Trim)
             SysVar.TTrMakeTable.Next()
         Loop
     End Sub

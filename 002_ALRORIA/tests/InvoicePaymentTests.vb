@@ -11,45 +11,6 @@ Public Class InvoicePaymentTests
         Return dt.Rows(0)(0).ToString.Trim
     End Function
 
-    ''' <summary>Queues the header of a new invoice for cCust (blank: a cash sale); more fills in more.</summary>
-    Private Shared Sub AnswerHead(ByVal cCust As String, Optional ByVal more As Action(Of InvHead) = Nothing)
-        Ui.Answer(Of InvHead)(Sub(h)
-                                  h.txtCust_Id.Text = cCust
-                                  h.txtCompany.Text = If(cCust = "", "WALK IN", cCust & " CO")
-                                  If more IsNot Nothing Then more(h)
-                                  h.btnSave.PerformClick()
-                              End Sub)
-    End Sub
-
-    ''' <summary>Adds nQty of part or labour cCode through form T (InvPart, InvLab) opened by item.</summary>
-    Private Shared Sub AddLine(Of T As Form)(ByVal item As ToolStripMenuItem, ByVal cCode As String, ByVal nQty As Double)
-        Ui.Answer(Of T)(Sub(f)
-                            f.Controls.Find("txtCode", True)(0).Text = cCode
-                            CType(f.Controls.Find("C1NQty", True)(0), C1.Win.C1Input.C1NumericEdit).Value = nQty
-                            Ui.Press(f, "Add")
-                            Ui.Press(f, "Exit")
-                        End Sub)
-        item.PerformClick()
-    End Sub
-
-    ''' <summary>An hour of SHOP labour on the invoice shown, then it is closed (posted).</summary>
-    Private Shared Sub LabourAndClose(ByVal f As FrmInv)
-        AddLine(Of InvLab)(f.mnuInvLabour, "SHOP", 1)
-        Ui.AnswerBox("Yes")
-        f.mnuInvStatusCloseDisplayedInvoice.PerformClick()
-    End Sub
-
-    ''' <summary>Opens Invoicing on the empty sample, takes its offer of a new invoice for cCust, runs body on it.</summary>
-    Private Shared Sub OnNewInvoice(ByVal m As FrmMain, ByVal cCust As String, ByVal body As Action(Of FrmInv), Optional ByVal head As Action(Of InvHead) = Nothing)
-        Ui.AnswerBox("Yes")
-        AnswerHead(cCust, head)
-        Ui.Answer(Of FrmInv)(Sub(f)
-                                 body(f)
-                                 f.mnuInvExit.PerformClick()
-                             End Sub)
-        m.mnuInvoicing.PerformClick()
-    End Sub
-
     ''' <summary>Presses caption on the next message box and keeps its text in aText.</summary>
     Private Shared Sub AnswerText(ByVal caption As String, ByVal aText As List(Of String))
         Ui.Answer(Function(f) f.GetType().Name = "MessageBoxForm",
@@ -90,9 +51,9 @@ Public Class InvoicePaymentTests
         Ui.Run(Sub()
                    Dim m As FrmMain = Ui.StartOn("SAMPLE.VDB5")
                    Dim nInv As Long, aCust As New List(Of String), cPaid As String = Nothing, nRev As Integer = -1
-                   OnNewInvoice(m, "ACME", Sub(f)
+                   InvoiceTests.OnNewInvoice(m, "ACME", Sub(f)
                                                nInv = CLng(f.lblInvoice.Text)
-                                               LabourAndClose(f)
+                                               InvoiceTests.LabourAndClose(f)
                                                PayOne(f.mnuInvPaymentOnAccountPaymentOnInvoice, 60.0)
                                                cPaid = Value("SELECT AMT_PAID FROM INVOICE WHERE INVOICE = @I", "@I", nInv)
                                                nRev = Reverse(f, aCust)
@@ -111,9 +72,9 @@ Public Class InvoicePaymentTests
         Ui.Run(Sub()
                    Dim m As FrmMain = Ui.StartOn("SAMPLE.VDB5")
                    Dim nInv As Long, aCust As New List(Of String), cPaid As String = Nothing, nRev As Integer = -1, cOut As String = Nothing
-                   OnNewInvoice(m, "", Sub(f)
+                   InvoiceTests.OnNewInvoice(m, "", Sub(f)
                                            nInv = CLng(f.lblInvoice.Text)
-                                           LabourAndClose(f)
+                                           InvoiceTests.LabourAndClose(f)
                                            cOut = Value("SELECT OUTSTAND FROM INVOICE WHERE INVOICE = @I", "@I", nInv)
                                            PayOne(f.mnuInvPaymentCashCustomersPayment, CDbl(cOut))
                                            cPaid = Value("SELECT STATUS FROM INVOICE WHERE INVOICE = @I", "@I", nInv) & " " & Value("SELECT OUTSTAND FROM INVOICE WHERE INVOICE = @I", "@I", nInv)
@@ -132,8 +93,8 @@ Public Class InvoicePaymentTests
     Public Sub ADeductiblePaymentIsMarkedDeductible()
         Ui.Run(Sub()
                    Dim m As FrmMain = Ui.StartOn("SAMPLE.VDB5")
-                   OnNewInvoice(m, "BAKER", Sub(f)
-                                                LabourAndClose(f)
+                   InvoiceTests.OnNewInvoice(m, "BAKER", Sub(f)
+                                                InvoiceTests.LabourAndClose(f)
                                                 PayOne(f.mnuInvDeductiblePayment, 20.0)
                                             End Sub)
                    Assert.Equal("1", Value("SELECT COUNT(*) FROM CASH WHERE CUST_ID = @C AND AMOUNT = 20 AND DEDPAY = 1", "@C", "BAKER"))
@@ -146,9 +107,9 @@ Public Class InvoicePaymentTests
         Ui.Run(Sub()
                    Dim m As FrmMain = Ui.StartOn("SAMPLE.VDB5")
                    Dim nInv As Long, aTypes As New List(Of String), nDetInv As Long, cDetType As String = Nothing
-                   OnNewInvoice(m, "ACME", Sub(f)
+                   InvoiceTests.OnNewInvoice(m, "ACME", Sub(f)
                                                nInv = CLng(f.lblInvoice.Text)
-                                               LabourAndClose(f)
+                                               InvoiceTests.LabourAndClose(f)
                                                PayOne(f.mnuInvPaymentOnAccountPaymentOnInvoice, 60.0)
                                                Ui.Answer(Of InvSch)(Sub(s)
                                                                         For Each r As DataGridViewRow In s.DgvList.Rows
@@ -176,8 +137,8 @@ Public Class InvoicePaymentTests
         Ui.Run(Sub()
                    Dim m As FrmMain = Ui.StartOn("SAMPLE.VDB5")
                    Dim aText As New List(Of String), cTotal As String = Nothing
-                   OnNewInvoice(m, "ACME", Sub(f)
-                                               LabourAndClose(f)
+                   InvoiceTests.OnNewInvoice(m, "ACME", Sub(f)
+                                               InvoiceTests.LabourAndClose(f)
                                                cTotal = f.lblTotal.Text
                                                AnswerText("OK", aText)
                                                f.mnuInvPaymentCustomerTotalOutstanding.PerformClick()
@@ -192,8 +153,9 @@ Public Class InvoicePaymentTests
         Ui.Run(Sub()
                    Dim m As FrmMain = Ui.StartOn("SAMPLE.VDB5")
                    Dim cSale As String = Nothing, cCost As String = Nothing
-                   OnNewInvoice(m, "BAKER", Sub(f)
-                                                AddLine(Of InvPart)(f.mnuInvParts, "BP-100", 2)
+                   InvoiceTests.OnNewInvoice(m, "BAKER", Sub(f)
+                                                InvoiceTests.AnswerLine(Of InvPart)("BP-100", 2)
+                                                f.mnuInvParts.PerformClick()
                                                 Ui.Answer(Of InvCost)(Sub(c)
                                                                           cSale = c.lblParts.Text
                                                                           cCost = c.lblPartCost.Text
@@ -212,7 +174,7 @@ Public Class InvoicePaymentTests
         Ui.Run(Sub()
                    Dim m As FrmMain = Ui.StartOn("SAMPLE.VDB5")
                    Dim cText As String = Nothing
-                   OnNewInvoice(m, "BAKER", Sub(f)
+                   InvoiceTests.OnNewInvoice(m, "BAKER", Sub(f)
                                                 Ui.Answer(Of FrmDed)(Sub(d)
                                                                          d.C1NDeductible.Value = 500
                                                                          d.btnSave.PerformClick()
@@ -238,10 +200,10 @@ Public Class InvoicePaymentTests
         Ui.Run(Sub()
                    Dim m As FrmMain = Ui.StartOn("SAMPLE.VDB5")
                    Dim nInv As Long, aList As New List(Of Long), aText As New List(Of String)
-                   OnNewInvoice(m, "ACME", Sub(f)
+                   InvoiceTests.OnNewInvoice(m, "ACME", Sub(f)
                                                nInv = CLng(f.lblInvoice.Text)
                                                ' A second invoice, of no vehicle: its history is empty.
-                                               AnswerHead("BAKER")
+                                               InvoiceTests.AnswerHead("BAKER")
                                                f.mnuInvNew.PerformClick()
                                                AnswerText("OK", aText)
                                                Ui.Answer(Of InvSch)(Sub(s) s.btnCancel.PerformClick())
@@ -271,12 +233,12 @@ Public Class InvoicePaymentTests
         Ui.Run(Sub()
                    Dim m As FrmMain = Ui.StartOn("SAMPLE.VDB5")
                    Dim aText As New List(Of String)
-                   OnNewInvoice(m, "", Sub(f)
+                   InvoiceTests.OnNewInvoice(m, "", Sub(f)
                                            AnswerText("OK", aText)
                                            f.mnuInvPaymentOnAccountPaymentOnInvoice.PerformClick()
                                            AnswerText("OK", aText)
                                            f.mnuInvPaymentCustomerTotalOutstanding.PerformClick()
-                                           LabourAndClose(f)
+                                           InvoiceTests.LabourAndClose(f)
                                            Ui.Answer(Of PayOneInv)(Sub(p)
                                                                        For Each nAmt As Double In {0.0, CDbl(p.C1NAmount.Value) + 0.01}
                                                                            p.C1NAmount.Value = nAmt

@@ -16,7 +16,7 @@ Public Class InvoiceTests
     End Function
 
     ''' <summary>Queues the header of a new invoice for customer cCust (blank: a cash sale).</summary>
-    Private Shared Sub AnswerHead(ByVal cCust As String, Optional ByVal more As Action(Of InvHead) = Nothing)
+    Friend Shared Sub AnswerHead(ByVal cCust As String, Optional ByVal more As Action(Of InvHead) = Nothing)
         Ui.Answer(Of InvHead)(Sub(h)
                                   h.txtCust_Id.Text = cCust
                                   h.txtCompany.Text = If(cCust = "", "WALK IN", cCust & " CO")
@@ -25,7 +25,7 @@ Public Class InvoiceTests
                               End Sub)
     End Sub
 
-    Private Shared Sub AnswerLine(Of T As Form)(ByVal cCode As String, ByVal nQty As Double)
+    Friend Shared Sub AnswerLine(Of T As Form)(ByVal cCode As String, ByVal nQty As Double)
         Ui.Answer(Of T)(Sub(f)
                             f.Controls.Find("txtCode", True)(0).Text = cCode
                             CType(f.Controls.Find("C1NQty", True)(0), C1.Win.C1Input.C1NumericEdit).Value = nQty
@@ -57,7 +57,7 @@ Public Class InvoiceTests
     End Sub
 
     ''' <summary>Adds an hour of SHOP labour to the invoice shown and closes (posts) it.</summary>
-    Private Shared Sub LabourAndClose(ByVal f As FrmInv)
+    Friend Shared Sub LabourAndClose(ByVal f As FrmInv)
         AnswerLine(Of InvLab)("SHOP", 1)
         f.mnuInvLabour.PerformClick()
         Ui.AnswerBox("Yes")
@@ -68,7 +68,7 @@ Public Class InvoiceTests
     ''' Opens the invoice screen on the empty sample, accepts its offer of a new invoice for cCust,
     ''' runs body on the screen, then closes it.
     ''' </summary>
-    Private Shared Sub OnNewInvoice(ByVal m As FrmMain, ByVal cCust As String, ByVal body As Action(Of FrmInv), Optional ByVal head As Action(Of InvHead) = Nothing)
+    Friend Shared Sub OnNewInvoice(ByVal m As FrmMain, ByVal cCust As String, ByVal body As Action(Of FrmInv), Optional ByVal head As Action(Of InvHead) = Nothing)
         Ui.AnswerBox("Yes")
         AnswerHead(cCust, head)
         Ui.Answer(Of FrmInv)(Sub(f)
