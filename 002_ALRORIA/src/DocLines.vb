@@ -192,7 +192,7 @@ Public Class DocLines
         tLine.PutBoolean("ChgGst", lChgGst)
         tLine.PutBoolean("ChgOtherTax1", lTax1)
         tLine.PutBoolean("ChgOtherTax2", lTax2)
-        If Not lParts Then tLine.PutDouble("PstAmt", 0.0)
+        If Not lParts Then tLine.PutDouble("PstAmt", nPrice)
         If cKind = "WOPART" Then
             tLine.PutDouble("Cost", DBFOpen.GetDoubleData(tCode, "Cost"))
             tLine.PutDouble("PSTAmt", 0.0)

@@ -720,4 +720,33 @@ Public Class InvoiceTests
         f.mnuInvLabour.PerformClick()
         f.mnuInvExit.PerformClick()
     End Sub
+    <Fact>
+    Public Sub ADollarDiscountKeepsTheLabourPst()
+        Ui.Run(Sub()
+                   Dim m As FrmMain = Ui.StartOn("SAMPLE.VDB5")
+                   Dim nInv As Long, nPst As Double
+                   OnNewInvoice(m, "BAKER", Sub(f)
+                                                nInv = CLng(f.lblInvoice.Text)
+                                                For Each c As String In {"BP-100", "AF-20"}
+                                                    AnswerLine(Of InvPart)(c, 1)
+                                                    f.mnuInvParts.PerformClick()
+                                                Next
+                                                For Each c As String In {"SHOP", "DIAG"}
+                                                    AnswerLine(Of InvLab)(c, 1)
+                                                    f.mnuInvLabour.PerformClick()
+                                                Next
+                                                nPst = Inv("PST", nInv)
+                                                Ui.Answer(Of FrmDiscount)(Sub(d)
+                                                                              d.C1NDiscount.Value = 20
+                                                                              d.btnSave.PerformClick()
+                                                                          End Sub)
+                                                f.mnuInvEditDiscount.PerformClick()
+                                            End Sub)
+                   ' The $20.00 comes off the subtotal; each labour line keeps its PST.
+                   Assert.Equal(Math.Round(Inv("LABOUR", nInv) * SysFunc.GetPSTPercent(Today), 2), CDbl(Value("SELECT SUM(PST) FROM INVLAB WHERE INVOICE = " & nInv)), 2)
+                   Assert.Equal(nPst, Inv("PST", nInv), 2)
+                   Assert.Equal(Inv("PARTS", nInv) + Inv("LABOUR", nInv) - 20 + Inv("GST", nInv) + nPst, Inv("TOTAL", nInv), 2)
+                   Ui.ExitProgram(m)
+               End Sub)
+    End Sub
 End Class
