@@ -176,7 +176,7 @@ Public Class DocLines
         Dim nPst As Double = IIf(lChgPst, System.Math.Round(nPrice * SysFunc.GetPSTPercent(dDate), 2), 0.0)
 
         tLine.Insert()
-        tLine.PutInt64("DetId", IIf(lParts, SysFunc.ReturnInvPartId(), SysFunc.ReturnInvLabId()))
+        tLine.PutInt64("DetId", If(cKind = "WOPART", SysFunc.ReturnInvPartId(), SysFunc.NextId(cKind, cKind & "_DETID", "DetId")))
         tLine.PutInt64(cKeyCol, nDoc)
         tLine.PutString(cCodeCol, cCode)
         tLine.PutString("Descript", DBFOpen.GetStrData(tCode, "Descript").ToString.Trim)

@@ -263,4 +263,33 @@ Public Class WorkOrderTests
                    Ui.ExitProgram(m)
                End Sub)
     End Sub
+    <Fact>
+    Public Sub DeletingTheThirdLabourLineDeletesThatLine()
+        Ui.Run(Sub()
+                   Dim m As FrmMain = Ui.StartOn("SAMPLE.VDB5")
+                   Dim nWO As Long
+                   Ui.Answer(Of FrmWO)(Sub(w)
+                                           NewOrder(w, "BAKER")
+                                           nWO = SysVar.iWorkOrderNum
+                                           Ui.Answer(Of WOLab)(Sub(d)
+                                                                   For Each c As String In {"SHOP", "DIAG", "BRAKE"}
+                                                                       d.txtCode.Text = c
+                                                                       d.NudQty.Value = 1
+                                                                       d.btnAdd.PerformClick()
+                                                                   Next
+                                                                   d.DgvLines.CurrentCell = d.DgvLines.Rows(2).Cells(1)
+                                                                   Ui.AnswerBox("Yes")
+                                                                   d.btnDelete.PerformClick()
+                                                                   d.btnOK.PerformClick()
+                                                               End Sub)
+                                           w.mnuWOLabour.PerformClick()
+                                           w.mnuWOExit.PerformClick()
+                                       End Sub)
+                   m.mnuWorkOrder.PerformClick()
+                   Dim dt As DataTable = EditTable.SqlTable("SELECT LABNO, DETID FROM WOLAB WHERE ORDERNUM = @N ORDER BY DETID", "@N", nWO)
+                   Assert.Equal({"SHOP", "DIAG"}, dt.Rows.Cast(Of DataRow).Select(Function(r) r(0).ToString.Trim))
+                   Assert.NotEqual(dt.Rows(0)(1), dt.Rows(1)(1))
+                   Ui.ExitProgram(m)
+               End Sub)
+    End Sub
 End Class
