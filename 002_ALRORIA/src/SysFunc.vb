@@ -521,10 +521,11 @@ Module SysFunc
     End Function
 
     ''' <summary>
-    ''' TransNo is shared by the TRANS rows of a payment and its CASH row.
+    ''' TransNo is shared by the TRANS rows of a payment and its CASH row; OFFSET rows keep it after
+    ''' a reversal, so it is not handed out again.
     ''' </summary>
     Public Function ReturnNextTransNo() As Long
-        Return Math.Max(NextId("TRANS", "TRANS_TRANSNO", "TransNo"), NextId("CASH", "CASH_TRANSNO", "TransNo"))
+        Return Math.Max(Math.Max(NextId("TRANS", "TRANS_TRANSNO", "TransNo"), NextId("CASH", "CASH_TRANSNO", "TransNo")), NextId("OFFSET", "OFFSET_TRANSNO", "TransNo"))
     End Function
 
     Public Function ReturnNextDepId() As Long

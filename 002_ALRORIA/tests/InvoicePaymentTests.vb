@@ -256,4 +256,22 @@ Public Class InvoicePaymentTests
                End Sub)
     End Sub
 
+    <Fact>
+    Public Sub APaymentAfterAReversalTakesANewTransactionNumber()
+        Ui.Run(Sub()
+                   Dim m As FrmMain = Ui.StartOn("SAMPLE.VDB5")
+                   Dim cFirst As String = Nothing
+                   InvoiceTests.OnNewInvoice(m, "BAKER", Sub(f)
+                                                InvoiceTests.LabourAndClose(f)
+                                                PayOne(f.mnuInvPaymentOnAccountPaymentOnInvoice, 60.0)
+                                                cFirst = Value("SELECT TRANSNO FROM CASH")
+                                                Reverse(f, New List(Of String))
+                                                PayOne(f.mnuInvDeductiblePayment, 20.0)
+                                            End Sub)
+                   ' The reversed payment's offsets keep its number: the next payment takes another.
+                   Assert.Equal("0", Value("SELECT COUNT(*) FROM CASH WHERE TRANSNO = @T", "@T", cFirst))
+                   Ui.ExitProgram(m)
+               End Sub)
+    End Sub
+
 End Class
