@@ -79,6 +79,26 @@ Partial Public Class EditWD
     End Sub
 
     ''' <summary>
+    ''' The vehicle of a document for customer cCust, linked to vehicle nId (0 none): unless nId is
+    ''' the customer's, the customer's vehicle on file with the unit number entered is taken, its
+    ''' plate, make, model, year and VIN (as the vehicle look-up lists them) go into the boxes given
+    ''' and its TruckId is returned; else nId.
+    ''' </summary>
+    Friend Shared Function TakeTruck(ByVal nId As Long, ByVal cCust As String, ByVal txtUnit As TextBox, ByVal txtPlate As TextBox, ByVal cmbMake As C1.Win.C1List.C1Combo,
+                                     ByVal txtMod As TextBox, ByVal nYear As C1.Win.C1Input.C1NumericEdit, ByVal txtVin As TextBox) As Long
+        cCust = cCust.Trim.ToUpper
+        If cCust.Length = 0 Or txtUnit.Text.Trim.Length = 0 Then Return nId
+        If nId > 0 AndAlso SysVar.TTruckTable.Find("TRUCKID:" & nId, "TRUCK_TRUCKID", False, False) AndAlso GetStrData(SysVar.TTruckTable, "Cust_Id").ToString.Trim = cCust Then Return nId
+        If Not SysVar.TTruckTable.Find("UNITNO:" & PrepareStr(FillInSpace(txtUnit.Text.Trim, 15)) & ";CUST_ID:" & PrepareStr(FillInSpace(cCust, 20)), "TRUCK_UNITNO", False, False) Then Return nId
+        txtPlate.Text = GetStrData(SysVar.TTruckTable, "PlateNo").ToString.Trim
+        cmbMake.Text = GetStrData(SysVar.TTruckTable, "Make").ToString.Trim
+        txtMod.Text = GetStrData(SysVar.TTruckTable, "Model").ToString.Trim
+        nYear.Value = GetInt32Data(SysVar.TTruckTable, "ModelYear")
+        txtVin.Text = GetStrData(SysVar.TTruckTable, "Veh_Id").ToString.Trim
+        Return GetInt64Data(SysVar.TTruckTable, "TruckId")
+    End Function
+
+    ''' <summary>
     ''' Fills the screen from WORDER nOrdNum; in ADD mode clears it to a new order's defaults.
     ''' </summary>
     Private Sub LoadOrdHeadRec()

@@ -149,6 +149,8 @@ Partial Public Class EditWD
         If txtCust_Id.Text.ToString.Trim.Length = 0 Then
             nTruckId = 0
         End If
+        ' A unit of the customer's on file is taken; only a new unit adds a vehicle.
+        nTruckId = TakeTruck(nTruckId, txtCust_Id.Text, txtUnitNo, txtPlateNo, C1CMake, txtModel, C1NYear, txtVeh_Id)
 
         ' In add mode the order number is allocated at save time. The row starts with zero totals,
         ' single-space insurance fields and all tax-inclusion flags off. No lock is taken on the

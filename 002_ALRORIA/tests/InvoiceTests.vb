@@ -749,4 +749,20 @@ Public Class InvoiceTests
                    Ui.ExitProgram(m)
                End Sub)
     End Sub
+    <Fact>
+    Public Sub AnInvoiceForAVehicleOnFileTakesThatVehicle()
+        Ui.Run(Sub()
+                   Dim m As FrmMain = Ui.StartOn("SAMPLE.VDB5")
+                   Dim nInv As Long
+                   OnNewInvoice(m, "ACME", Sub(f) nInv = CLng(f.lblInvoice.Text), Sub(h)
+                                                                                       h.txtUnitNo.Text = "UNIT 1"
+                                                                                       h.txtVeh_Id.Text = "1FUJA6CV12LJ00001"
+                                                                                       h.txtPlateNo.Text = "ABC123"
+                                                                                   End Sub)
+                   Assert.Equal("1|CASCADIA", Value("SELECT TRUCKID || '|' || MODEL FROM INVOICE WHERE INVOICE = " & nInv))
+                   Assert.Equal("2", Value("SELECT COUNT(*) FROM TRUCK WHERE CUST_ID = 'ACME'"))
+                   Ui.ExitProgram(m)
+               End Sub)
+    End Sub
+
 End Class
