@@ -60,8 +60,8 @@ Public Class EMail
 
 		Me.txtEMailTo.Text = cToEmail.ToString.Trim
 		Me.txtSubject.Text = cSubject.ToString.Trim
-		' The attachment name is taken as relative to the user data folder.
-		Me.txtAttach.Text = SysFunc.ReturnUserDataPath.ToString & cAttachFile.ToString
+		' The attachment name is taken as relative to the user data folder; a blank name attaches nothing.
+		If cAttachFile.ToString.Trim.Length > 0 Then Me.txtAttach.Text = SysFunc.ReturnUserDataPath.ToString & cAttachFile.ToString
 		Me.txtMessage.Text = cMessage.ToString.Trim
 		Me.txtFrom.Text = SysVar.iUserEmail.ToString.Trim
 
@@ -135,7 +135,8 @@ Public Class EMail
 		Dim cMailFromAddress As String = ""
 		cMailFromAddress = Me.txtFrom.Text.ToString.Trim
 		Dim oMy_Message As New System.Net.Mail.MailMessage()
-		Dim oAttachData1 As System.Net.Mail.Attachment = New System.Net.Mail.Attachment(Me.txtAttach.Text.ToString.Trim)
+		Dim oAttachData1 As System.Net.Mail.Attachment = Nothing
+		If Me.txtAttach.Text.ToString.Trim.Length > 0 Then oAttachData1 = New System.Net.Mail.Attachment(Me.txtAttach.Text.ToString.Trim)
 		Dim oSMTP_Server As System.Net.Mail.SmtpClient = New System.Net.Mail.SmtpClient(strServer.ToString, 25)
 		Dim oMail_From As New System.Net.Mail.MailAddress(cMailFromAddress.ToString)
 		Dim inPos As Int32 = 0
@@ -187,7 +188,7 @@ Public Class EMail
 				.Body = Me.txtMessage.Text.ToString.Trim
 
 				'attachment
-				.Attachments.Add(oAttachData1)
+				If oAttachData1 IsNot Nothing Then .Attachments.Add(oAttachData1)
 			End With
 
 			' The stored port, SSL and login are applied only when both user name and password are
@@ -212,7 +213,7 @@ Public Class EMail
 		oMy_Message = Nothing
 		strServer = Nothing
 		cMailFromAddress = Nothing
-		oAttachData1.Dispose()
+		If oAttachData1 IsNot Nothing Then oAttachData1.Dispose()
 		oSMTP_Server = Nothing
 		oMail_From = Nothing
 		inPos = 0

@@ -853,11 +853,10 @@ Partial Public Class FrmInv
 #End Region
 
     Private Sub llEMail_LinkClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles llEMail.LinkClicked
-        Try
-            Process.Start("mailto:" & llEMail.Text.ToString.Trim)
-        Catch ex As Exception
-            MsgBox("No E-Mail program to send to " & llEMail.Text.ToString.Trim, MsgBoxStyle.Critical, "E-Mail")
-        End Try
+        ' The program's own e-mail screen, sent through the e-mail defaults.
+        Dim oMail As New EMail(llEMail.Text.ToString.Trim, " ", " ", "", "", "")
+        oMail.ShowDialog(Me)
+        oMail.Dispose()
     End Sub
 
 End Class

@@ -765,4 +765,31 @@ Public Class InvoiceTests
                End Sub)
     End Sub
 
+    <Fact>
+    Public Sub TheCustomersEMailLinkOpensTheEMailScreen()
+        Ui.Run(Sub()
+                   Dim m As FrmMain = Ui.StartOn("SAMPLE.VDB5")
+                   Dim aShown As New List(Of String)
+                   OnNewInvoice(m, "ACME", Sub(f)
+                                               ' The send goes to the server of the e-mail defaults and says how it went.
+                                               SysVar.TSysValueTable.First()
+                                               SysVar.TSysValueTable.PutString("EMailServer", "127.0.0.1")
+                                               SysVar.TSysValueTable.Post()
+                                               Ui.Answer(Function(x) TypeOf x Is EMail OrElse x.GetType().Name = "MessageBoxForm",
+                                                         Sub(x)
+                                                             aShown.Add(x.Text & " " & x.Controls.Find("txtEMailTo", True).FirstOrDefault()?.Text)
+                                                             Ui.Press(x, "OK")
+                                                             If Not TypeOf x Is EMail Then Exit Sub
+                                                             CType(x, EMail).txtFrom.Text = "shop@example.com"
+                                                             Ui.AnswerBox("OK")
+                                                             CType(x, EMail).btnEmail.PerformClick()
+                                                         End Sub)
+                                               GetType(LinkLabel).GetMethod("OnLinkClicked", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f.llEMail, {New LinkLabelLinkClickedEventArgs(f.llEMail.Links(0))})
+                                           End Sub)
+                   Assert.Equal({"E-Mail pat@example.com"}, aShown)
+                   Assert.Equal(2, Ui.Seen.Count)
+                   Ui.ExitProgram(m)
+               End Sub)
+    End Sub
+
 End Class
