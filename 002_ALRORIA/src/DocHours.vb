@@ -1,12 +1,12 @@
 ''' <summary>
-''' Employee hours (cost) entries (EMPHOURS) of invoice nDoc (cWhich "INVOICE") or work order nDoc
-''' (cWhich "WO"), opened from the Hours item of the invoice and work order screens.
+''' Employee hours (hours worked, cost) entries (EMPHOURS) of invoice nDoc (cWhich "INVOICE") or
+''' work order nDoc (cWhich "WO"), opened from the Hours item of the invoice and work order screens.
 ''' </summary>
 Public Class DocHours
     Inherits FrmTable
 
     Public Sub New(ByVal nDoc As Long, ByVal cWhich As String)
-        MyBase.New("Employee Hours", SysVar.TEmpHoursTable, "EMPHOURS_EHID", {"EHID:L:Entry No.", "EMPID:20:Employee Code", "HOURDATE:D:Date", "TOTAL:M:Labour Cost"}, "SELECT EHID, EMPID, HOURDATE, TOTAL FROM EMPHOURS WHERE " & If(cWhich.Trim.ToUpper = "WO", "ORDERNUM", "INVOICE") & " = @P ORDER BY HOURDATE, EMPID")
+        MyBase.New("Employee Hours", SysVar.TEmpHoursTable, "EMPHOURS_EHID", {"EHID:L:Entry No.", "EMPID:20:Employee Code", "HOURDATE:D:Date", "HOURS:M:Hours Worked", "TOTAL:M:Labour Cost"}, "SELECT EHID, EMPID, HOURDATE, HOURS, TOTAL FROM EMPHOURS WHERE " & If(cWhich.Trim.ToUpper = "WO", "ORDERNUM", "INVOICE") & " = @P ORDER BY HOURDATE, EMPID")
         SetParent(If(cWhich.Trim.ToUpper = "WO", "ORDERNUM", "INVOICE"), nDoc.ToString)
         nRight = If(cWhich.Trim.ToUpper = "WO", 10, 6)
         cTitle = If(cWhich.Trim.ToUpper = "WO", "Work Order ", "Invoice ") & nDoc & " Employee Hours"

@@ -203,8 +203,8 @@ Partial Public Class FrmWO
     End Sub
 
     ''' <summary>
-    ''' Creates an invoice from work order nWO: the header, its labour and part lines as stored and
-    ''' its totals. Stock was already taken out when the parts went on the work order. The order is
+    ''' Creates an invoice from work order nWO: the header, its labour and part lines as stored, its
+    ''' totals and its employee hours. Stock was already taken out when the parts went on the work order. The order is
     ''' marked with the invoice number and the invoice with the order number. Returns the invoice
     ''' number, or 0 when the order is not on file.
     ''' </summary>
@@ -296,6 +296,19 @@ Partial Public Class FrmWO
                 SysVar.TInvPartTable.Post()
                 SysVar.TInvPartTable.Unlock(SysVar.TInvPartTable.CurrentRow.RowId)
                 SysVar.TWOPartTable.Next()
+            Loop
+        End If
+
+        ' The hours entered on the order follow it onto the invoice.
+        SysVar.TEmpHoursTable.ActiveIndex = "EMPHOURS_ORDERNUM"
+        If SysVar.TEmpHoursTable.Find("ORDERNUM:" & nWO, "EMPHOURS_ORDERNUM", False, False) Then
+            Do While DBFOpen.GetInt64Data(SysVar.TEmpHoursTable, "OrderNum") = nWO And Not SysVar.TEmpHoursTable.EndOfTable
+                If DBFOpen.LockRecord(SysVar.TEmpHoursTable, "Employee Hours Record") Then
+                    SysVar.TEmpHoursTable.PutInt64("Invoice", nInv)
+                    SysVar.TEmpHoursTable.Post()
+                    SysVar.TEmpHoursTable.Unlock(SysVar.TEmpHoursTable.CurrentRow.RowId)
+                End If
+                SysVar.TEmpHoursTable.Next()
             Loop
         End If
 

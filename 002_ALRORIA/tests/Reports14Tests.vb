@@ -327,4 +327,36 @@ Public Class Reports14Tests
                    Ui.ExitProgram(m)
                End Sub)
     End Sub
+    ''' <summary>Hours entered on a work order's Hours screen go onto its invoice; the hours list totals them.</summary>
+    <Fact>
+    Public Sub TheHoursListTotalsTheHoursOfAnInvoicedWorkOrder()
+        Ui.Run(Sub()
+                   Dim m As FrmMain = Ui.StartOn("SAMPLE.VDB5")
+                   Ui.Answer(Of FrmWO)(Sub(w)
+                                           WorkOrderTests.NewOrder(w, "BAKER")
+                                           Ui.Answer(Of DocHours)(Sub(d)
+                                                                      For Each a() As String In {({"MECH1", "2.5"}), ({"MECH2", "1.25"})}
+                                                                          Ui.Answer(Of EditTable)(Sub(ed)
+                                                                                                      ed.Controls.Find("ctlEMPID", True)(0).Text = a(0)
+                                                                                                      CType(ed.Controls.Find("ctlHOURDATE", True)(0), DateTimePicker).Checked = True
+                                                                                                      ed.Controls.Find("ctlHOURS", True)(0).Text = a(1)
+                                                                                                      ed.btnSave.PerformClick()
+                                                                                                  End Sub)
+                                                                          d.btnAdd.PerformClick()
+                                                                      Next
+                                                                      d.BtnExit.PerformClick()
+                                                                  End Sub)
+                                           w.mnuWOHours.PerformClick()
+                                           Ui.AnswerBox("Yes")
+                                           Ui.AnswerBox("No")
+                                           w.mnuWOToInvoice.PerformClick()
+                                           w.mnuWOExit.PerformClick()
+                                       End Sub)
+                   m.mnuWorkOrder.PerformClick()
+                   Dim cText As String = Preview(m, "mnuReportsHoursList", 0, "")
+                   Assert.Matches("TAYLOR MECHANIC BAKER CO 2\.50 ", cText)
+                   Assert.Matches("INVOICE TOTALS: +3\.75 [^$]*GRAND TOTALS: +3\.75 ", cText)
+                   Ui.ExitProgram(m)
+               End Sub)
+    End Sub
 End Class

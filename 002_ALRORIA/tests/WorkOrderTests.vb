@@ -14,7 +14,7 @@ Public Class WorkOrderTests
     End Sub
 
     ''' <summary>Opens a new work order for BAKER with a two-line request, from the work-order screen.</summary>
-    Private Shared Sub NewOrder(ByVal w As FrmWO, ByVal cCust As String)
+    Friend Shared Sub NewOrder(ByVal w As FrmWO, ByVal cCust As String)
         Ui.Answer(Of EditWD)(Sub(d)
                                  d.txtCust_Id.Text = cCust
                                  d.txtCompany.Text = cCust & " CO"
