@@ -150,12 +150,7 @@ Public Class ReceiptsTests
                    Assert.Equal(105.0, CDbl(dt.Rows(0)(2)))
 
                    Ui.Answer(Of APPay)(Sub(f)
-                                           f.txtVendor.Text = "PARTSRUS"
-                                           Assert.True(Leave(f.txtVendor))
-                                           f.CmbPayType.Text = "CHEQUE"
-                                           f.C1NAmount.Value = 105.0
-                                           f.btnDistribute.PerformClick()
-                                           f.btnPayAll.PerformClick()
+                                           PayByCheque(f, "PARTSRUS", 105.0)
                                            Box("Yes")
                                            Box("Yes")
                                            Ui.Answer(Of PrApRec)(Sub(p)
@@ -190,6 +185,15 @@ Public Class ReceiptsTests
                    Assert.Equal("DUE", dt.Rows(0)(2).ToString.Trim)
                    Ui.ExitProgram(m)
                End Sub)
+    End Sub
+    ''' <summary>Payables payments: a cheque for the amount applied to the vendor's invoices, ready to print.</summary>
+    Friend Shared Sub PayByCheque(ByVal f As APPay, ByVal cVendor As String, ByVal nAmount As Double)
+        f.txtVendor.Text = cVendor
+        Assert.True(Leave(f.txtVendor))
+        f.CmbPayType.Text = "CHEQUE"
+        f.C1NAmount.Value = nAmount
+        f.btnDistribute.PerformClick()
+        f.btnPayAll.PerformClick()
     End Sub
     ''' <summary>Sets the EditTable boxes named in "COLUMN=value" pairs.</summary>
     Private Shared Sub Fill(ByVal ed As Form, ByVal ParamArray kv() As String)

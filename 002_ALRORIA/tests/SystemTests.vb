@@ -369,22 +369,49 @@ Public Class SystemTests
         Ui.Run(Sub()
                    Dim m As FrmMain = Ui.StartOn("SAMPLE.VDB5")
                    ' As the first cheque printed leaves it in the data folder.
-                   IO.File.Copy(IO.Path.Combine(Application.StartupPath, "CHEQ_VSI.XML"), SysVar.iDataFilePath & "CHEQ_VSI.XML")
-                   Dim cOut As String = Ui.NewFolder() & "CHEQ_NEW.XML"
-                   Dim nReports As Integer
+                   Dim cFile As String = SysVar.iDataFilePath & "CHEQ_VSI.XML"
+                   IO.File.Copy(IO.Path.Combine(Application.StartupPath, "CHEQ_VSI.XML"), cFile)
+                   Dim nReports As Integer, nPreview As Double
                    Ui.Answer(Of FrmDesign)(Sub(f)
                                                nReports = f._list.Items.Count
+                                               ' A click inside the cheque date's box, then its Left half an inch on in the grid.
+                                               Dim nDpi As Single = f._c1rd.CreateGraphics().DpiX
+                                               For Each cOn In {"OnMouseDown", "OnMouseUp"}
+                                                   GetType(C1.Win.C1ReportDesigner.C1ReportDesigner).GetMethod(cOn, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f._c1rd, {New MouseEventArgs(MouseButtons.Left, 1, CInt(9700 * nDpi / 1440), CInt(850 * nDpi / 1440), 0)})
+                                               Next
+                                               Assert.Equal("Field Properties", f._lblPropGrid.Text)
+                                               Dim gi As GridItem = f._ppg.SelectedGridItem.Parent.GridItems("Left")
+                                               gi.GetType().GetMethod("SetValue").Invoke(gi, {"9220", Nothing})
+                                               GetType(ToolBar).GetMethod("OnButtonClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f._tb, {New ToolBarButtonClickEventArgs(f._btnPreview)})
+                                               nPreview = f._c1r.Fields("CHEQUEDATE").Left
                                                Ui.Answer(Function(d) d.Text = "Save Report Definition File",
                                                          Sub(d)
-                                                             AllOf(Of ComboBox)(d).First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = cOut
+                                                             AllOf(Of ComboBox)(d).First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = cFile
                                                              Ui.Press(d, "Save")
                                                          End Sub)
+                                               Ui.AnswerBox("OK")
                                                f.SaveFile()
                                                f.Close()
                                            End Sub)
                    m.mnuSystemChequelayout.PerformClick()
                    Assert.True(nReports > 0)
-                   Assert.Contains("CHEQUE_DATE", IO.File.ReadAllText(cOut.Replace("\", "/")))
+                   Assert.Equal(9220.0, nPreview)
+                   Dim cXml As String = IO.File.ReadAllText(cFile.Replace("\", "/"))
+                   Assert.Contains("PaperWidth=""12240"" PaperHeight=""15840""", cXml)
+                   Assert.Contains("Name=""CHEQUEDATE"" Text=""CHEQUE DATE"" Left=""9220"" Top=""700"" Width=""2400"" Height=""300""", cXml)
+
+                   ' The next cheque takes the date from where it was moved.
+                   Exec("INSERT INTO PAYABLE (PAYID, Vendor, InvoiceNum, InvDate, DueDate, ApCode, Amount, Total, Amt_Paid, OutSTand, Status) VALUES (1, 'PARTSRUS', 'A-1', '2024-03-01', '2024-03-01', 'PARTS', 105, 105, 0, 105, 'DUE')")
+                   Dim nCheque As Double
+                   Ui.Answer(Of APPay)(Sub(f)
+                                           ReceiptsTests.PayByCheque(f, "PARTSRUS", 105.0)
+                                           Ui.AnswerBox("No")
+                                           f.btnCheque.PerformClick()
+                                           nCheque = f.C1RepCheq.Fields("CHEQUEDATE").Left
+                                           f.BtnExit.PerformClick()
+                                       End Sub)
+                   m.mnuPayablesPayments.PerformClick()
+                   Assert.Equal(9220.0, nCheque)
                    Ui.ExitProgram(m)
                End Sub)
     End Sub

@@ -47,7 +47,6 @@ Namespace C1.C1Report
         Inherits Component
         Implements ISupportInitialize
 
-        Private _xml As String = ""
         Public Property ReportName As String = ""
         Public Property ReportDefinition As String
         Public Property DisposeC1Document As Boolean
@@ -79,7 +78,6 @@ Namespace C1.C1Report
         End Sub
 
         Private Sub FromXml(r As XmlElement)
-            _xml = r.OuterXml
             ReportName = r.GetAttribute("Name")
             Dim num = Function(e As XmlElement, a As String, d As Double) If(e.HasAttribute(a), Double.Parse(e.GetAttribute(a), Globalization.CultureInfo.InvariantCulture), d)
             PaperWidth = num(r, "PaperWidth", 12240) : PaperHeight = num(r, "PaperHeight", 15840)
@@ -92,20 +90,31 @@ Namespace C1.C1Report
             Next
         End Sub
 
+        ''' Takes the other report as it stands, edits included.
         Public Sub CopyFrom(other As C1Report)
+            Dim sb As New System.Text.StringBuilder
+            Using w = XmlWriter.Create(sb)
+                other.Save(w)
+            End Using
             Dim d As New XmlDocument
-            d.LoadXml(other._xml)
+            d.LoadXml(sb.ToString())
             FromXml(d.DocumentElement)
         End Sub
 
+        ''' Writes the report as Load reads it.
         Public Sub Save(w As XmlWriter)
+            Dim inv = Globalization.CultureInfo.InvariantCulture
             w.WriteStartElement("Report")
             w.WriteAttributeString("Name", ReportName)
+            w.WriteAttributeString("PaperWidth", PaperWidth.ToString(inv)) : w.WriteAttributeString("PaperHeight", PaperHeight.ToString(inv))
+            w.WriteAttributeString("Landscape", Landscape.ToString())
             For Each f In Fields
                 w.WriteStartElement("Field")
                 w.WriteAttributeString("Name", f.Name) : w.WriteAttributeString("Text", f.Text)
-                w.WriteAttributeString("Left", f.Left.ToString(Globalization.CultureInfo.InvariantCulture))
-                w.WriteAttributeString("Top", f.Top.ToString(Globalization.CultureInfo.InvariantCulture))
+                w.WriteAttributeString("Left", f.Left.ToString(inv)) : w.WriteAttributeString("Top", f.Top.ToString(inv))
+                w.WriteAttributeString("Width", f.Width.ToString(inv)) : w.WriteAttributeString("Height", f.Height.ToString(inv))
+                w.WriteAttributeString("Font", f.Font.Name) : w.WriteAttributeString("FontSize", f.Font.Size.ToString(inv))
+                w.WriteAttributeString("Bold", f.Font.Bold.ToString())
                 w.WriteEndElement()
             Next
             w.WriteEndElement()
@@ -121,7 +130,7 @@ Namespace C1.C1Report
                     g.DrawImage(img, r)
                 ElseIf Not String.IsNullOrEmpty(f.Text) Then
                     Using fn = f.Font.ToFont(), b As New SolidBrush(f.ForeColor)
-                        g.DrawString(f.Text, fn, b, r)
+                        C1.C1Preview.RenderObject.DrawString(g, f.Text, fn, b, r, StringFormat.GenericDefault)
                     End Using
                 End If
             Next
@@ -142,7 +151,7 @@ Namespace C1.C1Report
                 pd.DefaultPageSettings.PaperSize = New PaperSize(ReportName, CInt(PaperWidth / 14.4), CInt(PaperHeight / 14.4))
                 pd.PrintController = New StandardPrintController
                 AddHandler pd.PrintPage, Sub(s, e)
-                                             e.Graphics.TranslateTransform(-e.PageSettings.HardMarginX, -e.PageSettings.HardMarginY)
+                                             e.Graphics.TranslateTransform(-e.PageSettings.HardMarginX / 100.0F, -e.PageSettings.HardMarginY / 100.0F)
                                              DrawPage(e.Graphics)
                                          End Sub
                 Return pd
