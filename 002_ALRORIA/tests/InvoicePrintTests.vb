@@ -1,8 +1,62 @@
 ''' <summary>
 ''' The main menu's Print Invoice: the quick search finds an invoice made through the invoice
-''' screen and hands it to the invoice print screen.
+''' screen and hands it to the invoice print screen, whose Print prints it.
 ''' </summary>
 Public Class InvoicePrintTests
+
+    ''' <summary>
+    ''' Presses print, which prints to the machine's default printer, a CUPS-PDF queue (README), and returns the
+    ''' words of the new PDF file holding cWord with their boxes in points, as pdftotext -bbox reads them; a
+    ''' page is an entry "" at its size.
+    ''' </summary>
+    Friend Shared Function Printed(ByVal print As Action, ByVal cWord As String) As List(Of KeyValuePair(Of String, Drawing.RectangleF))
+        Dim cDir As String = "/var/spool/cups-pdf/" & Environment.UserName
+        Dim aOld() As String = If(IO.Directory.Exists(cDir), IO.Directory.GetFiles(cDir), {})
+        print()
+        For nTry As Integer = 1 To 60
+            For Each cFile As String In If(IO.Directory.Exists(cDir), IO.Directory.GetFiles(cDir), {}).Except(aOld)
+                Dim p As Process = Process.Start(New ProcessStartInfo("pdftotext", "-bbox """ & cFile & """ -") With {.UseShellExecute = False, .RedirectStandardOutput = True})
+                Dim aWords As New List(Of KeyValuePair(Of String, Drawing.RectangleF))
+                For Each mt As Text.RegularExpressions.Match In Text.RegularExpressions.Regex.Matches(p.StandardOutput.ReadToEnd(), "<(?:page width|word xMin)=""([\d.]+)"" (?:height|yMin)=""([\d.]+)""(?: xMax=""([\d.]+)"" yMax=""([\d.]+)"">([^<]*))?")
+                    Dim n() As Single = Enumerable.Range(1, 4).Select(Function(i) CSng(Val(mt.Groups(i).Value))).ToArray()
+                    aWords.Add(New KeyValuePair(Of String, Drawing.RectangleF)(mt.Groups(5).Value, If(mt.Groups(3).Success, Drawing.RectangleF.FromLTRB(n(0), n(1), n(2), n(3)), New Drawing.RectangleF(0, 0, n(0), n(1)))))
+                Next
+                p.WaitForExit()
+                If aWords.Any(Function(w) w.Key = cWord) Then Return aWords
+            Next
+            Threading.Thread.Sleep(500)
+        Next
+        Assert.Fail("No PDF printed holds " & cWord)
+        Return Nothing
+    End Function
+
+    ''' <summary>
+    ''' Print on the invoice print screen prints the invoice as its preview shows it (issue 21): on a Letter
+    ''' page, inside it, the shop, the customer, the labour line and the totals, each label and amount whole.
+    ''' </summary>
+    <Fact>
+    Public Sub APrintedInvoiceCarriesTheTextOfItsPreview()
+        Dim aWords As List(Of KeyValuePair(Of String, Drawing.RectangleF)) = Nothing
+        Ui.Run(Sub()
+                   Dim m As FrmMain = Ui.StartOn("SAMPLE.VDB5")
+                   InvoiceTests.OnNewInvoice(m, "ACME", Sub(f)
+                                                            InvoiceTests.LabourAndClose(f)
+                                                            InvoiceTests.AnswerPast(Of PrInvoice)(Sub(p)
+                                                                                                      aWords = Printed(Sub() p.btnPrint.PerformClick(), "HAULING")
+                                                                                                      p.BtnExit.PerformClick()
+                                                                                                  End Sub)
+                                                            f.mnuInvPrintInvoice.PerformClick()
+                                                        End Sub)
+                   Ui.ExitProgram(m)
+               End Sub)
+        Dim page As Drawing.RectangleF = aWords(0).Value
+        Assert.Equal(New Drawing.SizeF(612, 792), page.Size)
+        Dim cText As String = String.Join(" ", aWords.Select(Function(w) w.Key))
+        For Each cWord As String In {"SAMPLE TRUCK REPAIR", "ACME HAULING LTD", "SHOP LABOUR PER HOUR", "Total Labour:", "Invoice Total:", "$133.20"}
+            Assert.Contains(cWord, cText)
+        Next
+        Assert.All(aWords, Sub(w) Assert.True(page.Contains(w.Value), w.Key))
+    End Sub
 
     <Fact>
     Public Sub PrintInvoiceFindsTheInvoiceAndPreviewsIt()

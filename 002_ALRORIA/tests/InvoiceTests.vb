@@ -35,7 +35,7 @@ Public Class InvoiceTests
     End Sub
 
     ''' <summary>Answers the next form of type T, pressing OK on any message box (Mono's "No printers") before it.</summary>
-    Private Shared Sub AnswerPast(Of T As Form)(ByVal act As Action(Of T))
+    Friend Shared Sub AnswerPast(Of T As Form)(ByVal act As Action(Of T))
         Ui.Answer(Function(f) TypeOf f Is T OrElse f.GetType().Name = "MessageBoxForm",
                   Sub(f)
                       If TypeOf f Is T Then

@@ -91,14 +91,15 @@ Public Class Reports14Tests
     ''' <summary>
     ''' Previews the report of a Reports menu item, pressing cBoxes (captions, comma separated) on the message
     ''' boxes its form asks before the preview ("-": the form previews as it opens); returns the body text
-    ''' and the document's pages.
+    ''' and the document's pages, and hands the document to see.
     ''' </summary>
-    Private Shared Function Preview(ByVal m As FrmMain, ByVal cMenu As String, ByRef nPages As Integer, ByVal cBoxes As String) As String
+    Private Shared Function Preview(ByVal m As FrmMain, ByVal cMenu As String, ByRef nPages As Integer, ByVal cBoxes As String, Optional ByVal see As Action(Of C1PrintDocument) = Nothing) As String
         Dim cText As String = Nothing
         Dim nP As Integer = 0
         Dim look As Action = Sub() Ui.Answer(Of PreviewNew)(Sub(p)
                                                                 nP = p.C1PInv.Document.PageCount
                                                                 cText = DocText(p.C1PInv.Document)
+                                                                If see IsNot Nothing Then see(p.C1PInv.Document)
                                                                 p.btnExit.PerformClick()
                                                             End Sub)
         If cBoxes = "-" Then
@@ -150,6 +151,35 @@ Public Class Reports14Tests
                End Sub)
         Assert.True(nPages >= 1)
         Assert.Contains(cExpect, cText)
+    End Sub
+
+    ''' <summary>
+    ''' The list reports whose columns are set wider in all than the page leaves them are previewed with their
+    ''' tables narrowed to the page: nothing is drawn past the right margin (issue 21).
+    ''' </summary>
+    <Theory>
+    <InlineData("mnuReportsInvoiceListByCustomerUnit")>
+    <InlineData("mnuReportsInvoicePaidListByCustomer")>
+    <InlineData("mnuReportsOutInvoicebyCust")>
+    <InlineData("mnuReportsTableCustomer")>
+    <InlineData("mnuPayablesReportsPaidList")>
+    Public Sub ReportTablesStayInsideThePage(ByVal cMenu As String)
+        Dim nRight, nMargin As Integer
+        Ui.Run(Sub()
+                   Dim m As FrmMain = Ui.StartOn("SAMPLE.VDB5")
+                   MakeInvoices(m, {"ACME", "ACME HAULING LTD", "SHOP", "C"})
+                   Preview(m, cMenu, 0, "", Sub(doc)
+                                                Using bmp As Drawing.Bitmap = doc.RenderPage(0, 72)
+                                                    nMargin = CInt(bmp.Width - doc.PageLayout.PageSettings.RightMargin.Inches * 72)
+                                                    nRight = bmp.Width - 1
+                                                    While Enumerable.Range(0, bmp.Height).All(Function(y) bmp.GetPixel(nRight, y).GetBrightness() > 0.5)
+                                                        nRight -= 1
+                                                    End While
+                                                End Using
+                                            End Sub)
+                   Ui.ExitProgram(m)
+               End Sub)
+        Assert.InRange(nRight, nMargin - 36, nMargin + 1)
     End Sub
 
     ''' <summary>Leaves a field as the user does: its Leave and Validating handlers run; False when refused.</summary>

@@ -263,4 +263,32 @@ Public Class WorkOrderTests
                    Ui.ExitProgram(m)
                End Sub)
     End Sub
+
+    ''' <summary>
+    ''' The work order request, printed from its preview, shows the customer and vehicle block once, under the
+    ''' CUSTOMER INFORMATION band: the rows its table repeats on later pages stand once on the first (issue 21).
+    ''' </summary>
+    <Fact>
+    Public Sub TheWorkOrderRequestShowsTheCustomerOnce()
+        Dim aWords As List(Of KeyValuePair(Of String, Drawing.RectangleF)) = Nothing
+        Ui.Run(Sub()
+                   Dim m As FrmMain = Ui.StartOn("SAMPLE.VDB5")
+                   Ui.Answer(Of FrmWO)(Sub(w)
+                                           NewOrder(w, "BAKER")
+                                           Ui.Answer(Of PrWO)(Sub(p) p.btnPreview.PerformClick())
+                                           Ui.Answer(Of PreviewNew)(Sub(p)
+                                                                        aWords = InvoicePrintTests.Printed(Sub() p.C1PInv.ToolBars.File.Print.PerformClick(), "SHELBYVILLE,")
+                                                                        p.Close()
+                                                                    End Sub)
+                                           Ui.Answer(Of PrWO)(Sub(p) p.BtnExit.PerformClick())
+                                           w.mnuWOPrintWORequest.PerformClick()
+                                           w.mnuWOExit.PerformClick()
+                                       End Sub)
+                   m.mnuWorkOrder.PerformClick()
+                   Ui.ExitProgram(m)
+               End Sub)
+        Dim aAttn = aWords.Where(Function(w) w.Key = "Attn:").ToList()
+        Assert.Single(aAttn)
+        Assert.True(aAttn(0).Value.Top > aWords.First(Function(w) w.Key = "INFORMATION").Value.Bottom)
+    End Sub
 End Class

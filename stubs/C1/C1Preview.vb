@@ -383,8 +383,13 @@ Namespace C1.C1Preview
             If s.MeasureTrailingSpaces Then f.FormatFlags = f.FormatFlags Or StringFormatFlags.MeasureTrailingSpaces
             Return f
         End Function
-        ' Text is measured and drawn in pixels (inches times the resolution), which every GDI+ keeps right.
+        ' Text is measured and drawn in pixels of the measuring bitmap (inches times its resolution), the
+        ' size Mono's GDI+ gives fonts on every surface; drawing scales them to the surface's own units per
+        ' inch: its DpiX, or TextDpi where that differs (Mono's printer surface places text in points).
+        ' Scaled text runs a little wider or narrower than measured: a line measured whole is drawn
+        ' unbroken, and no text is clipped (the printer surface would clip it away).
         Private Shared ReadOnly Px As Graphics = Graphics.FromImage(New Bitmap(1, 1))
+        <ThreadStatic> Friend Shared TextDpi As Single
         Friend Shared Function MeasureString(text As String, f As Font, width As Double, fmt As StringFormat) As SizeF
             Dim sz = Px.MeasureString(text, f, New SizeF(CSng(Math.Max(width, 0.01) * Px.DpiX), 100000), fmt)
             Return New SizeF(sz.Width / Px.DpiX, sz.Height / Px.DpiY)
@@ -392,18 +397,23 @@ Namespace C1.C1Preview
         Friend Shared Sub DrawString(g As Graphics, text As String, f As Font, b As Brush, r As RectangleF, fmt As StringFormat)
             Dim pts = {r.Location, New PointF(r.Right, r.Bottom)}
             g.Transform.TransformPoints(pts)
-            Dim st = g.Save(), kx = g.DpiX, ky = g.DpiY
+            Dim st = g.Save(), kx = Px.DpiX, ky = Px.DpiY, n, lines As Integer
+            Dim box As New RectangleF(pts(0).X * kx, pts(0).Y * ky, (pts(1).X - pts(0).X) * kx, (pts(1).Y - pts(0).Y) * ky)
+            Px.MeasureString(text, f, New SizeF(Math.Max(box.Width, 1), 100000), fmt, n, lines)
             g.ResetTransform()
             g.PageUnit = GraphicsUnit.Pixel
-            g.DrawString(text, f, b, New RectangleF(pts(0).X * kx, pts(0).Y * ky, (pts(1).X - pts(0).X) * kx, (pts(1).Y - pts(0).Y) * ky), fmt)
+            g.ScaleTransform(If(TextDpi > 0, TextDpi, g.DpiX) / kx, If(TextDpi > 0, TextDpi, g.DpiY) / ky)
+            Using one As New StringFormat(fmt) With {.FormatFlags = fmt.FormatFlags Or StringFormatFlags.NoClip Or If(lines = 1, StringFormatFlags.NoWrap, 0)}
+                g.DrawString(text, f, b, box, one)
+            End Using
             g.Restore(st)
         End Sub
         Friend Shared Function MeasureText(g As Graphics, text As String, s As Style, width As Double) As SizeF
             If String.IsNullOrEmpty(text) Then text = " "
             Using f = s.Font
-                ' Text drawn at a page's resolution runs a little wider than measured here, so the
-                ' room is measured narrower and given a little more height, lest lines be cut.
-                Dim sz = MeasureString(text, f, width * 0.95, TextFormat(s))
+                ' Text drawn at a page's resolution runs a little wider or narrower than measured here
+                ' (DrawString keeps its lines), so it is given a little more height.
+                Dim sz = MeasureString(text, f, width, TextFormat(s))
                 Return New SizeF(sz.Width, CSng(sz.Height * s.LineSpacing / 100 + f.GetHeight(Px) / Px.DpiY * 0.15))
             End Using
         End Function
@@ -680,6 +690,12 @@ Namespace C1.C1Preview
                     Next
                 End If
             Next
+            ' A column sized to its content keeps that width where other free columns take up the rest.
+            If Enumerable.Range(0, n).Any(Function(c) free(c) AndAlso Cols(c).SizingMode <> TableSizingModeEnum.Auto) Then
+                For c = 0 To n - 1
+                    free(c) = free(c) AndAlso Cols(c).SizingMode <> TableSizingModeEnum.Auto
+                Next
+            End If
             Dim tableAuto = Width.IsAuto OrElse ColumnSizingMode = TableSizingModeEnum.Auto
             Dim target = If(Width.IsSet AndAlso Not Width.IsAuto, Width.Resolve(avail), avail)
             Dim fixedSum = Enumerable.Range(0, n).Where(Function(c) Not free(c)).Sum(Function(c) w(c))
@@ -695,6 +711,11 @@ Namespace C1.C1Preview
                     If free(c) Then w(c) *= k
                 Next
             End If
+            ' Columns set wider in all than the table are narrowed alike to fit it.
+            Dim total = w.Sum()
+            For c = 0 To n - 1
+                If total > target Then w(c) *= target / total
+            Next
             Return w
         End Function
 
@@ -747,7 +768,7 @@ Namespace C1.C1Preview
                 If isFirst Then b.BreakBefore = BreakBefore = BreakEnum.Page : b.Numbering = PageNumberingChange
                 If _groups.Any(Function(gp) gp.PageHeader AndAlso row >= gp.Start AndAlso row < gp.Start + gp.Count) Then
                     header.Add(New Band With {.Height = h(r), .Draw = Sub(gr, x0, y0, ctx) DrawRow(gr, row, x0 + dx, y0, xs, h, ctx)})
-                Else
+                ElseIf header.Count > 0 Then
                     b.Header = header
                 End If
                 result.Add(b)
@@ -1054,10 +1075,18 @@ Namespace C1.C1Preview
             AddHandler pd.BeginPrint, Sub(s, e)
                                           If Not _generated Then Generate()
                                           i = 0
+                                          ' Mono's printer surface takes its paper and orientation from the default page settings.
+                                          Dim ps = Pages(0).Layout.PageSettings
+                                          Dim paper = pd.PrinterSettings.PaperSizes.Cast(Of PaperSize)().FirstOrDefault(Function(p) p.Kind = ps.PaperKind)
+                                          If paper IsNot Nothing Then pd.DefaultPageSettings.PaperSize = paper
+                                          pd.DefaultPageSettings.Landscape = ps.Landscape
                                       End Sub
             AddHandler pd.QueryPageSettings, Sub(s, e) If i < Pages.Count Then e.PageSettings.Landscape = Pages(i).Layout.PageSettings.Landscape
             AddHandler pd.PrintPage, Sub(s, e)
+                                         ' A printer's page, not a preview's, takes its text in points.
+                                         RenderObject.TextDpi = If(pd.PrintController.IsPreview, 0, 72)
                                          DrawPage(e.Graphics, i, -e.PageSettings.HardMarginX / 100, -e.PageSettings.HardMarginY / 100)
+                                         RenderObject.TextDpi = 0
                                          i += 1
                                          e.HasMorePages = i < Pages.Count
                                      End Sub
