@@ -11,7 +11,7 @@ Public Class ReceiptsTests
     End Function
 
     ''' <summary>Leaves a field as the user does: its Leave and Validating handlers run.</summary>
-    Private Shared Function Leave(ByVal c As Control) As Boolean
+    Friend Shared Function Leave(ByVal c As Control) As Boolean
         Dim ce As New System.ComponentModel.CancelEventArgs
         GetType(Control).GetMethod("OnLeave", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
         GetType(Control).GetMethod("OnValidating", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, {ce})

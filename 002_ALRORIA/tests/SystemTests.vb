@@ -14,7 +14,7 @@ Public Class SystemTests
     End Function
 
     ''' <summary>Writes rows the sample does not hold (transactions linked to a code).</summary>
-    Private Shared Sub Exec(ByVal cSql As String)
+    Friend Shared Sub Exec(ByVal cSql As String)
         Dim iconn As New VistaDBConnection With {.ConnectionString = DBFOpen.ConStr("W")}
         iconn.Open()
         Dim iCmd As New VistaDBCommand(cSql, iconn)
@@ -486,6 +486,21 @@ Public Class SystemTests
                    Assert.Equal(4, Ui.Seen.Count)
                    Assert.Equal("2|1|1|1", Q("SELECT (SELECT COUNT(*) FROM TRUCK WHERE CUST_ID = 'ACME') || '|' || (SELECT COUNT(*) FROM STAFF WHERE ID = 'MECH1') || '|' || " &
                                              "(SELECT COUNT(*) FROM LABOUR WHERE LABNO = 'OIL') || '|' || (SELECT COUNT(*) FROM PARTCAT WHERE CATCODE = 'BRAKES')"))
+                   Ui.ExitProgram(m)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub PartsDefaultsShowTheCaptionOfTheirCheckBox()
+        Ui.Run(Sub()
+                   Dim m As FrmMain = Ui.StartOn("SAMPLE.VDB5")
+                   Ui.Answer(Of PartDefault)(Sub(f)
+                                                 Dim l As Control = f.tlpFields.Controls(0)
+                                                 Assert.Equal("Purchase Orders go to Payables", l.Text)
+                                                 Assert.InRange(l.Bottom, 1, f.tlpFields.ClientSize.Height)
+                                                 f.btnCancel.PerformClick()
+                                             End Sub)
+                   m.mnuSystemPartsDefault.PerformClick()
                    Ui.ExitProgram(m)
                End Sub)
     End Sub

@@ -106,11 +106,12 @@ Namespace C1.Win.C1Input
             Return "90#LA?a&C".IndexOf(c) >= 0
         End Function
 
-        ' The text without the mask's literal characters.
-        Private Function RawText() As String
-            If Mask = "" Then Return Text
+        ' The text (or t) without the mask's literal characters.
+        Private Function RawText(Optional t As String = Nothing) As String
+            t = If(t, Text)
+            If Mask = "" Then Return t
             Dim lits = Mask.Where(Function(c) Not IsSlot(c)).ToArray()
-            Return New String(Text.Where(Function(c) Array.IndexOf(lits, c) < 0).ToArray())
+            Return New String(t.Where(Function(c) Array.IndexOf(lits, c) < 0).ToArray())
         End Function
 
         Private Function ApplyMask(raw As String) As String
@@ -140,7 +141,7 @@ Namespace C1.Win.C1Input
         ''' Formats a value for showing.
         Protected Overridable Function FormatValue(v As Object) As String
             If v Is Nothing OrElse IsDBNull(v) Then Return ""
-            Return ApplyMask(v.ToString())
+            Return ApplyMask(RawText(v.ToString()))
         End Function
 
         Public Property Value As Object
@@ -170,7 +171,7 @@ Namespace C1.Win.C1Input
                 _value = If(EmptyAsNull, DBNull.Value, EmptyValue())
             Else
                 Try
-                    _value = ParseText(If(Mask = "", raw, If(MaskInfo.SaveLiterals, Text, raw)))
+                    _value = ParseText(If(_editMask <> "" AndAlso MaskInfo.SaveLiterals, Text, raw))
                 Catch ex As FormatException
                     Return
                 End Try
