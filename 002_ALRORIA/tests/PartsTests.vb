@@ -483,4 +483,22 @@ Public Class PartsTests
                    Ui.ExitProgram(m)
                End Sub)
     End Sub
+
+    <Fact>
+    Public Sub ChoosingACategoryListsItsPartsAndTheBlankEntryListsAll()
+        Ui.Run(Sub()
+                   Dim m As FrmMain = Ui.StartOn("SAMPLE.VDB5")
+                   Dim aRows As New List(Of Integer)
+                   Ui.Answer(Of FrmParts)(Sub(f)
+                                              f.C1CPartCat.SelectedIndex = f.C1CPartCat.FindStringExact(SysFunc.FillInSpace("ELECTRIC", 20))
+                                              aRows.Add(f.DbGPart.Rows.Count)
+                                              f.C1CPartCat.SelectedIndex = 0
+                                              aRows.Add(f.DbGPart.Rows.Count)
+                                              f.BtnExit.PerformClick()
+                                          End Sub)
+                   m.mnuPartsInventory.PerformClick()
+                   Assert.Equal({1, 5}, aRows)
+                   Ui.ExitProgram(m)
+               End Sub)
+    End Sub
 End Class

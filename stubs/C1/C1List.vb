@@ -152,6 +152,12 @@ Namespace C1.Win.C1List
             End Get
         End Property
 
+        ' Mono's ComboBox raises TextChanged only from its edit box, which a drop-down list has not.
+        Protected Overrides Sub OnSelectedIndexChanged(e As EventArgs)
+            MyBase.OnSelectedIndexChanged(e)
+            If DropDownStyle = ComboBoxStyle.DropDownList Then OnTextChanged(EventArgs.Empty)
+        End Sub
+
         ' The box shows the first column; the open list shows every column.
         Protected Overrides Sub OnDrawItem(e As DrawItemEventArgs)
             e.DrawBackground()
