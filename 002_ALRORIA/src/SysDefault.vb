@@ -77,7 +77,7 @@ Public Class SysDefault
                 c = t
             End If
             c.Name = "ctl" & a(0)
-            tlpFields.Controls.Add(New Label With {.Text = a(2), .AutoSize = True, .Anchor = AnchorStyles.Left})
+            tlpFields.Controls.Add(New Label With {.Text = a(2), .AutoSize = True, .Anchor = AnchorStyles.Left Or AnchorStyles.Top})
             tlpFields.Controls.Add(c)
             ToolTip.SetToolTip(c, a(3))
             aCtl.Add(c)
