@@ -130,4 +130,17 @@ Public Class StartTests
                    Ui.ExitProgram(m)
                End Sub)
     End Sub
+
+    <Fact>
+    Public Sub TheMainToolbarButtonsCanBeSeen()
+        Ui.Run(Sub()
+                   Dim m As FrmMain = Ui.StartOn("Repair.VDB5")
+                   For Each b As ToolStripItem In m.TSMenu.Items
+                       Dim bmp As New System.Drawing.Bitmap(b.Image)
+                       ' More than one colour: the image is not wholly blank.
+                       Assert.True(Enumerable.Range(0, bmp.Width * bmp.Height).Select(Function(i) bmp.GetPixel(i Mod bmp.Width, i \ bmp.Width)).Distinct().Count() > 1, b.Name)
+                   Next
+                   Ui.ExitProgram(m)
+               End Sub)
+    End Sub
 End Class
