@@ -463,4 +463,24 @@ Public Class ReceiptsTests
                    Ui.ExitProgram(m)
                End Sub)
     End Sub
+
+    ''' <summary>
+    ''' Receipts opened with no customer closes with Exit: the phone box, holding the shop's area code,
+    ''' is not looked up, as it was not left (Mono validates every field of a closing form).
+    ''' </summary>
+    <Fact>
+    Public Sub AnEmptyReceiptsScreenClosesWithExit()
+        Ui.Run(Sub()
+                   Dim m As FrmMain = Ui.StartOn("SAMPLE.VDB5")
+                   Ui.Answer(Of PayInv)(Sub(f)
+                                            Ui.Answer(Function(d) True, Sub(d)
+                                                                            Assert.IsNotType(Of LookCust)(d)
+                                                                            Ui.Press(d, "OK")
+                                                                        End Sub)
+                                            f.BtnExit.PerformClick()
+                                        End Sub)
+                   m.mnuReceiptsApplyPayments.PerformClick()
+                   Ui.ExitProgram(m)
+               End Sub)
+    End Sub
 End Class

@@ -179,9 +179,18 @@ Namespace C1.Win.C1Input
             If reformat Then MyBase.Text = FormatValue(_value)
         End Sub
 
+        ' Mono's form validates every box when it closes; as on Windows, a box is validated when it is left.
+        Private _left As Boolean
+
+        Protected Overrides Sub OnLeave(e As EventArgs)
+            _left = True
+            MyBase.OnLeave(e)
+        End Sub
+
         Protected Overrides Sub OnValidating(e As CancelEventArgs)
             Commit(True)
-            MyBase.OnValidating(e)
+            If _left Then MyBase.OnValidating(e)
+            _left = False
         End Sub
 
         Protected Overrides Sub OnTextChanged(e As EventArgs)
