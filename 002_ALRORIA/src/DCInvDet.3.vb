@@ -28,6 +28,7 @@ Partial Public Class DCInvDet
         ToolTip.SetToolTip(btnCancel, "Cancel and Exit - nothing is saved")
         For Each n As C1.Win.C1Input.C1NumericEdit In New C1.Win.C1Input.C1NumericEdit() {C1NPartsAdj, C1NLabourAdj, C1NSuppliesAdj, C1NPstAdj, C1NGstAdj, C1NOTax1Adj, C1NOTax2Adj, C1NTotAdj}
             n.Value = 0
+            n.Enabled = True
         Next
         C1NTotAdj.Enabled = False
         C1DTransDate.Value = SysVar.dPostDate.Date

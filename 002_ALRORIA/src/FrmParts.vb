@@ -122,7 +122,7 @@ Public Class FrmParts
                 dsPart = New DataSet
                 da.Fill(dsPart, "PARTS")
                 DbGPart.SetDataBinding(dsPart, "PARTS", True)
-                If dsPart.Tables("PARTS").Rows.Count >= 0 Then
+                If dsPart.Tables("PARTS").Rows.Count > 0 Then
                     ' The cross-reference list is reloaded for the part now current in the grid
                     ' after every load.
                     OpenCrossPList(DbGPart(DbGPart.Bookmark, 0).ToString())

@@ -151,7 +151,7 @@ Public Class PrLabList
 
 #Region " Report Content "
         'Setting Document Columns size
-        nRow = 0
+        nRow = 1
 
         ' Row 0 of the grid repeats at the top of every page it spans.
         RTGrid.RowGroups(0, 1).PageHeader = True
@@ -201,7 +201,7 @@ Public Class PrLabList
         Loop
 
         ' nRow now points one past the last record, so this shades an empty separator row. With 3
-        ' records, rows 0-2 hold data, row 3 is shaded, row 4 is the total and row 5 is shaded.
+        ' records, rows 1-3 hold data, row 4 is shaded, row 5 is the total and row 6 is shaded.
         RTGrid.Rows(nRow).Style.BackColor = Color.FromArgb(225, 225, 225)
         nRow = nRow + 1
 

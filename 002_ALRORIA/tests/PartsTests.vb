@@ -448,6 +448,24 @@ Public Class PartsTests
                End Sub)
     End Sub
 
+    ''' <summary>A part searched for that the category shown does not hold: the list shows no rows, and no error.</summary>
+    <Fact>
+    Public Sub ASearchTheCategoryShownDoesNotHoldShowsNoRows()
+        Ui.Run(Sub()
+                   Dim m As FrmMain = Ui.StartOn("SAMPLE.VDB5")
+                   Dim nRows As Integer = -1
+                   Ui.Answer(Of FrmParts)(Sub(f)
+                                              f.txtSchCode.Text = "OF-10"
+                                              f.ValidateChildren()
+                                              nRows = f.DbGPart.Rows.Count
+                                              f.BtnExit.PerformClick()
+                                          End Sub)
+                   m.mnuPartsInventory.PerformClick()
+                   Assert.Equal(0, nRows)
+                   Ui.ExitProgram(m)
+               End Sub)
+    End Sub
+
     <Fact>
     Public Sub CrossReferencesAreAddedAndRemoved()
         Ui.Run(Sub()

@@ -345,6 +345,53 @@ Public Class ReceiptsTests
                    Ui.ExitProgram(m)
                End Sub)
     End Sub
+    ''' <summary>
+    ''' A debit note and a credit note on an invoice (Receipts > Debit / Credit Note), their amounts typed
+    ''' into the adjustment boxes: the customer's balance, the statement and the receipts take them.
+    ''' </summary>
+    <Fact>
+    Public Sub DebitAndCreditNotesPostOnAnInvoice()
+        Ui.Run(Sub()
+                   Dim m As FrmMain = Ui.StartOn("SAMPLE.VDB5")
+                   MakeInvoice(m)
+                   Dim nInv As Long = CLng(Q("SELECT INVOICE FROM INVOICE").Rows(0)(0))
+                   Dim nTotal As Double = CDbl(Q("SELECT TOTAL FROM INVOICE").Rows(0)(0))
+                   For Each cDebit As String In {"Yes", "No"}
+                       Ui.Answer(Of SchQInv)(Sub(s)
+                                                 s.C1NSchInv.Value = nInv
+                                                 s.btnOK.PerformClick()
+                                             End Sub)
+                       Ui.AnswerBox(cDebit)
+                       Ui.Answer(Of DCInvDet)(Sub(d)
+                                                  Assert.All({d.C1NPartsAdj, d.C1NLabourAdj, d.C1NSuppliesAdj, d.C1NPstAdj, d.C1NGstAdj, d.C1NOTax1Adj, d.C1NOTax2Adj}, Sub(c) Assert.True(c.Enabled))
+                                                  d.C1NLabourAdj.Value = If(cDebit = "Yes", 10, 4)
+                                                  d.txtNotes.Text = "LABOUR ADJUSTED"
+                                                  Ui.AnswerBox("Yes")
+                                                  d.btnSave.PerformClick()
+                                              End Sub)
+                       m.mnuReceiptsDBCR.PerformClick()
+                   Next
+                   Assert.Equal(nTotal + 6, CDbl(Q("SELECT BALANCE FROM CUSTOMER WHERE CUST_ID = 'ACME'").Rows(0)(0)), 2)
+                   Dim cText As String = Nothing
+                   Ui.Answer(Of PrState)(Sub(f)
+                                             f.txtCust_Code.Text = "ACME"
+                                             Ui.Answer(Of PreviewNew)(Sub(p)
+                                                                          cText = Reports14Tests.DocText(p.C1PInv.Document)
+                                                                          p.btnExit.PerformClick()
+                                                                      End Sub)
+                                             f.btnPreview.PerformClick()
+                                             f.btnExit.PerformClick()
+                                         End Sub)
+                   m.mnuReportsStatements.PerformClick()
+                   Assert.Contains("DEBIT NOTE - Invoice #: " & nInv & " ", cText)
+                   Assert.Contains("CREDIT NOTE - Invoice #: " & nInv & " ", cText)
+                   PayAcme(m, nTotal + 6)
+                   Assert.Equal({"Debit / Credit Note", "Debit Note - Invoice " & nInv, "Debit / Credit Note", "Credit Note - Invoice " & nInv, "Post Payment", "Print Receipt"}, Ui.Seen)
+                   Assert.Equal(0.0, CDbl(Q("SELECT OUTSTAND FROM INVOICE").Rows(0)(0)), 2)
+                   Ui.ExitProgram(m)
+               End Sub)
+    End Sub
+
     <Fact>
     Public Sub ACollectionRecordIsAddedAndItsThreeLettersPrint()
         Ui.Run(Sub()

@@ -11,7 +11,7 @@ Public Class Reports15Tests
         "INSERT INTO WORDER (OrderNum, Cust_Id, Company, UnitNo, PONum, OrdDate, Invoice) VALUES (7001, 'ACME', 'ACME HAULING LTD', 'UNIT 1', 'WO-PO-77', @D, 0)",
         "INSERT INTO INADJ (ADJID, PartNo, DateRec, Type, Vendor, Qty, Cost, Price, PONUM, PayableInvoice) VALUES (1, 'BP-100', @D, 'RECEIVE', 'PARTSRUS', 4, 45, 89.95, 31, 'PINV-1')",
         "INSERT INTO INVOICE (INVOICE, Cust_Id, Company, InvDate, Status) VALUES (5001, 'BAKER', 'BAKER FARMS', @D, 'OPEN')",
-        "INSERT INTO INVPART (DetId, INVOICE, InvDate, PartNo, Descript, Qty, Price, Total, CoreQty) VALUES (1, 5001, @D, 'OF-10', 'OIL FILTER', 2, 19.95, 39.9, 0)",
+        "INSERT INTO INVPART (DetId, INVOICE, InvDate, PartNo, Descript, Qty, Each, Price, Total, CoreQty) VALUES (1, 5001, @D, 'OF-10', 'OIL FILTER', 2, 19.95, 39.9, 39.9, 0)",
         "INSERT INTO PO (PONUM, PoDate, VENDOR, COMPLETE, INVOICE) VALUES (31, @D, 'FILTERCO', 0, 0)",
         "INSERT INTO PODET (PODETID, PONUM, PartNo, PartsDesc, Qty, Price, Total, VENDOR, COMPLETE) VALUES (1, 31, 'AF-20', 'AIR FILTER', 3, 22, 66, 'FILTERCO', 0)",
         "INSERT INTO COREADJ (COREADJID, ADJDATE, COMPLETE, DETID, PARTNO, VENDOR) VALUES (1, @D, 0, 1, 'BAT-31', 'PARTSRUS')",
@@ -29,7 +29,7 @@ Public Class Reports15Tests
     <InlineData("mnuReportsWorkOrderDetailList", "UNIT 1")>
     <InlineData("mnuReportsQWOList", "UNIT 1")>
     <InlineData("mnuReportsTableCustomer", "DELTA FREIGHT INC")>
-    <InlineData("mnuReportsTableLabour", "DIAGNOSTIC PER HOUR")>
+    <InlineData("mnuReportsTableLabour", "Price" & vbTab & vbLf & "BRAKE" & vbTab & "BRAKE JOB PER AXLE")>
     <InlineData("mnuReportsTableVendor", "FILTER WHOLESALE")>
     <InlineData("mnuReportsPartsInventory", "BRAKE DRUM 16.5 IN")>
     <InlineData("mnuReportsPartsPurchasebyVendor", "BP-100")>
@@ -38,7 +38,7 @@ Public Class Reports15Tests
     <InlineData("mnuReportsPartsLocation", "BATTERY GROUP 31")>
     <InlineData("mnuReportsPartsReorderList", "BP-100")>
     <InlineData("mnuReportsPartsCostList", "OIL FILTER")>
-    <InlineData("mnuReportsPartsSalesList", "OF-10")>
+    <InlineData("mnuReportsPartsSalesList", "OIL FILTER" & vbTab & "2" & vbTab & "19.95" & vbTab)>
     <InlineData("mnuReportsPartsPOList", "AIR FILTER")>
     <InlineData("mnuReportsPartsCoreList", "BRAKE DRUM 16.5 IN")>
     <InlineData("mnuReportsPartsCoreTrans", "BAT-31")>
