@@ -80,7 +80,6 @@ Partial Class Backup
         'txtPath
         '
         Me.txtPath.BackColor = System.Drawing.Color.White
-        Me.txtPath.CharacterCasing = System.Windows.Forms.CharacterCasing.Upper
         Me.txtPath.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.CNetHelpProvider.SetHelpKeyword(Me.txtPath, "Invoicing_Form_Backup.htm#Backup_txtPath")
         Me.CNetHelpProvider.SetHelpNavigator(Me.txtPath, System.Windows.Forms.HelpNavigator.Topic)

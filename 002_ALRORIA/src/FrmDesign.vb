@@ -298,7 +298,7 @@ Public Class FrmDesign
         Dim d As New SaveFileDialog()
 
         If _fileName.ToString().Trim.Length = 0 Then
-            _fileName = "Cheq_Vsi.Xml"
+            _fileName = "CHEQ_VSI.XML"
         End If
 
         d.FileName = _fileName

@@ -101,7 +101,7 @@ Public Class FrmEmployee
 
         ' The saved layout is loaded before the first binding so that the held columns use it.
         If ExistGridLayout("EMPLOYEE") Then
-            DbGEmp.LoadLayout(ReturnUserDataPath.ToString + "Employee.txt")
+            DbGEmp.LoadLayout(ReturnUserDataPath.ToString + "EMPLOYEE.txt")
         End If
         OpenDatabases(" ", "LASTNAME")
         DbGEmp.FilterBar = True

@@ -193,6 +193,8 @@ Partial Public Class FrmMain
         Cursor.Current = Cursors.WaitCursor
         fForm.ShowDialog(Me)
         fForm.Dispose()
+        ' Without a window manager the main window is not activated again: reload as Activated does.
+        FrmMain_Activated(Me, EventArgs.Empty)
         Cursor.Current = Cursors.Default
     End Sub
 

@@ -257,7 +257,7 @@ Public Class FrmParts
         If lColChg Then
             Dim ans As MsgBoxResult = MsgBox("Grid Layout changed. Save Changes?", MsgBoxStyle.YesNo, "Save Changes To Grid Layout")
             If ans = MsgBoxResult.Yes Then
-                DbGPart.SaveLayout(SysFunc.ReturnUserDataPath().ToString & "PARTS.TXT")
+                DbGPart.SaveLayout(SysFunc.ReturnUserDataPath().ToString & "PARTS.txt")
                 SysFunc.SaveGridLayOut("PARTS")
             End If
         End If
@@ -307,7 +307,7 @@ Public Class FrmParts
         txtSchFactPartNo.Clear()
         lColChg = False
         If SysFunc.ExistGridLayout("PARTS") Then
-            DbGPart.LoadLayout(SysFunc.ReturnUserDataPath().ToString & "Parts.txt")
+            DbGPart.LoadLayout(SysFunc.ReturnUserDataPath().ToString & "PARTS.txt")
         End If
         OpenDatabases("", "PARTNO")
         If Not SysFunc.GetPoToPayable() Then

@@ -7,8 +7,7 @@ Public Class LicKey
         sTemp1 = ""
 
         sPath = ReturnUserDataPath.ToString
-        ' This is the same file that btnSave_Click writes, since Windows file names are not
-        ' case-sensitive.
+        ' This is the same file that btnSave_Click writes.
         If System.IO.File.Exists(sPath.ToString + "AABSG.Txt") = True Then
             FileOpen(1, sPath.ToString + "AABSG.Txt", OpenMode.Input)
             ' Write stores the key as one quoted field and Input strips the quotes. If the file
@@ -89,7 +88,7 @@ Public Class LicKey
 
             sPath = ReturnUserDataPath.ToString
             ' OpenMode.Output replaces any key saved earlier.
-            FileOpen(1, sPath.ToString + "Aabsg.TXT", OpenMode.Output)
+            FileOpen(1, sPath.ToString + "AABSG.Txt", OpenMode.Output)
             Write(1, sTemp1.ToString)
             FileClose(1)
 

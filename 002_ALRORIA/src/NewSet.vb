@@ -19,7 +19,7 @@ Public Class NewSet
       cReturn.ToString()
       cVdbFile = " "
       cReturn = cPath.ToString().Trim()
-      ' Default used when Path.Txt is absent, e.g. "C:\APP" gives "C:\APP\Data".
+      ' Default used when PATH.TXT is absent, e.g. "C:\APP" gives "C:\APP\Data".
       If cReturn.ToString().EndsWith("\") = True Then
          cReturn = cPath.ToString().Trim() & "Data"
       Else
@@ -27,10 +27,10 @@ Public Class NewSet
       End If
 
       Try
-         ' Path.Txt holds folder and file name pairs. The loop keeps the last pair, and the name
+         ' PATH.TXT holds folder and file name pairs. The loop keeps the last pair, and the name
          ' lands in the cVdbFile field.
-         If File.Exists(cPath & "\Path.Txt") = True Then
-            FileOpen(1, cPath & "\Path.Txt", OpenMode.Input)
+         If File.Exists(cPath & "\PATH.TXT") = True Then
+            FileOpen(1, cPath & "\PATH.TXT", OpenMode.Input)
 
             While Not EOF(1)
                Input(1, cReturn)

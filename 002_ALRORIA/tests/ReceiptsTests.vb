@@ -236,9 +236,7 @@ Public Class ReceiptsTests
                    MakeInvoice(m)
                    Dim nInv As Long = CLng(Q("SELECT INVOICE FROM INVOICE").Rows(0)(0))
                    Dim nRows As Integer, nPaid As Long
-                   ' The main window, active again (no window manager here does it), lists ACME as owing; a
-                   ' double click on it takes its payment.
-                   GetType(Form).GetMethod("OnActivated", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(m, {EventArgs.Empty})
+                   ' The main window lists ACME as owing; a double click on it takes its payment.
                    Assert.Equal(1, m.DbGCust.Splits(0).Rows.Count)
                    PayAcme(m, 60.0, open:=Sub() GetType(Control).GetMethod("OnDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(m.DbGCust, {EventArgs.Empty}),
                            after:=Sub(f)

@@ -130,4 +130,70 @@ Public Class StartTests
                    Ui.ExitProgram(m)
                End Sub)
     End Sub
+
+    ''' <summary>Types text into a box as the keyboard does, key by key.</summary>
+    Private Shared Sub Type(ByVal c As TextBox, ByVal cText As String)
+        For Each ch As Char In cText
+            GetType(TextBox).GetMethod("WndProc", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, {Message.Create(c.Handle, &H102, New IntPtr(AscW(ch)), IntPtr.Zero)})
+        Next
+    End Sub
+
+    ''' <summary>A folder typed for a new data file, and then for its backup, is made and used as typed, in its case.</summary>
+    <Fact>
+    Public Sub ATypedFolderKeepsItsCase()
+        Ui.Run(Sub()
+                   Dim m As FrmMain = Ui.StartOn("SAMPLE.VDB5")
+                   Dim cDir As String = Ui.NewFolder() & "Shop"
+                   Ui.Answer(Of NewSet)(Sub(f)
+                                            f.txtPath.Clear()
+                                            Type(f.txtPath, cDir)
+                                            Ui.AnswerBox("Yes")
+                                            f.ValidateChildren()
+                                            f.txtFileName.Text = "SHOP3"
+                                            Ui.Answer(Of SelVdb)(Sub(s) s.btnNext.PerformClick())
+                                            Ui.LogIn()
+                                            f.btnSave.PerformClick()
+                                        End Sub)
+                   m.mnuFileCreateNew.PerformClick()
+                   Assert.Equal(cDir & "\SHOP3.VDB5", SysVar.iDataFilePath & SysVar.iDataFileName)
+                   Ui.Answer(Of Backup)(Sub(f)
+                                            f.txtPath.Clear()
+                                            Type(f.txtPath, cDir & "\Saved")
+                                            f.ValidateChildren()
+                                            Ui.AnswerBox("Yes")
+                                            Ui.AnswerBox("OK")
+                                            f.btnBackup.PerformClick()
+                                        End Sub)
+                   m.mnuFileBackup.PerformClick()
+                   Assert.True(IO.File.Exists(cDir & "\Saved\SHOP3.VDB5"))
+                   Ui.ExitProgram(m)
+               End Sub)
+    End Sub
+
+    ''' <summary>
+    ''' The main window's list of customers who owe follows the dialogs opened from it: an invoice posted on
+    ''' account adds its customer, and paying it in full from the list takes the customer off.
+    ''' </summary>
+    <Fact>
+    Public Sub TheOwingListFollowsAnInvoicePostedAndPaid()
+        Ui.Run(Sub()
+                   Dim m As FrmMain = Ui.StartOn("SAMPLE.VDB5")
+                   Assert.Equal(0, m.DbGCust.Rows.Count)
+                   InvoiceTests.OnNewInvoice(m, "BAKER", AddressOf InvoiceTests.LabourAndClose)
+                   Assert.Equal(1, m.DbGCust.Rows.Count)
+                   Ui.Answer(Of PayInv)(Sub(f)
+                                            GetType(Control).GetMethod("OnValidating", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f.txtSchCustCode, {New ComponentModel.CancelEventArgs})
+                                            f.C1NAmount.Value = CDbl(m.DbGCust.Columns("Balance").Value)
+                                            f.btnDistribute.PerformClick()
+                                            f.btnPayAll.PerformClick()
+                                            Ui.AnswerBox("Yes")
+                                            Ui.AnswerBox("No")
+                                            f.btnPost.PerformClick()
+                                            f.BtnExit.PerformClick()
+                                        End Sub)
+                   GetType(Control).GetMethod("OnDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(m.DbGCust, {EventArgs.Empty})
+                   Assert.Equal(0, m.DbGCust.Rows.Count)
+                   Ui.ExitProgram(m)
+               End Sub)
+    End Sub
 End Class

@@ -294,6 +294,37 @@ Public Class SystemTests
                End Sub)
     End Sub
 
+    ''' <summary>
+    ''' Files the program writes and reads back go by one name: Create New offers the folder of the last file
+    ''' used (PATH.TXT), and the reset of grid layouts removes the layout the parts screen saved.
+    ''' </summary>
+    <Fact>
+    Public Sub FilesAreReadBackUnderTheNamesTheyAreWrittenUnder()
+        Ui.Run(Sub()
+                   Dim m As FrmMain = Ui.StartOn("SAMPLE.VDB5")
+                   Dim cShown As String = Nothing
+                   Ui.Answer(Of NewSet)(Sub(f)
+                                            cShown = f.txtPath.Text
+                                            f.btnExit.PerformClick()
+                                        End Sub)
+                   m.mnuFileCreateNew.PerformClick()
+                   Assert.Equal(SysVar.iDataFilePath.TrimEnd("\"c), cShown)
+                   Ui.Answer(Of FrmParts)(Sub(f)
+                                              f.DbGPart.Splits(0).DisplayColumns(1).Width = 200
+                                              Ui.AnswerBox("Yes")
+                                              f.BtnExit.PerformClick()
+                                          End Sub)
+                   m.mnuPartsInventory.PerformClick()
+                   Dim layouts As Func(Of Integer) = Function() IO.Directory.GetFiles(SysFunc.ReturnUserDataPath()).Count(Function(x) IO.Path.GetFileName(x).ToUpper = "PARTS.TXT")
+                   Assert.Equal(1, layouts())
+                   Ui.AnswerBox("Yes")
+                   Ui.AnswerBox("OK")
+                   m.mnuSystemGridLayout.PerformClick()
+                   Assert.Equal(0, layouts())
+                   Ui.ExitProgram(m)
+               End Sub)
+    End Sub
+
     Private Shared Function AllOf(Of T As Control)(ByVal c As Control) As IEnumerable(Of T)
         Return c.Controls.Cast(Of Control).SelectMany(Function(x) If(TypeOf x Is T, {CType(x, T)}, {}).Concat(AllOf(Of T)(x)))
     End Function
