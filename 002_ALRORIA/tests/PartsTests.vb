@@ -466,11 +466,13 @@ Public Class PartsTests
                End Sub)
     End Sub
 
+    ''' <summary>A cross reference added shows the cross part's number, vendor, price, cost, qty and description; Edit Cross Reference Part opens that part.</summary>
     <Fact>
     Public Sub CrossReferencesAreAddedAndRemoved()
         Ui.Run(Sub()
                    Dim m As FrmMain = Ui.StartOn("SAMPLE.VDB5")
                    Dim nShown As Integer = -1, nLoaded As Integer = -1
+                   Dim aShown As New List(Of String), cOpened As String = "", cCross As String = ""
                    Ui.Answer(Of FrmParts)(Sub(f)
                                               Pick(f.DbGPart, "BP-100")
                                               f.btnCrossRef.PerformClick()
@@ -483,6 +485,17 @@ Public Class PartsTests
                                               End Sub)
                    Ui.AnswerBox("Yes")
                    Ui.Answer(Of FrmParts)(Sub(f)
+                                              For Each i As Integer In {0, 1, 2, 3, 4, 6}
+                                                  aShown.Add(f.DBGCrossPart.Columns(i).Caption & " " & f.DBGCrossPart.Rows(0).Cells(i).FormattedValue.ToString.Trim)
+                                              Next
+                                              f.btnEditCrossRef.PerformClick()
+                                          End Sub)
+                   Ui.Answer(Of PartEdit)(Sub(f)
+                                              cOpened = f.txtDescript.Text
+                                              f.btnSave.PerformClick()
+                                          End Sub)
+                   Ui.Answer(Of FrmParts)(Sub(f)
+                                              cCross = f.DBGCrossPart(f.DBGCrossPart.Bookmark, 0).ToString.Trim
                                               nShown = f.DBGCrossPart.Rows.Count
                                               Pick(f.DbGPart, "BP-100")
                                               f.btnCrossRef.PerformClick()
@@ -495,6 +508,9 @@ Public Class PartsTests
                    Ui.Answer(Of FrmParts)(Sub(f) f.BtnExit.PerformClick())
                    m.mnuPartsInventory.PerformClick()
                    Assert.Equal({"Save Cross Reference List"}, Ui.Seen)
+                   Assert.Equal({"Part No BD-200", "Vendor PARTSRUS", "Price 219", "Cost 120", "Qty 4", "Description BRAKE DRUM 16.5 IN"}, aShown)
+                   Assert.Equal("BRAKE DRUM 16.5 IN", cOpened)
+                   Assert.Equal("BD-200", cCross)
                    Assert.Equal(1, nShown)
                    Assert.Equal(1, nLoaded)
                    Assert.Equal(0, EditTable.SqlTable("SELECT * FROM CROSSPART").Rows.Count)

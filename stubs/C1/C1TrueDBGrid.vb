@@ -1,6 +1,6 @@
 ' Stand-in for the ComponentOne data grid (namespace C1.Win.C1TrueDBGrid): C1TrueDBGrid on a Windows Forms
 ' DataGridView bound to a DataSet table, with the (row, col) indexer, Bookmark/Row, a filter bar,
-' multi-row selection, saved layouts and the events the program handles.
+' multi-row selection, a designed layout (PropBag), saved layouts and the events the program handles.
 Imports System.ComponentModel
 Imports System.Drawing
 Imports System.Windows.Forms
@@ -236,6 +236,7 @@ Namespace C1.Win.C1TrueDBGrid
         Private ReadOnly _filters As New List(Of TextBox)
         Private _lastRow As Integer = -1
         Private _noEvents As Boolean
+        Private _propBag As String
 
         Public Event RowColChange As EventHandler(Of RowColChangeEventArgs)
         Public Event AfterFilter As EventHandler(Of FilterEventArgs)
@@ -253,7 +254,22 @@ Namespace C1.Win.C1TrueDBGrid
         Public ReadOnly Property Images As New List(Of Image)
         Public ReadOnly Property PreviewInfo As New PreviewInfo
         Public ReadOnly Property PrintInfo As New PrintInfo
+        ''' The designed layout: one line per column, "field|caption", shown bound to that field of the
+        ''' table; none (as most grids have) leaves the columns to come from the bound table.
         Public Property PropBag As String
+            Get
+                Return _propBag
+            End Get
+            Set(v As String)
+                _propBag = v
+                For Each line In If(v, "").Split({vbCr, vbLf}, StringSplitOptions.RemoveEmptyEntries)
+                    Dim p = line.Split("|"c)
+                    If p.Length <> 2 Then Continue For
+                    AutoGenerateColumns = False
+                    MyBase.Columns.Add(New DataGridViewTextBoxColumn With {.DataPropertyName = p(0).Trim, .HeaderText = p(1).Trim})
+                Next
+            End Set
+        End Property
         Public Property RowSubDividerColor As Color
         Public Property VisualStyle As VisualStyle
 
@@ -351,15 +367,17 @@ Namespace C1.Win.C1TrueDBGrid
             Return DirectCast(Rows(row).DataBoundItem, DataRowView)
         End Function
 
-        ''' The value at a row (as displayed) and a column of the bound table.
+        ''' The value at a row (as displayed) and a column: of the bound table, or of the designed layout
+        ''' (its field).
         Default Public Shadows Property Item(row As Integer, col As Integer) As Object
             Get
-                Return RowView(row)(col)
+                If AutoGenerateColumns Then Return RowView(row)(col)
+                Return RowView(row)(MyBase.Columns(col).DataPropertyName)
             End Get
             Set(v As Object)
                 Dim rv = RowView(row)
                 rv.BeginEdit()
-                rv(col) = v
+                If AutoGenerateColumns Then rv(col) = v Else rv(MyBase.Columns(col).DataPropertyName) = v
                 rv.EndEdit()
             End Set
         End Property
