@@ -252,6 +252,7 @@ Partial Class FrmMain
         '
         'MSMainMenu
         '
+        Me.MSMainMenu.Font = New System.Drawing.Font("Segoe UI", 9.0!)
         Me.MSMainMenu.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuFile, Me.mnuAppointments, Me.mnuWorkOrder, Me.mnuInvoicing, Me.mnuCustomer, Me.mnuParts, Me.mnuReciepts, Me.mnuMVDecal, Me.mnuTables, Me.mnuPrintInvoice, Me.mnuReports, Me.mnuPayables, Me.mnuGlobal, Me.mnuEstimates, Me.mnuReminder, Me.mnuInspection, Me.mnuSystem, Me.mnuHelpFile})
         Me.MSMainMenu.LayoutStyle = System.Windows.Forms.ToolStripLayoutStyle.HorizontalStackWithOverflow
         Me.MSMainMenu.Location = New System.Drawing.Point(0, 0)

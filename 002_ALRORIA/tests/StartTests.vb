@@ -132,9 +132,11 @@ Public Class StartTests
     End Sub
 
     <Fact>
-    Public Sub TheMainToolbarButtonsCanBeSeen()
+    Public Sub TheMainMenuAndToolbarButtonsCanBeSeen()
         Ui.Run(Sub()
                    Dim m As FrmMain = Ui.StartOn("Repair.VDB5")
+                   ' Every menu of the main window stands on its menu bar, up to Inspection, System and Help.
+                   Assert.All(m.MSMainMenu.Items.Cast(Of ToolStripItem), Sub(i) Assert.Equal(ToolStripItemPlacement.Main, i.Placement))
                    For Each b As ToolStripItem In m.TSMenu.Items
                        Dim bmp As New System.Drawing.Bitmap(b.Image)
                        ' More than one colour: the image is not wholly blank.
