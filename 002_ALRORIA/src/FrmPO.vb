@@ -4,6 +4,8 @@
 ''' </summary>
 Public Class FrmPO
     Private nPONum As Long
+    ' The edit of the new row's cell that ended before the row became a line.
+    Private eNewRowEdit As DataGridViewCellEventArgs
 
     Public Sub New()
         InitializeComponent()
@@ -107,6 +109,8 @@ Public Class FrmPO
         SysVar.iStrData = " "
         Dim LookPart As New LookParts(Convert.ToString(DbGPODet(0, e.RowIndex).Value))
         If LookPart.ShowDialog(Me) = DialogResult.OK Then
+            ' The double-click left the cell in edit mode: its edit would write the old text back.
+            DbGPODet.EndEdit()
             DbGPODet(0, e.RowIndex).Value = SysVar.iStrData.ToString.Trim
             DbGPODet_CellEndEdit(sender, e)
         End If
@@ -119,6 +123,12 @@ Public Class FrmPO
     ''' </summary>
     Private Sub DbGPODet_CellEndEdit(ByVal sender As Object, ByVal e As DataGridViewCellEventArgs) Handles DbGPODet.CellEndEdit
         If e.RowIndex < 0 Then Exit Sub
+        ' Mono reads the cells of the new row as empty until its edit has ended and made it a line:
+        ' the line is worked when the current cell moves on to the new row added under it.
+        If e.RowIndex = DbGPODet.NewRowIndex Then
+            eNewRowEdit = e
+            Exit Sub
+        End If
         Dim r As DataGridViewRow = DbGPODet.Rows(e.RowIndex)
         If e.ColumnIndex = 0 Then
             Dim cPno As String = Convert.ToString(r.Cells("PARTNO").Value).Trim.ToUpper
@@ -135,6 +145,13 @@ Public Class FrmPO
         End If
         r.Cells("TOTAL").Value = Format(Val(Convert.ToString(r.Cells("QTY").Value)) * Val(Convert.ToString(r.Cells("PRICE").Value)), "0.00")
         ShowTotal()
+    End Sub
+
+    Private Sub DbGPODet_CurrentCellChanged(ByVal sender As Object, ByVal e As EventArgs) Handles DbGPODet.CurrentCellChanged
+        If eNewRowEdit Is Nothing OrElse eNewRowEdit.RowIndex >= DbGPODet.NewRowIndex Then Exit Sub
+        Dim eEdit As DataGridViewCellEventArgs = eNewRowEdit
+        eNewRowEdit = Nothing
+        DbGPODet_CellEndEdit(sender, eEdit)
     End Sub
 
     Private Sub DbGPODet_UserDeletedRow(ByVal sender As Object, ByVal e As DataGridViewRowEventArgs) Handles DbGPODet.UserDeletedRow

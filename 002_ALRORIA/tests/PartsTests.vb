@@ -295,6 +295,15 @@ Public Class PartsTests
                End Sub)
     End Sub
 
+    ''' <summary>Types into a cell of the P.O. lines as a user does; the edit ends by moving on.</summary>
+    Private Shared Sub TypeIn(ByVal g As DataGridView, ByVal nCol As Integer, ByVal nRow As Integer, ByVal cText As String)
+        g.CurrentCell = g(nCol, nRow)
+        g.BeginEdit(True)
+        g.EditingControl.Text = cText
+        g.EndEdit()
+        Application.DoEvents()
+    End Sub
+
     <Fact>
     Public Sub APurchaseOrderIsEnteredAndPrinted()
         Ui.Run(Sub()
@@ -302,10 +311,19 @@ Public Class PartsTests
                    Dim cDet As String = ""
                    Ui.Answer(Of FrmPO)(Sub(f)
                                            f.txtVendor.Text = "NOPE"
-                                           f.DbGPODet.Rows.Add("BP-100", "BRAKE PAD SET FRONT", 2, "45.00", "")
+                                           ' The part look-up, a double-click on the Part Code cell being edited.
+                                           f.DbGPODet.CurrentCell = f.DbGPODet(0, 0)
+                                           f.DbGPODet.BeginEdit(True)
+                                           GetType(DataGridView).GetMethod("OnCellDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f.DbGPODet, {New DataGridViewCellEventArgs(0, 0)})
+                                           Application.DoEvents()
+                                           TypeIn(f.DbGPODet, 2, 0, "2")
                                            f.DbGPODet.Rows.Add("ZZ-9", "", 1, "1.00", "")
                                            f.btnSave.PerformClick()
                                        End Sub)
+                   Ui.Answer(Of LookParts)(Sub(l)
+                                               l.txtFind.Text = "BP-100"
+                                               Ui.Press(l, "Select")
+                                           End Sub)
                    Ui.AnswerBox("OK")
                    Ui.Answer(Of FrmPO)(Sub(f)
                                            f.txtVendor.Text = "partsrus"
@@ -314,7 +332,8 @@ Public Class PartsTests
                    Ui.AnswerBox("OK")
                    Ui.Answer(Of FrmPO)(Sub(f)
                                            f.DbGPODet.Rows.RemoveAt(1)
-                                           f.DbGPODet.Rows.Add("AF-20", "AIR FILTER", 3, "22.00", "")
+                                           TypeIn(f.DbGPODet, 0, 1, "af-20")
+                                           TypeIn(f.DbGPODet, 2, 1, "3")
                                            f.btnPrint.PerformClick()
                                        End Sub)
                    Ui.Answer(Of PrPo)(Sub(f) f.btnPreview.PerformClick())
@@ -328,12 +347,24 @@ Public Class PartsTests
                    Ui.Answer(Of PrPo)(Sub(f) f.BtnExit.PerformClick())
                    Ui.Answer(Of FrmPO)(Sub(f) f.BtnExit.PerformClick())
                    m.mnuPartsPO.PerformClick()
-                   Assert.Equal({"Vendor Validation", "Parts Code Validation"}, Ui.Seen)
+                   Ui.Answer(Of FrmInAdj)(Sub(f)
+                                              f.txtPartNo.Text = "BP-100"
+                                              f.txtVendor.Text = "PARTSRUS"
+                                              f.txtPONum.Text = "1"
+                                              f.txtQty.Text = "2"
+                                              f.btnSave.PerformClick()
+                                          End Sub)
+                   Ui.AnswerBox("OK")
+                   Ui.Answer(Of FrmInAdj)(Sub(f) f.BtnExit.PerformClick())
+                   m.mnuPartsReceiveInAdj.PerformClick()
+                   Assert.Equal({"Vendor Validation", "Parts Code Validation", "Receive Parts Inventory"}, Ui.Seen)
                    ' The lines print in part code order.
                    Assert.Equal("AF-20 BP-100 $90.00 $156.00", cDet)
                    Dim t2 As DataTable = EditTable.SqlTable("SELECT P.VENDOR, D.PARTNO, D.QTY, D.TOTAL, D.COMPLETE FROM PO P JOIN PODET D ON D.PONUM = P.PONUM WHERE P.PONUM = 1 ORDER BY D.PODETID")
                    Assert.Equal(2, t2.Rows.Count)
                    Assert.Equal("PARTSRUS", t2.Rows(0)("VENDOR").ToString.Trim)
+                   ' The receipt found its P.O. line.
+                   Assert.Equal("BP-100 True AF-20 False", String.Join(" ", t2.Rows.Cast(Of DataRow).Select(Function(r) r("PARTNO").ToString.Trim & " " & CStr(r("COMPLETE")))))
                    Assert.Equal(90.0, CDbl(t2.Rows(0)("TOTAL")))
                    Assert.Equal(66.0, CDbl(t2.Rows(1)("TOTAL")))
                    Ui.ExitProgram(m)
