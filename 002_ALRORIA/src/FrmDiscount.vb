@@ -163,8 +163,8 @@ Public Class FrmDiscount
 
                     nInvPrice = GetDoubleData(SysVar.TInvLabTable, "Price")
                     nSgTemp = 0.0
-                    ' Labour PST is based on the PstAmt column, not Price. It is written back
-                    ' already discounted, so that reduced value is the base for the next run.
+                    ' Labour PST is based on the PstAmt column, not Price: the line's undiscounted
+                    ' PST base, discounted here on every run and never written back.
                     nSgTemp = GetDoubleData(SysVar.TInvLabTable, "PstAmt")
                     If lLabourDisc = True AndAlso CType(nDiscPer, Double) > 0.0 Then
                         nTempAmt = nInvPrice * nDiscPer
@@ -213,7 +213,6 @@ Public Class FrmDiscount
 
                     If DBFOpen.LockRecord(SysVar.TInvLabTable, "Invoice Labour Record") = True Then
                         SysVar.TInvLabTable.PutDouble("LineTotal", nLineTot)
-                        SysVar.TInvLabTable.PutDouble("PstAmt", nSgTemp)
                         SysVar.TInvLabTable.PutDouble("Gst", nLabTax1)
                         SysVar.TInvLabTable.PutDouble("Pst", nLabTax2)
                         SysVar.TInvLabTable.PutDouble("OtherTax1", nLabOtherTax1)

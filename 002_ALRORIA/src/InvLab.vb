@@ -99,7 +99,7 @@ Public Class InvLab
         SysVar.TInvLabTable.PutDouble("LineTotal", Math.Round(nPrice + nGst + nPst, 2))
         SysVar.TInvLabTable.PutDouble("Gst", nGst)
         SysVar.TInvLabTable.PutDouble("Pst", nPst)
-        SysVar.TInvLabTable.PutDouble("PstAmt", nBase)
+        SysVar.TInvLabTable.PutDouble("PstAmt", nPrice)
         SysVar.TInvLabTable.PutDouble("OtherTax1", 0.0)
         SysVar.TInvLabTable.PutDouble("OtherTax2", 0.0)
         SysVar.TInvLabTable.PutBoolean("ChgPst", lChgPst)

@@ -750,6 +750,44 @@ Public Class InvoiceTests
                End Sub)
     End Sub
     <Fact>
+    Public Sub ALabourDiscountIsTakenOnceOnEverySave()
+        Ui.Run(Sub()
+                   Dim m As FrmMain = Ui.StartOn("SAMPLE.VDB5")
+                   Dim nInv As Long, cSaved As String = Nothing
+                   SysVar.TSysValueTable.First()
+                   SysVar.TSysValueTable.PutBoolean("DiscLabour", True)
+                   SysVar.TSysValueTable.Post()
+                   OnNewInvoice(m, "BAKER", Sub(f)
+                                                nInv = CLng(f.lblInvoice.Text)
+                                                AnswerLine(Of InvPart)("OF-10", 3)
+                                                f.mnuInvParts.PerformClick()
+                                                AnswerLine(Of InvLab)("SHOP", 1.5)
+                                                f.mnuInvLabour.PerformClick()
+                                                Ui.Answer(Of FrmDiscount)(Sub(d)
+                                                                              d.C1NDispPer.Value = 10
+                                                                              d.btnSave.PerformClick()
+                                                                          End Sub)
+                                                f.mnuInvEditDiscount.PerformClick()
+                                                ' A line added while the discount stands, then Save with nothing changed.
+                                                AnswerLine(Of InvLab)("DIAG", 0.5)
+                                                f.mnuInvLabour.PerformClick()
+                                                Ui.Answer(Of FrmDiscount)(Sub(d) d.btnSave.PerformClick())
+                                                f.mnuInvEditDiscount.PerformClick()
+                                                cSaved = String.Join(" ", From c In {"SUBTOT", "GST", "PST", "TOTAL"} Select Format(Inv(c, nInv), "0.00"))
+                                                Ui.Answer(Of FrmDiscount)(Sub(d)
+                                                                              d.C1NDispPer.Value = 0
+                                                                              d.C1NDiscount.Value = 0
+                                                                              d.btnSave.PerformClick()
+                                                                          End Sub)
+                                                f.mnuInvEditDiscount.PerformClick()
+                                            End Sub)
+                   ' $25.00 (10 % of 250.00) off the labour, whose PST is taken on 225.00 once.
+                   Assert.Equal("284.85 14.24 17.09 316.18", cSaved)
+                   Assert.Equal(343.93, Inv("TOTAL", nInv), 2)
+                   Ui.ExitProgram(m)
+               End Sub)
+    End Sub
+    <Fact>
     Public Sub AnInvoiceForAVehicleOnFileTakesThatVehicle()
         Ui.Run(Sub()
                    Dim m As FrmMain = Ui.StartOn("SAMPLE.VDB5")
