@@ -221,6 +221,7 @@ Partial Public Class FrmWO
         SysVar.TInvoiceTable.PutBoolean("Void", False)
         SysVar.TInvoiceTable.PutBoolean("BadDebt", False)
         SysVar.TInvoiceTable.PutDateTime("InvDate", Now)
+        SysVar.TInvoiceTable.PutDateTime("DueDate", Now.Date)
         For Each cCol As String In New String() {"Parts", "Labour", "Supplies", "SubTot", "Gst", "Pst", "OtherTax1", "OtherTax2", "Total", "Discount", "DispPer", "Hours", "Mileage", "Deductible"}
             SysVar.TInvoiceTable.PutDouble(cCol, DBFOpen.GetDoubleData(t, cCol))
         Next

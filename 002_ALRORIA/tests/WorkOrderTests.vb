@@ -115,7 +115,7 @@ Public Class WorkOrderTests
     Public Sub SuppliesPrintBrowseFindAndInvoiceAWorkOrder()
         Ui.Run(Sub()
                    Dim m As FrmMain = Ui.StartOn("SAMPLE.VDB5")
-                   Dim nFirst, nWO, nInv As Long
+                   Dim nFirst, nWO, nInv As Long, cDue As String = Nothing
                    Ui.Answer(Of FrmWO)(Sub(w)
                                            NewOrder(w, "ACME")
                                            nFirst = SysVar.iWorkOrderNum
@@ -173,6 +173,7 @@ Public Class WorkOrderTests
                                            Ui.AnswerBox("Yes")
                                            Ui.Answer(Of FrmInv)(Sub(i)
                                                                     nInv = CLng(i.lblInvoice.Text)
+                                                                    cDue = i.lblDueDate.Text
                                                                     i.Close()
                                                                 End Sub)
                                            w.mnuWOToInvoice.PerformClick()
@@ -184,6 +185,8 @@ Public Class WorkOrderTests
                    m.mnuWorkOrder.PerformClick()
                    Assert.Equal(12.5, Head(nWO, "Supplies"), 2)
                    Assert.Equal(CDbl(nInv), Head(nWO, "Invoice"))
+                   ' Due on its date, as a new invoice with no due date entered.
+                   Assert.Equal(Format(Today, "MMM dd, yyyy"), cDue)
                    Dim nTotal As Double = Head(nWO, "Total")
                    Assert.True(SysVar.TInvoiceTable.Find("INVOICE:" & nInv, "INVOICE_INVOICE", False, False))
                    Assert.Equal(nWO, DBFOpen.GetInt64Data(SysVar.TInvoiceTable, "OrderNum"))
