@@ -58,6 +58,33 @@ Public Class InvoicePrintTests
         Assert.All(aWords, Sub(w) Assert.True(page.Contains(w.Value), w.Key))
     End Sub
 
+    ''' <summary>
+    ''' Address on Envelope prints the Size 10 envelope as its layout places it (issue 29): the shop's name top
+    ''' left at 1500 twips in, the customer's name, contact and city at 6000 twips in, 3000 down, inside the page.
+    ''' </summary>
+    <Fact>
+    Public Sub APrintedEnvelopeCarriesBothAddresses()
+        Dim aWords As List(Of KeyValuePair(Of String, Drawing.RectangleF)) = Nothing
+        Ui.Run(Sub()
+                   Dim m As FrmMain = Ui.StartOn("SAMPLE.VDB5")
+                   InvoiceTests.OnNewInvoice(m, "BAKER", Sub(f)
+                                                             Ui.Answer(Of FrmEnv)(Sub(v)
+                                                                                      Ui.Answer(Function(d) d IsNot v, Sub(d) Ui.Press(d, "OK"))
+                                                                                      aWords = Printed(Sub() v.btnPrint.PerformClick(), "SHELBYVILLE,")
+                                                                                      v.btnExit.PerformClick()
+                                                                                  End Sub)
+                                                             f.mnuInvPrintAddressOnEnvelope.PerformClick()
+                                                         End Sub)
+                   Ui.ExitProgram(m)
+               End Sub)
+        Dim page As Drawing.RectangleF = aWords(0).Value
+        Assert.All(aWords, Sub(w) Assert.True(page.Contains(w.Value), w.Key))
+        For Each t In {Tuple.Create("SAMPLE", 75), Tuple.Create("BAKER", 300), Tuple.Create("Attn:", 300), Tuple.Create("SHELBYVILLE,", 300)}
+            Assert.InRange(aWords.First(Function(w) w.Key = t.Item1).Value.Left, t.Item2 - 3, t.Item2 + 3)
+        Next
+        Assert.InRange(aWords.First(Function(w) w.Key = "BAKER").Value.Top, 150, 160)
+    End Sub
+
     <Fact>
     Public Sub PrintInvoiceFindsTheInvoiceAndPreviewsIt()
         Ui.Run(Sub()

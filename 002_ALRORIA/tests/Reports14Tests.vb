@@ -182,6 +182,29 @@ Public Class Reports14Tests
         Assert.InRange(nRight, nMargin - 36, nMargin + 1)
     End Sub
 
+    ''' <summary>
+    ''' A landscape report of several pages prints every page landscape and whole (issue 29): the outstanding
+    ''' list by customer, a page for each of three customers and one of totals, each with its BALANCE heading and
+    ''' its page number.
+    ''' </summary>
+    <Fact>
+    Public Sub ALandscapeReportPrintsEveryPageLandscape()
+        Dim aWords As List(Of KeyValuePair(Of String, Drawing.RectangleF)) = Nothing
+        Ui.Run(Sub()
+                   Dim m As FrmMain = Ui.StartOn("SAMPLE.VDB5")
+                   MakeInvoices(m, {"ACME", "ACME HAULING LTD", "SHOP", "C"}, {"BAKER", "BAKER FARMS", "SHOP", "C"}, {"DELTA", "DELTA FREIGHT INC", "SHOP", "C"})
+                   Ui.Answer(Of PrCustSales)(Sub(f)
+                                                 aWords = InvoicePrintTests.Printed(Sub() f.btnPrint.PerformClick(), "BALANCE")
+                                                 f.btnExit.PerformClick()
+                                             End Sub)
+                   m.mnuReportsOutInvoicebyCust.PerformClick()
+                   Ui.ExitProgram(m)
+               End Sub)
+        Assert.Equal(4, aWords.Where(Function(w) w.Key = "").Count())
+        Assert.Equal(4, aWords.Where(Function(w) w.Key = "BALANCE").Count())
+        Assert.Equal({"1", "2", "3", "4"}, aWords.Where(Function(w, i) i > 0 AndAlso aWords(i - 1).Key = "Page:").Select(Function(w) w.Key))
+    End Sub
+
     ''' <summary>Leaves a field as the user does: its Leave and Validating handlers run; False when refused.</summary>
     Private Shared Function Leave(ByVal c As Control) As Boolean
         Dim ce As New System.ComponentModel.CancelEventArgs

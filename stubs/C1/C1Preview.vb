@@ -1082,6 +1082,8 @@ Namespace C1.C1Preview
                                           pd.DefaultPageSettings.Landscape = ps.Landscape
                                       End Sub
             AddHandler pd.QueryPageSettings, Sub(s, e) If i < Pages.Count Then e.PageSettings.Landscape = Pages(i).Layout.PageSettings.Landscape
+            ' Mono sends CUPS the settings as they end: "landscape" there turns the pages after the first upright.
+            AddHandler pd.EndPrint, Sub(s, e) pd.DefaultPageSettings.Landscape = False
             AddHandler pd.PrintPage, Sub(s, e)
                                          ' A printer's page, not a preview's, takes its text in points.
                                          RenderObject.TextDpi = If(pd.PrintController.IsPreview, 0, 72)

@@ -152,7 +152,9 @@ Namespace C1.C1Report
                 pd.PrintController = New StandardPrintController
                 AddHandler pd.PrintPage, Sub(s, e)
                                              e.Graphics.TranslateTransform(-e.PageSettings.HardMarginX / 100.0F, -e.PageSettings.HardMarginY / 100.0F)
+                                             C1.C1Preview.RenderObject.TextDpi = If(pd.PrintController.IsPreview, 0, 72)
                                              DrawPage(e.Graphics)
+                                             C1.C1Preview.RenderObject.TextDpi = 0
                                          End Sub
                 Return pd
             End Get
