@@ -535,4 +535,29 @@ Public Class PartsTests
                    Ui.ExitProgram(m)
                End Sub)
     End Sub
+
+    ''' <summary>A column widened and saved on Exit comes back on reopening, and stays on a change of category.</summary>
+    <Fact>
+    Public Sub ASavedGridLayoutComesBackAndStaysOnACategoryChange()
+        Ui.Run(Sub()
+                   Dim m As FrmMain = Ui.StartOn("SAMPLE.VDB5")
+                   Dim aWidths As New List(Of Integer)
+                   Ui.Answer(Of FrmParts)(Sub(f)
+                                              f.DbGPart.Splits(0).DisplayColumns(0).Width = 230
+                                              f.BtnExit.PerformClick()
+                                          End Sub)
+                   Ui.AnswerBox("Yes")
+                   m.mnuPartsInventory.PerformClick()
+                   Ui.Answer(Of FrmParts)(Sub(f)
+                                              aWidths.Add(f.DbGPart.Splits(0).DisplayColumns(0).Width)
+                                              f.C1CPartCat.SelectedIndex = f.C1CPartCat.FindStringExact(SysFunc.FillInSpace("ELECTRIC", 20))
+                                              aWidths.Add(f.DbGPart.Splits(0).DisplayColumns(0).Width)
+                                              f.BtnExit.PerformClick()
+                                          End Sub)
+                   m.mnuPartsInventory.PerformClick()
+                   Assert.Equal({"Save Changes To Grid Layout"}, Ui.Seen)
+                   Assert.Equal({230, 230}, aWidths)
+                   Ui.ExitProgram(m)
+               End Sub)
+    End Sub
 End Class

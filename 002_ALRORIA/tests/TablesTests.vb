@@ -373,4 +373,27 @@ Public Class TablesTests
                    Ui.ExitProgram(m)
                End Sub)
     End Sub
+
+    ''' <summary>A column header dragged onto another moves that column, and Exit then offers to save the layout.</summary>
+    <Fact>
+    Public Sub AnEmployeeColumnDraggedByItsHeaderMovesAndExitAsksToSave()
+        Ui.Run(Sub()
+                   Dim m As FrmMain = Ui.StartOn("SAMPLE.VDB5")
+                   Dim nMoved As Integer = -1
+                   Ui.Answer(Of FrmEmployee)(Sub(f)
+                                                 ' The left button pressed on the first column's header and let go on the third's.
+                                                 For Each c As Integer In {0, 2}
+                                                     Dim r As Drawing.Rectangle = f.DbGEmp.GetCellDisplayRectangle(c, -1, True)
+                                                     GetType(Control).GetMethod("WndProc", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f.DbGEmp, {Message.Create(f.DbGEmp.Handle, If(c = 0, &H201, &H202), New IntPtr(If(c = 0, 1, 0)), New IntPtr((r.Y + 5) << 16 Or (r.X + r.Width \ 2)))})
+                                                 Next
+                                                 nMoved = CType(f.DbGEmp, DataGridView).Columns(0).DisplayIndex
+                                                 f.BtnExit.PerformClick()
+                                             End Sub)
+                   Ui.AnswerBox("No")
+                   m.mnuTablesEmployee.PerformClick()
+                   Assert.Equal(2, nMoved)
+                   Assert.Equal({"Save Changes To Grid Layout"}, Ui.Seen)
+                   Ui.ExitProgram(m)
+               End Sub)
+    End Sub
 End Class

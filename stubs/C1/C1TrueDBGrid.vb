@@ -237,6 +237,8 @@ Namespace C1.Win.C1TrueDBGrid
         Private _lastRow As Integer = -1
         Private _noEvents As Boolean
         Private _propBag As String
+        Private _held As String()
+        Private _pressedCol As Integer = -1
 
         Public Event RowColChange As EventHandler(Of RowColChangeEventArgs)
         Public Event AfterFilter As EventHandler(Of FilterEventArgs)
@@ -348,9 +350,12 @@ Namespace C1.Win.C1TrueDBGrid
 
         Public Sub SetDataBinding(source As Object, member As String, holdFields As Boolean)
             _noEvents = True
+            ' Holding the fields keeps the columns' layout, or the one loaded before the first binding.
+            If MyBase.Columns.Count > 0 Then _held = LayoutLines()
             DataSource = Nothing
             DataSource = source
             DataMember = If(member, "")
+            If holdFields Then ApplyLayout()
             _noEvents = False
             _lastRow = Bookmark
             LayoutFilters()
@@ -457,9 +462,10 @@ Namespace C1.Win.C1TrueDBGrid
             Loop
             For i = 0 To _filters.Count - 1
                 Dim t = _filters(i)
-                t.Visible = _filterBar AndAlso i < MyBase.Columns.Count AndAlso MyBase.Columns(i).Displayed
+                ' Where the column's header is (a column is Displayed only once painted).
+                Dim r = If(i < MyBase.Columns.Count, GetCellDisplayRectangle(i, -1, True), Rectangle.Empty)
+                t.Visible = _filterBar AndAlso r.Width > 0
                 If t.Visible Then
-                    Dim r = GetCellDisplayRectangle(i, -1, True)
                     t.Bounds = New Rectangle(r.X, r.Y + ColumnHeadersHeight \ 2, r.Width - 1, ColumnHeadersHeight \ 2)
                 End If
             Next
@@ -490,6 +496,26 @@ Namespace C1.Win.C1TrueDBGrid
         Protected Overrides Sub OnScroll(e As ScrollEventArgs)
             MyBase.OnScroll(e)
             LayoutFilters()
+        End Sub
+        ' A column header dragged onto another moves its column there; a click on one sorts.
+        Protected Overrides Sub OnMouseDown(e As MouseEventArgs)
+            Dim h = HitTest(e.X, e.Y)
+            _pressedCol = If(h.Type = DataGridViewHitTestType.ColumnHeader, h.ColumnIndex, -1)
+            MyBase.OnMouseDown(e)
+        End Sub
+        Protected Overrides Sub OnColumnHeaderMouseClick(e As DataGridViewCellMouseEventArgs)
+            If _pressedCol < 0 OrElse _pressedCol = e.ColumnIndex Then MyBase.OnColumnHeaderMouseClick(e) : Return
+            Dim order = MyBase.Columns.Cast(Of DataGridViewColumn).OrderBy(Function(c) c.DisplayIndex).ToList()
+            order.Remove(MyBase.Columns(_pressedCol))
+            order.Insert(MyBase.Columns(e.ColumnIndex).DisplayIndex, MyBase.Columns(_pressedCol))
+            Reorder(order)
+        End Sub
+        ' Mono's DataGridView sorts the columns by a DisplayIndex set and numbers them anew, moving none aside:
+        ' each column, in the order wanted, is put last by a DisplayIndex past them all.
+        Private Sub Reorder(order As IEnumerable(Of DataGridViewColumn))
+            For Each c In order.ToList()
+                c.DisplayIndex = MyBase.Columns.Count
+            Next
         End Sub
         Protected Overrides Sub OnSizeChanged(e As EventArgs)
             MyBase.OnSizeChanged(e)
@@ -564,26 +590,37 @@ Namespace C1.Win.C1TrueDBGrid
 
         ' ---- layout: one line per column "name|displayIndex|width|visible" ----
         Public Sub SaveLayout(path As String)
-            IO.File.WriteAllLines(path, MyBase.Columns.Cast(Of DataGridViewColumn).Select(Function(c) String.Join("|", c.DataPropertyName, c.DisplayIndex, c.Width, c.Visible)).ToArray())
+            IO.File.WriteAllLines(path, LayoutLines())
         End Sub
+        Private Function LayoutLines() As String()
+            Return MyBase.Columns.Cast(Of DataGridViewColumn).Select(Function(c) String.Join("|", c.DataPropertyName, c.DisplayIndex, c.Width, c.Visible)).ToArray()
+        End Function
 
         Public Sub LoadLayout(path As String)
             If Not IO.File.Exists(path) Then Return
             _noEvents = True
             Try
-                For Each line In IO.File.ReadAllLines(path)
-                    Dim p = line.Split("|"c)
-                    If p.Length <> 4 Then Continue For
-                    Dim c = MyBase.Columns.Cast(Of DataGridViewColumn).FirstOrDefault(Function(x) x.DataPropertyName = p(0))
-                    Dim di, w As Integer, vis As Boolean
-                    If c Is Nothing OrElse Not Integer.TryParse(p(1), di) OrElse Not Integer.TryParse(p(2), w) OrElse Not Boolean.TryParse(p(3), vis) Then Continue For
-                    If di < MyBase.Columns.Count Then c.DisplayIndex = di
-                    c.Width = Math.Max(w, 5) : c.Visible = vis
-                Next
+                _held = IO.File.ReadAllLines(path)
+                ApplyLayout()
             Catch ex As Exception When TypeOf ex Is IO.IOException OrElse TypeOf ex Is InvalidOperationException
             Finally
                 _noEvents = False
             End Try
+        End Sub
+
+        ' Line i to column i where its field is the same (a designed layout may show one field twice), else by field.
+        Private Sub ApplyLayout()
+            Dim want As New Dictionary(Of DataGridViewColumn, Integer)
+            For i = 0 To If(_held, {}).Length - 1
+                Dim p = _held(i).Split("|"c)
+                If p.Length <> 4 Then Continue For
+                Dim c = If(i < MyBase.Columns.Count AndAlso MyBase.Columns(i).DataPropertyName = p(0), MyBase.Columns(i), MyBase.Columns.Cast(Of DataGridViewColumn).FirstOrDefault(Function(x) x.DataPropertyName = p(0)))
+                Dim di, w As Integer, vis As Boolean
+                If c Is Nothing OrElse Not Integer.TryParse(p(1), di) OrElse Not Integer.TryParse(p(2), w) OrElse Not Boolean.TryParse(p(3), vis) Then Continue For
+                want(c) = di
+                c.Width = Math.Max(w, 5) : c.Visible = vis
+            Next
+            Reorder(MyBase.Columns.Cast(Of DataGridViewColumn).OrderBy(Function(c) If(want.ContainsKey(c), want(c), MyBase.Columns.Count + c.DisplayIndex)))
         End Sub
     End Class
 
