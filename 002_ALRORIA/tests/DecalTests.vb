@@ -228,4 +228,24 @@ Public Class DecalTests
                    Ui.ExitProgram(m)
                End Sub)
     End Sub
+    ''' <summary>The decals to expire show the vehicle, then its customer's company, contact, phone and cell.</summary>
+    <Fact>
+    Public Sub DecalsToExpireShowTheCustomersCompanyContactAndPhones()
+        Ui.Run(Sub()
+                   Dim m As FrmMain = Ui.StartOn("SAMPLE.VDB5")
+                   Dim aShown As New List(Of String)
+                   Assert.True(SysVar.TTruckTable.Find("TRUCKID:1", "TRUCK_TRUCKID", False, False))
+                   SysVar.TTruckTable.PutDateTime("MvDate", Today.AddDays(5))
+                   SysVar.TTruckTable.Post()
+                   Ui.Answer(Of FrmDispDecal)(Sub(x)
+                                                  For Each i As Integer In {0, 1, 4, 7, 8, 9, 10}
+                                                      aShown.Add(x.DbGTruck.Columns(i).Caption & " " & x.DbGTruck.Rows(0).Cells(i).FormattedValue.ToString.Trim)
+                                                  Next
+                                                  x.btnExit.PerformClick()
+                                              End Sub)
+                   m.mnuDecaltoExpire.PerformClick()
+                   Assert.Equal({"Customer Code ACME", "Unit No UNIT 1", "Plate No ABC123", "Company ACME HAULING LTD", "Contact PAT LEE", "Phone (306) 555-0111", "Cell (306) 555-0112"}, aShown)
+                   Ui.ExitProgram(m)
+               End Sub)
+    End Sub
 End Class
