@@ -528,4 +528,19 @@ Public Class ReceiptsTests
                    Ui.ExitProgram(m)
                End Sub)
     End Sub
+
+    ''' <summary>Receipts shows money in dollars under the locale the program is started with (README).</summary>
+    <Fact>
+    Public Sub TheReceiptsAmountShowsDollars()
+        Ui.Run(Sub()
+                   Dim m As FrmMain = Ui.StartOn("SAMPLE.VDB5")
+                   Ui.Answer(Of PayInv)(Sub(f)
+                                            Assert.Equal("$0.00", f.C1NAmount.Text)
+                                            Ui.AnswerBox("OK")
+                                            f.BtnExit.PerformClick()
+                                        End Sub)
+                   m.mnuReceiptsApplyPayments.PerformClick()
+                   Ui.ExitProgram(m)
+               End Sub)
+    End Sub
 End Class

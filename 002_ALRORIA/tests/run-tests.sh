@@ -4,8 +4,9 @@
 cd "$(dirname "$0")/../.."
 dotnet build ALRORIA.sln -nologo -v q -nodeReuse:false || exit 1
 out=002_ALRORIA/tests/bin/Debug/net48
-# The program keeps its per-user files (PATH.TXT, layouts) under HOME: the tests get their own.
-export HOME=$(mktemp -d) MONO_IOMAP=all
+# The program keeps its per-user files (PATH.TXT, layouts) under HOME: the tests get their own. They run
+# under the locale README's start command gives the program.
+export HOME=$(mktemp -d) MONO_IOMAP=all LANG=en_US.UTF-8
 log=$(mktemp)
 passed=0 failed=0
 for cls in $(grep -ho "^Public Class [A-Za-z0-9]*Tests\b" 002_ALRORIA/tests/*.vb | awk '{print $3}' | sort -u); do
