@@ -1704,6 +1704,7 @@ Partial Class FrmInv
         Me.GroupBox7.TabIndex = 249
         Me.GroupBox7.TabStop = False
         'MSInvMenu
+        Me.MSInvMenu.Font = New System.Drawing.Font("Segoe UI", 9.0!)
         Me.MSInvMenu.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuInvFind, Me.mnuInvNew, Me.mnuInvEdit, Me.mnuInvParts, Me.mnuInvLabour, Me.mnuInvPartPO, Me.mnuInvPrevious, Me.mnuInvNext, Me.mnuInvNotes, Me.mnuInvHours, Me.mnuInvSubLet, Me.mnuInvView, Me.mnuInvStatus, Me.mnuInvPrint, Me.mnuInvPayment, Me.mnuInvDeductible, Me.mnuInvAppointment, Me.mnuInvVehicle, Me.mnuInvSMSText, Me.mnuInvExit})
         Me.MSInvMenu.Location = New System.Drawing.Point(0, 0)
         Me.MSInvMenu.Name = "MSInvMenu"

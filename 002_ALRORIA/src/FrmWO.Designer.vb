@@ -320,6 +320,7 @@ Partial Class FrmWO
         '
         'MSWOMenu
         '
+        Me.MSWOMenu.Font = New System.Drawing.Font("Segoe UI", 9.0!)
         Me.MSWOMenu.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuWOFind, Me.mnuWONew, Me.mnuWOEdit, Me.mnuWOService, Me.mnuWOParts, Me.mnuWOLabour, Me.mnuWOPartPO, Me.mnuWOHours, Me.mnuWOPrevious, Me.mnuWONext, Me.mnuWOView, Me.mnuWOPrint, Me.mnuWODeductible, Me.mnuWOToInvoice, Me.mnuWOAppointment, Me.mnuWOReminder, Me.mnuWOSMSText, Me.mnuWOExit})
         Me.MSWOMenu.Location = New System.Drawing.Point(0, 0)
         Me.MSWOMenu.Name = "MSWOMenu"

@@ -792,4 +792,13 @@ Public Class InvoiceTests
                End Sub)
     End Sub
 
+    ''' <summary>Every item of the invoice menu bar stands on it, up to Exit (issue 30).</summary>
+    <Fact>
+    Public Sub TheInvoiceMenuItemsCanBeSeen()
+        Ui.Run(Sub()
+                   Dim m As FrmMain = Ui.StartOn("SAMPLE.VDB5")
+                   OnNewInvoice(m, "BAKER", Sub(f) Assert.All(f.MSInvMenu.Items.Cast(Of ToolStripItem), Sub(i) Assert.Equal(ToolStripItemPlacement.Main, i.Placement)))
+                   Ui.ExitProgram(m)
+               End Sub)
+    End Sub
 End Class

@@ -362,4 +362,18 @@ Public Class WorkOrderTests
                    Ui.ExitProgram(m)
                End Sub)
     End Sub
+
+    ''' <summary>The work-order menu bar, in the menu font of Windows, shows Appointment (issue 30).</summary>
+    <Fact>
+    Public Sub TheWorkOrderAppointmentMenuCanBeSeen()
+        Ui.Run(Sub()
+                   Dim m As FrmMain = Ui.StartOn("SAMPLE.VDB5")
+                   Ui.Answer(Of FrmWO)(Sub(w)
+                                           Assert.Equal(ToolStripItemPlacement.Main, w.mnuWOAppointment.Placement)
+                                           w.mnuWOExit.PerformClick()
+                                       End Sub)
+                   m.mnuWorkOrder.PerformClick()
+                   Ui.ExitProgram(m)
+               End Sub)
+    End Sub
 End Class
