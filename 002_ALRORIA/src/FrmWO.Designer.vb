@@ -1349,7 +1349,7 @@ Partial Class FrmWO
         Me.lblOrderNum.Location = New System.Drawing.Point(477, 71)
         Me.lblOrderNum.Name = "lblOrderNum"
         Me.SyraLioHelpProvider.SetShowHelp(Me.lblOrderNum, True)
-        Me.lblOrderNum.Size = New System.Drawing.Size(164, 23)
+        Me.lblOrderNum.Size = New System.Drawing.Size(164, 26)
         Me.lblOrderNum.TabIndex = 303
         Me.lblOrderNum.Text = "Order Number"
         Me.lblOrderNum.TextAlign = System.Drawing.ContentAlignment.MiddleCenter

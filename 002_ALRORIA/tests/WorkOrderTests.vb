@@ -376,4 +376,21 @@ Public Class WorkOrderTests
                    Ui.ExitProgram(m)
                End Sub)
     End Sub
+
+    ''' <summary>The order shown has its number drawn in the red box at the top of the screen (issue 30).</summary>
+    <Fact>
+    Public Sub TheOrderNumberShowsOnTheWorkOrderScreen()
+        Ui.Run(Sub()
+                   Dim m As FrmMain = Ui.StartOn("SAMPLE.VDB5")
+                   Ui.Answer(Of FrmWO)(Sub(w)
+                                           NewOrder(w, "BAKER")
+                                           Dim bmp As New Drawing.Bitmap(w.lblOrderNum.Width, w.lblOrderNum.Height)
+                                           w.lblOrderNum.DrawToBitmap(bmp, New Drawing.Rectangle(Drawing.Point.Empty, bmp.Size))
+                                           Assert.Contains(Drawing.Color.Red.ToArgb(), Enumerable.Range(0, bmp.Width * bmp.Height).Select(Function(i) bmp.GetPixel(i Mod bmp.Width, i \ bmp.Width).ToArgb()))
+                                           w.mnuWOExit.PerformClick()
+                                       End Sub)
+                   m.mnuWorkOrder.PerformClick()
+                   Ui.ExitProgram(m)
+               End Sub)
+    End Sub
 End Class
