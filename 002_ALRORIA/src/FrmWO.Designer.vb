@@ -320,6 +320,7 @@ Partial Class FrmWO
         '
         'MSWOMenu
         '
+        Me.MSWOMenu.Font = New System.Drawing.Font("Segoe UI", 9.0!)
         Me.MSWOMenu.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuWOFind, Me.mnuWONew, Me.mnuWOEdit, Me.mnuWOService, Me.mnuWOParts, Me.mnuWOLabour, Me.mnuWOPartPO, Me.mnuWOHours, Me.mnuWOPrevious, Me.mnuWONext, Me.mnuWOView, Me.mnuWOPrint, Me.mnuWODeductible, Me.mnuWOToInvoice, Me.mnuWOAppointment, Me.mnuWOReminder, Me.mnuWOSMSText, Me.mnuWOExit})
         Me.MSWOMenu.Location = New System.Drawing.Point(0, 0)
         Me.MSWOMenu.Name = "MSWOMenu"
@@ -1348,7 +1349,7 @@ Partial Class FrmWO
         Me.lblOrderNum.Location = New System.Drawing.Point(477, 71)
         Me.lblOrderNum.Name = "lblOrderNum"
         Me.SyraLioHelpProvider.SetShowHelp(Me.lblOrderNum, True)
-        Me.lblOrderNum.Size = New System.Drawing.Size(164, 23)
+        Me.lblOrderNum.Size = New System.Drawing.Size(164, 26)
         Me.lblOrderNum.TabIndex = 303
         Me.lblOrderNum.Text = "Order Number"
         Me.lblOrderNum.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
