@@ -366,26 +366,14 @@ Public Class WorkOrderTests
                End Sub)
     End Sub
 
-    ''' <summary>The work-order menu bar, in the menu font of Windows, shows Appointment (issue 30).</summary>
+    ''' <summary>The work-order menu bar, in the menu font of Windows, shows Appointment, and the order shown
+    ''' has its number drawn in the red box at the top of the screen (issue 30).</summary>
     <Fact>
-    Public Sub TheWorkOrderAppointmentMenuCanBeSeen()
+    Public Sub TheWorkOrderScreenShowsItsAppointmentMenuAndOrderNumber()
         Ui.Run(Sub()
                    Dim m As FrmMain = Ui.StartOn("SAMPLE.VDB5")
                    Ui.Answer(Of FrmWO)(Sub(w)
                                            Assert.Equal(ToolStripItemPlacement.Main, w.mnuWOAppointment.Placement)
-                                           w.mnuWOExit.PerformClick()
-                                       End Sub)
-                   m.mnuWorkOrder.PerformClick()
-                   Ui.ExitProgram(m)
-               End Sub)
-    End Sub
-
-    ''' <summary>The order shown has its number drawn in the red box at the top of the screen (issue 30).</summary>
-    <Fact>
-    Public Sub TheOrderNumberShowsOnTheWorkOrderScreen()
-        Ui.Run(Sub()
-                   Dim m As FrmMain = Ui.StartOn("SAMPLE.VDB5")
-                   Ui.Answer(Of FrmWO)(Sub(w)
                                            NewOrder(w, "BAKER")
                                            Dim bmp As New Drawing.Bitmap(w.lblOrderNum.Width, w.lblOrderNum.Height)
                                            w.lblOrderNum.DrawToBitmap(bmp, New Drawing.Rectangle(Drawing.Point.Empty, bmp.Size))
