@@ -61,28 +61,35 @@ Public Class InvoicePrintTests
     ''' <summary>
     ''' Address on Envelope prints the Size 10 envelope as its layout places it (issue 29): the shop's name top
     ''' left at 1500 twips in, the customer's name, contact and city at 6000 twips in, 3000 down, inside the page.
+    ''' The B5 box prints on the 10.5 x 7.5 inch page it names (issue 34), its fields at 1800 and 6500 in, 5000 down.
     ''' </summary>
     <Fact>
     Public Sub APrintedEnvelopeCarriesBothAddresses()
-        Dim aWords As List(Of KeyValuePair(Of String, Drawing.RectangleF)) = Nothing
+        Dim aWords As List(Of KeyValuePair(Of String, Drawing.RectangleF)) = Nothing, bWords As List(Of KeyValuePair(Of String, Drawing.RectangleF)) = Nothing
         Ui.Run(Sub()
                    Dim m As FrmMain = Ui.StartOn("SAMPLE.VDB5")
                    InvoiceTests.OnNewInvoice(m, "BAKER", Sub(f)
                                                              Ui.Answer(Of FrmEnv)(Sub(v)
                                                                                       Ui.Answer(Function(d) d IsNot v, Sub(d) Ui.Press(d, "OK"))
                                                                                       aWords = Printed(Sub() v.btnPrint.PerformClick(), "SHELBYVILLE,")
+                                                                                      v.ChkB5.Checked = True
+                                                                                      Ui.Answer(Function(d) d IsNot v, Sub(d) Ui.Press(d, "OK"))
+                                                                                      bWords = Printed(Sub() v.btnPrint.PerformClick(), "SHELBYVILLE,")
                                                                                       v.btnExit.PerformClick()
                                                                                   End Sub)
                                                              f.mnuInvPrintAddressOnEnvelope.PerformClick()
                                                          End Sub)
                    Ui.ExitProgram(m)
                End Sub)
-        Dim page As Drawing.RectangleF = aWords(0).Value
-        Assert.All(aWords, Sub(w) Assert.True(page.Contains(w.Value), w.Key))
-        For Each t In {Tuple.Create("SAMPLE", 75), Tuple.Create("BAKER", 300), Tuple.Create("Attn:", 300), Tuple.Create("SHELBYVILLE,", 300)}
-            Assert.InRange(aWords.First(Function(w) w.Key = t.Item1).Value.Left, t.Item2 - 3, t.Item2 + 3)
+        For Each e In {Tuple.Create(aWords, New Drawing.Size(684, 296), 75, 300, 150), Tuple.Create(bWords, New Drawing.Size(756, 540), 90, 325, 250)}
+            Dim page As Drawing.RectangleF = e.Item1(0).Value
+            Assert.Equal(e.Item2, Drawing.Size.Round(page.Size))
+            Assert.All(e.Item1, Sub(w) Assert.True(page.Contains(w.Value), w.Key))
+            For Each t In {Tuple.Create("SAMPLE", e.Item3), Tuple.Create("BAKER", e.Item4), Tuple.Create("Attn:", e.Item4), Tuple.Create("SHELBYVILLE,", e.Item4)}
+                Assert.InRange(e.Item1.First(Function(w) w.Key = t.Item1).Value.Left, t.Item2 - 3, t.Item2 + 3)
+            Next
+            Assert.InRange(e.Item1.First(Function(w) w.Key = "BAKER").Value.Top, e.Item5, e.Item5 + 10)
         Next
-        Assert.InRange(aWords.First(Function(w) w.Key = "BAKER").Value.Top, 150, 160)
     End Sub
 
     <Fact>
