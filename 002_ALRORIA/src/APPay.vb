@@ -683,23 +683,23 @@ Public Class APPay
                         ' Cancelling keeps the cell's old value, and the running totals are left
                         ' unchanged.
                         e.Cancel = True
-                    ElseIf nLoan > nToApply Then
+                    ElseIf nLoan > nToApply + nOrig Then
                         MsgBox("Amount Entered greater then Amount left to apply!", vbCritical, "Amount Entered Validation")
                         e.Cancel = True
                     Else
-                        nToApply -= nLoan
-                        nApplied += nLoan
+                        nToApply -= nLoan - nOrig
+                        nApplied += nLoan - nOrig
                     End If
                 Else
                     If nLoan > nAmt Then
                         MsgBox("Amount Entered greater then Amount Outstanding!", vbCritical, "Amount Entered Validation")
                         e.Cancel = True
-                    ElseIf nLoan > nToApply Then
+                    ElseIf nLoan > nToApply + nOrig Then
                         MsgBox("Amount Entered greater then Amount left to apply!", vbCritical, "Amount Entered Validation")
                         e.Cancel = True
                     Else
-                        nToApply -= nLoan
-                        nApplied += nLoan
+                        nToApply -= nLoan - nOrig
+                        nApplied += nLoan - nOrig
                     End If
                 End If
                 nLoan = 0
