@@ -330,22 +330,27 @@ Public Class AgedAr
             sSql1 = "SELECT CUST_ID, INVOICE, SUM(TOTAL) AS TOTBAL FROM TRANS WHERE TRANSDATE <= '" & SysFunc.RetDBDateFormatTime(dAgingDate.Date) & "' GROUP BY CUST_ID, INVOICE HAVING SUM(TOTAL) <> 0"
         End If
         sSql1 = sSql1.ToString & " ORDER BY CUST_ID, INVOICE"
-        ' The loop ends only when Fill succeeds. Each failure shows the error and runs the same
-        ' query again, with no retry limit.
+        ' The loop ends when Fill succeeds, or when Cancel is chosen on the error box, which
+        ' leaves an empty TRANS table. Each Retry runs the same query again.
         Dim retry As Boolean = True
         Dim dsEx11 As New DataSet
         'VDB5 does not appear to ever drop connection to TRANS after first failure to SelSrchCommand
         While retry
             Try
-                Dim SelSrchCommand As New VistaDB.Provider.VistaDBCommand(sSql1.ToString, SysVar.TConn)
-                Dim sda As New VistaDB.Provider.VistaDBDataAdapter()
-                sda.SelectCommand = SelSrchCommand
-                dsEx11 = New DataSet
-                sda.Fill(dsEx11, "TRANS")
-                retry = False
-                sda.Dispose()
+                Using SelSrchCommand As New VistaDB.Provider.VistaDBCommand(sSql1.ToString, SysVar.TConn)
+                    Using sda As New VistaDB.Provider.VistaDBDataAdapter()
+                        sda.SelectCommand = SelSrchCommand
+                        dsEx11 = New DataSet
+                        sda.Fill(dsEx11, "TRANS")
+                        retry = False
+                    End Using
+                End Using
             Catch sqlexc As Exception
-                MsgBox(sqlexc.Message, MsgBoxStyle.Critical, "A/R Transactions Database Connection - SQL Error")
+                If MsgBox(sqlexc.Message, MsgBoxStyle.Critical Or MsgBoxStyle.RetryCancel, "A/R Transactions Database Connection - SQL Error") = MsgBoxResult.Cancel Then
+                    retry = False
+                    dsEx11 = New DataSet
+                    dsEx11.Tables.Add("TRANS")
+                End If
             End Try
         End While
         Dim dtTrxRow As DataRow
@@ -757,21 +762,26 @@ Public Class AgedAr
             sSql1 = "SELECT CUST_ID, INVOICE, SUM(TOTAL) AS TOTBAL FROM TRANS WHERE TRANSDATE <= '" & SysFunc.RetDBDateFormatTime(dAgingDate.Date) & "' GROUP BY CUST_ID, INVOICE HAVING SUM(TOTAL) <> 0"
         End If
         sSql1 = sSql1.ToString & " ORDER BY CUST_ID, INVOICE"
-        ' Same retry loop as PrAgedList: it ends only on a successful Fill.
+        ' Same retry loop as PrAgedList: it ends on a successful Fill or on Cancel.
         Dim retry As Boolean = True
         Dim dsEx11 As New DataSet
         'VDB5 does not appear to ever drop connection to TRANS after first failure to SelSrchCommand
         While retry
             Try
-                Dim SelSrchCommand As New VistaDB.Provider.VistaDBCommand(sSql1.ToString, SysVar.TConn)
-                Dim sda As New VistaDB.Provider.VistaDBDataAdapter()
-                sda.SelectCommand = SelSrchCommand
-                dsEx11 = New DataSet
-                sda.Fill(dsEx11, "TRANS")
-                retry = False
-                sda.Dispose()
+                Using SelSrchCommand As New VistaDB.Provider.VistaDBCommand(sSql1.ToString, SysVar.TConn)
+                    Using sda As New VistaDB.Provider.VistaDBDataAdapter()
+                        sda.SelectCommand = SelSrchCommand
+                        dsEx11 = New DataSet
+                        sda.Fill(dsEx11, "TRANS")
+                        retry = False
+                    End Using
+                End Using
             Catch sqlexc As Exception
-                MsgBox(sqlexc.Message, MsgBoxStyle.Critical, "A/R Transactions Database Connection - SQL Error")
+                If MsgBox(sqlexc.Message, MsgBoxStyle.Critical Or MsgBoxStyle.RetryCancel, "A/R Transactions Database Connection - SQL Error") = MsgBoxResult.Cancel Then
+                    retry = False
+                    dsEx11 = New DataSet
+                    dsEx11.Tables.Add("TRANS")
+                End If
             End Try
         End While
         Dim dtTrxRow As DataRow
@@ -890,7 +900,7 @@ Public Class AgedAr
             If dOutstBal <> 0 Then
                 dInvDate = CDate(dtView.Item(i).Item("INVDATE"))
                 'AGING DAYS
-                If dInvDate.Date() <= (DateAdd(DateInterval.Day, -60, dAgingDate.Date)) Then   'aging by days
+                If dInvDate.Date() < (DateAdd(DateInterval.Day, -60, dAgingDate.Date)) Then   'aging by days
                     'sub totals
                     If lPrintBlank = False Then
                         lPrintBlank = True
@@ -1255,21 +1265,26 @@ Public Class AgedAr
             sSql1 = "SELECT CUST_ID, INVOICE, SUM(TOTAL) AS TOTBAL FROM TRANS WHERE TRANSDATE <= '" & SysFunc.RetDBDateFormatTime(dAgingDate.Date) & "' GROUP BY CUST_ID, INVOICE HAVING SUM(TOTAL) <> 0"
         End If
         sSql1 = sSql1.ToString & " ORDER BY CUST_ID, INVOICE"
-        ' Same retry loop as PrAgedList: it ends only on a successful Fill.
+        ' Same retry loop as PrAgedList: it ends on a successful Fill or on Cancel.
         Dim retry As Boolean = True
         Dim dsEx11 As New DataSet
         'VDB5 does not appear to ever drop connection to TRANS after first failure to SelSrchCommand
         While retry
             Try
-                Dim SelSrchCommand As New VistaDB.Provider.VistaDBCommand(sSql1.ToString, SysVar.TConn)
-                Dim sda As New VistaDB.Provider.VistaDBDataAdapter()
-                sda.SelectCommand = SelSrchCommand
-                dsEx11 = New DataSet
-                sda.Fill(dsEx11, "TRANS")
-                retry = False
-                sda.Dispose()
+                Using SelSrchCommand As New VistaDB.Provider.VistaDBCommand(sSql1.ToString, SysVar.TConn)
+                    Using sda As New VistaDB.Provider.VistaDBDataAdapter()
+                        sda.SelectCommand = SelSrchCommand
+                        dsEx11 = New DataSet
+                        sda.Fill(dsEx11, "TRANS")
+                        retry = False
+                    End Using
+                End Using
             Catch sqlexc As Exception
-                MsgBox(sqlexc.Message, MsgBoxStyle.Critical, "A/R Transactions Database Connection - SQL Error")
+                If MsgBox(sqlexc.Message, MsgBoxStyle.Critical Or MsgBoxStyle.RetryCancel, "A/R Transactions Database Connection - SQL Error") = MsgBoxResult.Cancel Then
+                    retry = False
+                    dsEx11 = New DataSet
+                    dsEx11.Tables.Add("TRANS")
+                End If
             End Try
         End While
         Dim dtTrxRow As DataRow
