@@ -36,21 +36,26 @@ Public Class ApRev
 
         Dim TSql As String
         TSql = "SELECT * FROM PAYCASH" & " WHERE VENDOR = @VENDOR" & " ORDER BY PAYTRANS DESC"
-        ' The loop ends only when the fill succeeds. Each failure shows the message and runs the
-        ' query again.
+        ' The loop ends when the fill succeeds or the user cancels after a failure. Each failure
+        ' shows the message and, on Retry, runs the query again.
         While RsOK = True
             Try
-                Dim dbCmd As New VistaDB.Provider.VistaDBCommand(TSql.ToString, SysVar.TConn)
-                dbCmd.Parameters.AddWithValue("@VENDOR", NewVendor.ToString)
-                Dim dbAdp As New VistaDB.Provider.VistaDBDataAdapter With {.SelectCommand = dbCmd}
+                Using dbCmd As New VistaDB.Provider.VistaDBCommand(TSql.ToString, SysVar.TConn)
+                    dbCmd.Parameters.AddWithValue("@VENDOR", NewVendor.ToString)
+                    Using dbAdp As New VistaDB.Provider.VistaDBDataAdapter With {.SelectCommand = dbCmd}
 
-                Me.dsPayCash = New DataSet
-                dbAdp.Fill(Me.dsPayCash, "PAYCASH")
-                Me.DbGPayCash.SetDataBinding(Me.dsPayCash, "PAYCASH", True)
-                RsOK = False
-                dbAdp.Dispose()
+                        Me.dsPayCash = New DataSet
+                        dbAdp.Fill(Me.dsPayCash, "PAYCASH")
+                        Me.DbGPayCash.SetDataBinding(Me.dsPayCash, "PAYCASH", True)
+                        RsOK = False
+                    End Using
+                End Using
             Catch sqlEx As Exception
-                MsgBox(sqlEx.Message, MsgBoxStyle.Critical, "Paybale Payments Database Connection - SQL Error")
+                If MsgBox(sqlEx.Message, MsgBoxStyle.Critical Or MsgBoxStyle.RetryCancel, "Paybale Payments Database Connection - SQL Error") = MsgBoxResult.Cancel Then
+                    RsOK = False
+                    ' The grid is emptied, so no payment of the vendor shown before stays listed.
+                    If TypeOf Me.DbGPayCash.DataSource Is DataSet Then CType(Me.DbGPayCash.DataSource, DataSet).Clear()
+                End If
             End Try
         End While
         NewVendor = Nothing
@@ -130,12 +135,18 @@ Public Class ApRev
                                 ' This is the amount of this one detail line, not a running total;
                                 ' it is taken off the invoice it names.
                                 TotPaid = DBFOpen.GetDoubleData(SysVar.TPayDetTable, "Amount")
+                                'Reverse Payable locked - from sysvar.tpayabletable
+                                TbRec1 = SysVar.TPayableTable.Find("PAYID:" & PayableId, "PAYABLE_PAYID")
+                                If TbRec1 = True AndAlso DBFOpen.LockRecord(SysVar.TPayableTable, "Payable Invoice Record") = False Then
+                                    ' The detail line is left in place and unlocked, so it is found
+                                    ' again and both locks are retried.
+                                    SysVar.TPayDetTable.Unlock(SysVar.TPayDetTable.CurrentRow.RowId)
+                                    Continue While
+                                End If
                                 SysVar.TPayDetTable.Delete()
                                 'save record changes
                                 SysVar.TPayDetTable.Post()
                                 SysVar.TPayDetTable.Unlock(SysVar.TPayDetTable.CurrentRow.RowId)
-                                'Reverse Payable locked - from sysvar.tpayabletable
-                                TbRec1 = SysVar.TPayableTable.Find("PAYID:" & PayableId, "PAYABLE_PAYID")
                                 ' If no payable matches PayId, the detail line stays deleted and
                                 ' no balance changes.
                                 If TbRec1 = True Then
