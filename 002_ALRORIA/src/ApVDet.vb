@@ -27,25 +27,28 @@ Public Class ApVDet
         ' Get data from PayDet
         Dim bDatabasesOpened = True
         ' Repeats until both the fill and the grid binding succeed; each failure shows the error
-        ' and runs the whole query again.
+        ' and, if the user chooses Retry, runs the whole query again.
         While bDatabasesOpened   ' Outer While for failures
             Try
                 ' Bind PayDet table from the data source 
-                Dim dbSelect As New VistaDB.Provider.VistaDBCommand("SELECT * FROM PayDet Where PAYTRANS = @PayTrans", SysVar.TConn)
-                ' Passed as a parameter so the transaction number never becomes part of the SQL
-                ' text.
-                dbSelect.Parameters.AddWithValue("@PayTrans", nTransNo)
-                Dim dbcmd As New VistaDBDataAdapter With {
-                    .SelectCommand = dbSelect
-                }
-                Dim ds As New DataSet
-                dbcmd.Fill(ds, "PAYDET")
-                DbGPayDet.SetDataBinding(ds, "PAYDET", True)
-                bDatabasesOpened = False
-                dbcmd.Dispose()
+                Using dbSelect As New VistaDB.Provider.VistaDBCommand("SELECT * FROM PayDet Where PAYTRANS = @PayTrans", SysVar.TConn)
+                    ' Passed as a parameter so the transaction number never becomes part of the SQL
+                    ' text.
+                    dbSelect.Parameters.AddWithValue("@PayTrans", nTransNo)
+                    Using dbcmd As New VistaDBDataAdapter With {
+                        .SelectCommand = dbSelect
+                    }
+                        Dim ds As New DataSet
+                        dbcmd.Fill(ds, "PAYDET")
+                        DbGPayDet.SetDataBinding(ds, "PAYDET", True)
+                        bDatabasesOpened = False
+                    End Using
+                End Using
 
             Catch sqlErr As Exception
-                MsgBox(sqlErr.Message, MsgBoxStyle.Critical, "Payable Invoice payment Database Connection - SQL Error")
+                If MsgBox(sqlErr.Message, MsgBoxStyle.Critical Or MsgBoxStyle.RetryCancel, "Payable Invoice payment Database Connection - SQL Error") = MsgBoxResult.Cancel Then
+                    bDatabasesOpened = False
+                End If
             End Try
         End While
         bDatabasesOpened = False
