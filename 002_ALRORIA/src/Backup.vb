@@ -64,7 +64,7 @@ Public Class Backup
 
 		' Rejects a target equal to the data file itself, e.g. data path C:\DATA\ with file X.VDB
 		' against typed C:\DATA\X.VDB.
-		If SysVar.iDataFilePath.ToString.Trim.ToUpper & SysVar.iDataFileName.ToString.Trim = Me.txtPath.Text.ToString.Trim.ToUpper Then
+		If (SysVar.iDataFilePath.ToString.Trim & SysVar.iDataFileName.ToString.Trim).ToUpper = Me.txtPath.Text.ToString.Trim.ToUpper OrElse SysVar.iDataFilePath.ToString.Trim.TrimEnd("\"c).ToUpper = Me.txtPath.Text.ToString.Trim.TrimEnd("\"c).ToUpper Then
 			MsgBox("Cannot backup Data File Name to drive / Folder Name.  Error in Selection or entry of either name!", MsgBoxStyle.Critical, "Folder and File Name Validation")
 			Exit Sub
 		End If
@@ -100,7 +100,17 @@ Public Class Backup
 
 			Me.Refresh()
 			' Overwrites any earlier backup of the same name.
-			System.IO.File.Copy(SysVar.iDataFilePath.ToString.Trim & SysVar.iDataFileName.ToString.Trim, cFil.ToString, True)
+			Try
+				System.IO.File.Copy(SysVar.iDataFilePath.ToString.Trim & SysVar.iDataFileName.ToString.Trim, cFil.ToString, True)
+			Catch ex As System.Exception
+				Cursor.Current = Cursors.Default
+				Me.lblMsg.Visible = False
+				Me.btnBackup.Enabled = True
+				Me.btnBrowse.Enabled = True
+				Me.btnExit.Enabled = True
+				MsgBox(ex.Message, MsgBoxStyle.Critical, "Backup System Data File")
+				Exit Sub
+			End Try
 
 			Cursor.Current = Cursors.Default
 			MsgBox("Backup Complete", MsgBoxStyle.Information, "Backup System Data File")
