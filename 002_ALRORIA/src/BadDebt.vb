@@ -99,12 +99,12 @@ Public Class BadDebt
                     ' Re-finds this invoice so the shared invoice table is left positioned on it
                     ' after the save and credit limit update.
                     SysVar.TInvoiceTable.Find("INVOICE:" & nInvoice, "INVOICE_INVOICE", False, False)
+                    DialogResult = System.Windows.Forms.DialogResult.OK
                 Else
                     MsgBox("Invoice Locked by Another User. CANNOT Save Record.", MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, "Mark/Remove Invoice as Bad Debt")
                 End If
             End If
             Cursor.Current = System.Windows.Forms.Cursors.Default
-            DialogResult = System.Windows.Forms.DialogResult.OK
         End If
     End Sub
 
