@@ -124,7 +124,7 @@ Public Class ChangeInsDef
 
         ' The inputs and buttons stay disabled while the updates run and are enabled again after
         ' the reload below.
-        Cursor.Current = System.Windows.Forms.Cursors.Hand
+        Cursor.Current = System.Windows.Forms.Cursors.WaitCursor
         btnChange.Enabled = False
         btnExit.Enabled = False
         CmbDetData.Enabled = False
@@ -133,17 +133,21 @@ Public Class ChangeInsDef
         '*****************************************************************************************************
         ' Change INSDET FILE
         '*****************************************************************************************************
-        Dim DaVdb As VistaDBConnection
+        Dim DaVdb As VistaDBConnection = Nothing
+        Dim DbTrans As VistaDBTransaction = Nothing
+        Dim Changed As Boolean = False
         Try
             DaVdb = New VistaDBConnection
             DaVdb.ConnectionString = DBFOpen.ConStr("W")
             DaVdb.Open()
+            DbTrans = DaVdb.BeginTransaction()
             Dim ADbCmd2 As New VistaDBDataAdapter
             ' INSDET is renamed first and INSTAB second, on one open connection. Both statements
             ' match on the value after the 50-width step, so rows are found only when stored in
             ' that same form.
             Dim CmdStr2 As String = "UPDATE INSDET SET DETDATA = @NewDetData WHERE DETDATA = @OldDetData"
             ADbCmd2.UpdateCommand = New VistaDBCommand(CmdStr2, DaVdb)
+            ADbCmd2.UpdateCommand.Transaction = DbTrans
             ADbCmd2.UpdateCommand.Parameters.AddWithValue("@NewDetData", WVars2.ToString)
             ADbCmd2.UpdateCommand.Parameters.AddWithValue("@OldDetData", WVars.ToString)
             ADbCmd2.UpdateCommand.ExecuteNonQuery()
@@ -153,21 +157,33 @@ Public Class ChangeInsDef
             Dim ADbCmd As New VistaDBDataAdapter
             Dim CmdStr As String = "UPDATE INSTAB SET DETDATA = @NewDetData WHERE DETDATA = @OldDetData"
             ADbCmd.UpdateCommand = New VistaDBCommand(CmdStr, DaVdb)
+            ADbCmd.UpdateCommand.Transaction = DbTrans
             ADbCmd.UpdateCommand.Parameters.AddWithValue("@NewDetData", WVars2.ToString)
             ADbCmd.UpdateCommand.Parameters.AddWithValue("@OldDetData", WVars.ToString)
             ADbCmd.UpdateCommand.ExecuteNonQuery()
+            DbTrans.Commit()
+            Changed = True
             DaVdb.Close()
+            ADbCmd2.Dispose()
             ADbCmd.Dispose()
             DaVdb.Dispose()
         Catch ex As Exception
+            Try
+                If DbTrans IsNot Nothing Then DbTrans.Rollback()
+            Catch
+            End Try
             MsgBox(ex.Message, MsgBoxStyle.Critical, "Vehicle Inspection Definition Detail Database Connection - SQL Error")
+        Finally
+            If DaVdb IsNot Nothing Then DaVdb.Dispose()
         End Try
 
         DaVdb = Nothing
         WVars = Nothing
         WVars2 = Nothing
 
-        MsgBox("Vehicle Inspection Definition Detail Change Complete", MsgBoxStyle.OkOnly, "Change Vehicle Inspection Definition Detail")
+        If Changed Then
+            MsgBox("Vehicle Inspection Definition Detail Change Complete", MsgBoxStyle.OkOnly, "Change Vehicle Inspection Definition Detail")
+        End If
 
         ' The reload lists the new detail and drops the old one, so the next change starts from
         ' current data.

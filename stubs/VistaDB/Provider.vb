@@ -1,5 +1,5 @@
 ' Stands in for VistaDB.Provider, VistaDB's ADO.NET provider: connection, connection-string
-' builder, command, parameters and data adapter, handing the program's SQL to SQLite.
+' builder, transaction, command, parameters and data adapter, handing the program's SQL to SQLite.
 Imports System.Data.Common
 Imports Mono.Data.Sqlite
 Imports VistaDB.Diagnostic
@@ -107,6 +107,16 @@ Namespace VistaDB.Provider
             End Try
         End Sub
 
+        ''' <summary>Starts an SQLite transaction; Close or Dispose before Commit rolls it back.</summary>
+        Public Function BeginTransaction() As VistaDBTransaction
+            If Sqlite Is Nothing Then Throw New VistaDBException(0, "The connection is not open")
+            Try
+                Return New VistaDBTransaction(FilePath, Sqlite.BeginTransaction())
+            Catch ex As SqliteException
+                Throw New VistaDBException(0, ex.Message)
+            End Try
+        End Function
+
         Public Sub Close()
             If Sqlite IsNot Nothing Then Sqlite.Close() : Sqlite.Dispose() : Sqlite = Nothing
             If Held Then Release(FilePath) : Held = False
@@ -119,6 +129,44 @@ Namespace VistaDB.Provider
         ''' <summary>Releases the pooled read-only connections of this process.</summary>
         Public Shared Sub ClearAllPools()
             SqliteConnection.ClearAllPools()
+        End Sub
+    End Class
+
+    ''' <summary>
+    ''' The connection's SQLite transaction. Other connections see its statements' changes only at
+    ''' Commit, so Commit counts as a change to every table.
+    ''' </summary>
+    Public NotInheritable Class VistaDBTransaction
+        Implements IDisposable
+        Private ReadOnly FilePath As String
+        Friend ReadOnly Sqlite As SqliteTransaction
+
+        Friend Sub New(cPath As String, oTrans As SqliteTransaction)
+            FilePath = cPath
+            Sqlite = oTrans
+        End Sub
+
+        Public Sub Commit()
+            Try
+                Sqlite.Commit()
+            Catch ex As SqliteException
+                Throw New VistaDBException(0, ex.Message)
+            Finally
+                Bump(FilePath, "*")
+            End Try
+        End Sub
+
+        Public Sub Rollback()
+            Try
+                Sqlite.Rollback()
+            Catch ex As SqliteException
+                Throw New VistaDBException(0, ex.Message)
+            End Try
+        End Sub
+
+        ''' <summary>Rolls back when neither Commit nor Rollback ran.</summary>
+        Public Sub Dispose() Implements IDisposable.Dispose
+            Sqlite.Dispose()
         End Sub
     End Class
 
@@ -152,6 +200,7 @@ Namespace VistaDB.Provider
         Implements IDisposable
         Public Property CommandText As String
         Public Property Connection As VistaDBConnection
+        Public Property Transaction As VistaDBTransaction
         Public ReadOnly Property Parameters As New VistaDBParameterCollection
 
         Public Sub New()
@@ -166,6 +215,7 @@ Namespace VistaDB.Provider
         Friend Function Build() As SqliteCommand
             If Connection Is Nothing OrElse Connection.Sqlite Is Nothing Then Throw New VistaDBException(0, "The connection is not open")
             Dim oCmd As New SqliteCommand(CommandText, Connection.Sqlite)
+            If Transaction IsNot Nothing Then oCmd.Transaction = Transaction.Sqlite
             For Each oParam As VistaDBParameter In Parameters
                 oCmd.Parameters.Add(New SqliteParameter(oParam.ParameterName, ToDb(oParam.Value, Nothing)))
             Next
