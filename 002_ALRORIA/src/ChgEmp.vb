@@ -117,8 +117,9 @@ Public Class ChgEmp
     End Sub
 
     Private Sub ChangeEmpId()
-        Dim iconn As VistaDB.Provider.VistaDBConnection
-        Dim iAdapter As VistaDB.Provider.VistaDBDataAdapter
+        Dim iconn As VistaDB.Provider.VistaDBConnection = Nothing
+        Dim iAdapter As VistaDB.Provider.VistaDBDataAdapter = Nothing
+        Dim iTrans As VistaDB.Provider.VistaDBTransaction = Nothing
         ' This is a second confirmation after the one in btnMerge_Click. Answering No leaves every
         ' table untouched.
         If MsgBox("Are You Sure?", vbYesNo, "Change Employee ID") = vbNo Then
@@ -138,7 +139,7 @@ Public Class ChgEmp
         lblMsg.Text = "Processing Employee ID and all Linked Records...."
         ' Repaints the label now, because the UI thread stays busy until every UPDATE has run.
         lblMsg.Refresh()
-        Cursor.Current = Cursors.Hand
+        Cursor.Current = Cursors.WaitCursor
         ' These controls stay disabled until the updates end and the completion message is closed.
         btnMerge.Enabled = False
         btnExit.Enabled = False
@@ -148,6 +149,7 @@ Public Class ChgEmp
             iconn = New VistaDB.Provider.VistaDBConnection
             iconn.ConnectionString = DBFOpen.ConStr("W")
             iconn.Open()
+            iTrans = iconn.BeginTransaction()
             iAdapter = New VistaDB.Provider.VistaDBDataAdapter
             ' Each UPDATE changes only rows whose key equals the FROM ID in its width-20 form. A
             ' table with no matching rows is left unchanged, and this is not an error.
@@ -156,33 +158,51 @@ Public Class ChgEmp
                                          "WHERE STAFFID = @FromEmpId", iconn)
             iAdapter.UpdateCommand.Parameters.AddWithValue("@ToEmpId", ToEmpId.ToString)
             iAdapter.UpdateCommand.Parameters.AddWithValue("@FromEmpId", FromEmpId.ToString)
+            iAdapter.UpdateCommand.Transaction = iTrans
             iAdapter.UpdateCommand.ExecuteNonQuery()
+            iAdapter.UpdateCommand.Dispose() : iAdapter.Dispose()
             iAdapter = New VistaDB.Provider.VistaDBDataAdapter
             iAdapter.UpdateCommand = New VistaDB.Provider.VistaDBCommand("UPDATE EMPHOURS SET EMPID = @ToEmpId WHERE EMPID = @FromEmpId", iconn)
             iAdapter.UpdateCommand.Parameters.AddWithValue("@ToEmpId", ToEmpId.ToString)
             iAdapter.UpdateCommand.Parameters.AddWithValue("@FromEmpId", FromEmpId.ToString)
+            iAdapter.UpdateCommand.Transaction = iTrans
             iAdapter.UpdateCommand.ExecuteNonQuery()
+            iAdapter.UpdateCommand.Dispose() : iAdapter.Dispose()
             iAdapter = New VistaDB.Provider.VistaDBDataAdapter
             iAdapter.UpdateCommand = New VistaDB.Provider.VistaDBCommand("UPDATE STAFF SET ID = @ToEmpId WHERE ID = @FromEmpId", iconn)
             iAdapter.UpdateCommand.Parameters.AddWithValue("@ToEmpId", ToEmpId.ToString)
             iAdapter.UpdateCommand.Parameters.AddWithValue("@FromEmpId", FromEmpId.ToString)
+            iAdapter.UpdateCommand.Transaction = iTrans
             iAdapter.UpdateCommand.ExecuteNonQuery()
+            iAdapter.UpdateCommand.Dispose() : iAdapter.Dispose()
             iAdapter = New VistaDB.Provider.VistaDBDataAdapter
             iAdapter.UpdateCommand = New VistaDB.Provider.VistaDBCommand("UPDATE INSPECT SET EMPID = @ToEmpId WHERE EMPID = @FromEmpId", iconn)
             iAdapter.UpdateCommand.Parameters.AddWithValue("@ToEmpId", ToEmpId.ToString)
             iAdapter.UpdateCommand.Parameters.AddWithValue("@FromEmpId", FromEmpId.ToString)
+            iAdapter.UpdateCommand.Transaction = iTrans
             iAdapter.UpdateCommand.ExecuteNonQuery()
+            iAdapter.UpdateCommand.Dispose() : iAdapter.Dispose()
             iAdapter = New VistaDB.Provider.VistaDBDataAdapter
             iAdapter.UpdateCommand = New VistaDB.Provider.VistaDBCommand("UPDATE DECINV SET EMP_ID = @ToEmpId WHERE EMP_ID = @FromEmpId", iconn)
             iAdapter.UpdateCommand.Parameters.AddWithValue("@ToEmpId", ToEmpId.ToString)
             iAdapter.UpdateCommand.Parameters.AddWithValue("@FromEmpId", FromEmpId.ToString)
+            iAdapter.UpdateCommand.Transaction = iTrans
             iAdapter.UpdateCommand.ExecuteNonQuery()
+            iTrans.Commit()
             iconn.Close()
             iAdapter.Dispose() : iconn.Dispose()
+            MsgBox("Employee ID Change Complete", vbOKOnly, "Change Employee ID")
         Catch ex As Exception
+            If iTrans IsNot Nothing Then iTrans.Rollback()
             MsgBox(ex.Message, MsgBoxStyle.Critical, "Employee Database Connection - SQL Error")
+        Finally
+            If iAdapter IsNot Nothing Then
+                If iAdapter.UpdateCommand IsNot Nothing Then iAdapter.UpdateCommand.Dispose()
+                iAdapter.Dispose()
+            End If
+            If iTrans IsNot Nothing Then iTrans.Dispose()
+            If iconn IsNot Nothing Then iconn.Dispose()
         End Try
-        MsgBox("Employee ID Change Complete", vbOKOnly, "Change Employee ID")
         btnMerge.Enabled = True
         btnExit.Enabled = True
         txtFromEmpId.Enabled = True
