@@ -142,17 +142,20 @@ Public Class ChgLabNo
             lblMsg.Visible = True
             lblMsg.Text = "Processing " & cLabName.ToString & " Code and all Linked Records...."
             lblMsg.Refresh()
-            System.Windows.Forms.Cursor.Current = Cursors.Hand
+            System.Windows.Forms.Cursor.Current = Cursors.WaitCursor
             btnMerge.Enabled = False
             btnExit.Enabled = False
             txtFromLabNo.Enabled = False
             txtToLabNo.Enabled = False
-            Dim VistaDBConnection1 As VistaDBConnection
+            Dim VistaDBConnection1 As VistaDBConnection = Nothing
+            Dim Trans1 As VistaDBTransaction = Nothing
+            Dim lDone As Boolean = False
             Try
 
                 VistaDBConnection1 = New VistaDBConnection
                 VistaDBConnection1.ConnectionString = ConStr("W")
                 VistaDBConnection1.Open()
+                Trans1 = VistaDBConnection1.BeginTransaction()
 
                 Dim UpdCommand1 As VistaDBCommand
                 Dim UpdCommand2 As VistaDBCommand
@@ -167,6 +170,7 @@ Public Class ChgLabNo
                       "LABNO = @ToLabNo " &
                       "WHERE LABNO = @FromLabNo"
                 UpdCommand1 = New VistaDBCommand(cSqlStr1, VistaDBConnection1)
+                UpdCommand1.Transaction = Trans1
                 UpdCommand1.Parameters.AddWithValue("@ToLabNo", cToLabNo.ToString)
                 UpdCommand1.Parameters.AddWithValue("@FromLabNo", cFromLabNo.ToString)
 
@@ -179,6 +183,7 @@ Public Class ChgLabNo
                       "LABNO = @ToLabNo " &
                       "WHERE LABNO = @FromLabNo"
                 UpdCommand2 = New VistaDBCommand(cSqlStr2, VistaDBConnection1)
+                UpdCommand2.Transaction = Trans1
                 UpdCommand2.Parameters.AddWithValue("@ToLabNo", cToLabNo.ToString)
                 UpdCommand2.Parameters.AddWithValue("@FromLabNo", cFromLabNo.ToString)
 
@@ -191,6 +196,7 @@ Public Class ChgLabNo
                       "LABNO = @ToLabNo " &
                       "WHERE LABNO = @FromLabNo"
                 UpdCommand3 = New VistaDBCommand(cSqlStr3, VistaDBConnection1)
+                UpdCommand3.Transaction = Trans1
                 UpdCommand3.Parameters.AddWithValue("@ToLabNo", cToLabNo.ToString)
                 UpdCommand3.Parameters.AddWithValue("@FromLabNo", cFromLabNo.ToString)
 
@@ -198,6 +204,7 @@ Public Class ChgLabNo
                 dAdapter3.UpdateCommand.ExecuteNonQuery()
 
                 Dim UpdLabPart As New VistaDBCommand("UPDATE LABPART SET LABNO = @ToLabNo WHERE LABNO = @FromLabNo", VistaDBConnection1)
+                UpdLabPart.Transaction = Trans1
                 UpdLabPart.Parameters.AddWithValue("@ToLabNo", cToLabNo.ToString)
                 UpdLabPart.Parameters.AddWithValue("@FromLabNo", cFromLabNo.ToString)
                 UpdLabPart.ExecuteNonQuery()
@@ -208,22 +215,36 @@ Public Class ChgLabNo
                       "LABNO = @ToLabNo " &
                       "WHERE LABNO = @FromLabNo"
                 UpdCommand4 = New VistaDBCommand(cSqlStr4, VistaDBConnection1)
+                UpdCommand4.Transaction = Trans1
                 UpdCommand4.Parameters.AddWithValue("@ToLabNo", cToLabNo.ToString)
                 UpdCommand4.Parameters.AddWithValue("@FromLabNo", cFromLabNo.ToString)
 
                 dAdapter4.UpdateCommand = UpdCommand4
                 dAdapter4.UpdateCommand.ExecuteNonQuery()
 
+                Trans1.Commit()
+                lDone = True
+
                 VistaDBConnection1.Close()
                 dAdapter4.Dispose()
                 VistaDBConnection1.Dispose()
 
             Catch ex As Exception
+                If Trans1 IsNot Nothing And lDone = False Then
+                    Try
+                        Trans1.Rollback()
+                    Catch
+                    End Try
+                End If
                 MsgBox(ex.Message, vbCritical, cLabName.ToString & " Database Connection - SQL Error")
+            Finally
+                If VistaDBConnection1 IsNot Nothing Then VistaDBConnection1.Dispose()
             End Try
             VistaDBConnection1 = Nothing
 
-            MsgBox(cLabName.ToString & " Code Change Complete", vbOKOnly, "Change " & cLabName.ToString & " Code")
+            If lDone = True Then
+                MsgBox(cLabName.ToString & " Code Change Complete", vbOKOnly, "Change " & cLabName.ToString & " Code")
+            End If
             ' The controls are enabled again whether or not the updates raised an error.
             btnMerge.Enabled = True
             btnExit.Enabled = True
