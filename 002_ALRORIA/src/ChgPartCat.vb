@@ -142,7 +142,7 @@ Public Class ChgPartCat
             ' block repainting until they finish.
             lblMsg.Refresh()
 
-            System.Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.Hand
+            System.Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.WaitCursor
 
             ' Buttons and inputs stay disabled while the updates run, so neither code can change
             ' partway through.
@@ -151,17 +151,21 @@ Public Class ChgPartCat
             txtCatCode.Enabled = False
             txtToPartCat.Enabled = False
 
-            Dim mAlroRiaCon As VistaDB.Provider.VistaDBConnection
+            Dim mAlroRiaCon As VistaDB.Provider.VistaDBConnection = Nothing
+            Dim mTrans As VistaDB.Provider.VistaDBTransaction = Nothing
+            Dim mDone As Boolean = False
             Try
                 mAlroRiaCon = New VistaDB.Provider.VistaDBConnection
                 mAlroRiaCon.ConnectionString = DBFOpen.ConStr("W")
                 mAlroRiaCon.Open()
+                mTrans = mAlroRiaCon.BeginTransaction()
 
                 Dim cmd1 As New VistaDB.Provider.VistaDBDataAdapter
                 cmd1.UpdateCommand = New VistaDB.Provider.VistaDBCommand("UPDATE PARTS SET CATCODE = @ToCatCode " & _
                                                                          "WHERE CATCODE = @CatCode", mAlroRiaCon)
                 cmd1.UpdateCommand.Parameters.AddWithValue("@ToCatCode", mToPartCat.ToString)
                 cmd1.UpdateCommand.Parameters.AddWithValue("@CatCode", mCatCode.ToString)
+                cmd1.UpdateCommand.Transaction = mTrans
                 ' Every part carrying the old code moves to the new one, and zero matching parts
                 ' is allowed. The category record itself is renamed after this.
                 cmd1.UpdateCommand.ExecuteNonQuery()
@@ -171,18 +175,36 @@ Public Class ChgPartCat
                                                                          "WHERE CATCODE = @CatCode", mAlroRiaCon)
                 cmd2.UpdateCommand.Parameters.AddWithValue("@ToCatCode", mToPartCat.ToString)
                 cmd2.UpdateCommand.Parameters.AddWithValue("@CatCode", mCatCode.ToString)
+                cmd2.UpdateCommand.Transaction = mTrans
                 cmd2.UpdateCommand.ExecuteNonQuery()
+                mTrans.Commit()
+                mDone = True
 
                 mAlroRiaCon.Close()
                 cmd2.Dispose()
                 mAlroRiaCon.Dispose()
 
             Catch ex As Exception
+                If mTrans IsNot Nothing AndAlso Not mDone Then
+                    Try
+                        mTrans.Rollback()
+                    Catch
+                    End Try
+                End If
                 MsgBox(ex.Message, MsgBoxStyle.Critical, "Parts Category Database Connection - SQL Error")
+            Finally
+                If mTrans IsNot Nothing Then
+                    mTrans.Dispose()
+                End If
+                If mAlroRiaCon IsNot Nothing Then
+                    mAlroRiaCon.Dispose()
+                End If
             End Try
             mAlroRiaCon = Nothing
 
-            MsgBox("Part Category Code Change Complete", MsgBoxStyle.OkOnly, "Change Part Category Code")
+            If mDone Then
+                MsgBox("Part Category Code Change Complete", MsgBoxStyle.OkOnly, "Change Part Category Code")
+            End If
 
             btnMerge.Enabled = True
             btnExit.Enabled = True
