@@ -38,7 +38,11 @@ Public Class ChgPass
                 MsgBox("New Password does not match Re-Type Password", MsgBoxStyle.OkOnly + MsgBoxStyle.Critical, "Change Password")
                 Exit Sub
             End If
+        Else
+            MsgBox("New Password cannot be blank", MsgBoxStyle.OkOnly + MsgBoxStyle.Critical, "Change Password")
+            Exit Sub
         End If
+        Dim Saved As Boolean = False
 
         UserId = txtUserId.Text.ToString.Trim.ToUpper
         If (UserId.ToString.Length > 0) Then
@@ -53,6 +57,7 @@ Public Class ChgPass
                         TPassWdTable.Post()
                         TPassWdTable.Unlock(TPassWdTable.CurrentRow.RowId)
                         iPassword = NewPassword.ToString
+                        Saved = True
                     Else
                         MsgBox("User Record Locked by Another User Cannot Update User File!", MsgBoxStyle.OkOnly + MsgBoxStyle.Critical, "Change Password")
                     End If
@@ -67,7 +72,7 @@ Public Class ChgPass
         NewPassword = Nothing
         Retype = Nothing
 
-        Me.DialogResult = DialogResult.OK
+        If Saved Then Me.DialogResult = DialogResult.OK
     End Sub
 
     Private Sub btnExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExit.Click
