@@ -1310,7 +1310,7 @@ Partial Class CustApp
         Me.C1DDOB.BackColor = System.Drawing.Color.White
         Me.C1DDOB.Calendar.DayNameLength = 1
         Me.C1DDOB.Calendar.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.C1DDOB.Calendar.MinDate = New Date(1980, 1, 1, 0, 0, 0, 0)
+        Me.C1DDOB.Calendar.MinDate = System.Windows.Forms.DateTimePicker.MinimumDateTime
         Me.C1DDOB.EmptyAsNull = True
         Me.C1DDOB.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold)
         Me.C1DDOB.FormatType = CType(18, C1.Win.C1Input.FormatTypeEnum)
