@@ -924,13 +924,15 @@ Module DBFOpen
         ' so later runs do not bump it again.
         If GetInt64Data(TSysValueTable, "SysUpdate") = 108 Then
 
-            LockRecord(TSysValueTable, "System Defaults File")
+            If LockRecord(TSysValueTable, "System Defaults File") Then
 
-            TSysValueTable.PutInt64("SysUpdate", 109)
+                TSysValueTable.PutInt64("SysUpdate", 109)
 
-            TSysValueTable.Post()
+                TSysValueTable.Post()
 
-            TSysValueTable.Unlock(TSysValueTable.CurrentRow.RowId)
+                TSysValueTable.Unlock(TSysValueTable.CurrentRow.RowId)
+
+            End If
 
         End If
         Return True
