@@ -142,7 +142,7 @@ Partial Class EmpEdit
         Me.C1DBirthDate.Calendar.CurrentCulture = New System.Globalization.CultureInfo("en-CA")
         Me.C1DBirthDate.Calendar.DayNameLength = 1
         Me.C1DBirthDate.Calendar.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.C1DBirthDate.Calendar.MinDate = New Date(1980, 1, 1, 0, 0, 0, 0)
+        Me.C1DBirthDate.Calendar.MinDate = New Date(1900, 1, 1, 0, 0, 0, 0)
         Me.C1DBirthDate.EmptyAsNull = True
         Me.C1DBirthDate.Font = New System.Drawing.Font("Arial", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.C1DBirthDate.FormatType = C1.Win.C1Input.FormatTypeEnum.ShortDate
@@ -240,7 +240,7 @@ Partial Class EmpEdit
         'tdbSinNo
         '
         Me.tdbSinNo.DisplayFormat.CustomFormat = "(999) 999-9999"
-        Me.tdbSinNo.DisplayFormat.FormatType = C1.Win.C1Input.FormatTypeEnum.CustomFormat
+        Me.tdbSinNo.DisplayFormat.FormatType = C1.Win.C1Input.FormatTypeEnum.DefaultFormat
         Me.tdbSinNo.DisplayFormat.Inherit = CType(0, C1.Win.C1Input.FormatInfoInheritFlags)
         Me.tdbSinNo.Font = New System.Drawing.Font("Arial", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.CNetHelpProvider.SetHelpKeyword(Me.tdbSinNo, "Invoicing_Form_EmpEdit.htm#EmpEdit_tdbSinNo")
