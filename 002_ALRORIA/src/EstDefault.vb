@@ -35,7 +35,7 @@ Public Class EstDefault
     'returns a enter key as tab 
     Private Sub EstDefault_KeyPress(sender As Object, e As KeyPressEventArgs) Handles MyBase.KeyPress
         ' KeyPreview lets the form see Enter from every control before the control does.
-        If e.KeyChar = Chr(13) Then
+        If e.KeyChar = Chr(13) AndAlso Not txtLegalEst.Focused Then
             e.Handled = True
             SendKeys.Send("{Tab}")
         End If
@@ -52,16 +52,15 @@ Public Class EstDefault
 
         ' if record found the save it
         SysVar.TSysValueTable.First()
-        ' Values are written only when the lock is obtained. The form closes either way.
+        ' Values are written only when the lock is obtained; only then does the form close.
         If DBFOpen.LockRecord(SysVar.TSysValueTable, "Estimates Default record") = True Then
 
             SysVar.TSysValueTable.PutInt64("EstNum", C1NEstNum.Value)
             SysVar.TSysValueTable.PutString("LegalEst", (txtLegalEst.Text.ToString))
             SysVar.TSysValueTable.Post()
             SysVar.TSysValueTable.Unlock(SysVar.TSysValueTable.CurrentRow.RowId)
-
+            Me.Close()
         End If
-        Me.Close()
 
     End Sub
 
@@ -70,7 +69,11 @@ Public Class EstDefault
         Dim lMaxNum As Int64 = 0
 
         'get value from form field
-        lMaxNum = CInt(C1NEstNum.Value)
+        If C1NEstNum.Value Is Nothing OrElse IsDBNull(C1NEstNum.Value) Then
+            lMaxNum = 0
+        Else
+            lMaxNum = CLng(C1NEstNum.Value)
+        End If
 
         ' A positive number already on file is replaced by one past the highest on file. For
         ' example, with 100 the highest, entering 57 becomes 101. A number not on file is kept as
@@ -83,7 +86,7 @@ Public Class EstDefault
                 ' highest number is read.
                 SysVar.TEstimateTable.ActiveIndex = "ESTIMATE_ESTNUM"
                 SysVar.TEstimateTable.Last()
-                If lMaxNum <> DBFOpen.GetInt64Data(SysVar.TEstimateTable, "EstNum") Then
+                If lMaxNum <= DBFOpen.GetInt64Data(SysVar.TEstimateTable, "EstNum") Then
                     MsgBox("Estimate Number Already on File. Resetting to Last Estimate number on File.", MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, "Set Next Estimate Number")
                     SysVar.TEstimateTable.ActiveIndex = "ESTIMATE_ESTNUM"
                     SysVar.TEstimateTable.Last()
