@@ -32,8 +32,8 @@ Public Class FrmCollet
                   "COLLNUM, " & _
                   "OUTSTANDING"
 
-        ' lDBOpened is cleared only after both the fill and the binding succeed. Any exception
-        ' shows its message and runs the whole query again.
+        ' lDBOpened is cleared once the fill and the binding succeed. Any exception shows its
+        ' message and, on Retry, runs the whole query again; Cancel leaves the grid as it was.
         While lDBOpened
             Try
                 cdx = New VistaDB.Provider.VistaDBDataAdapter
@@ -49,11 +49,16 @@ Public Class FrmCollet
                 DbGColl.SetDataBinding(dsColl, "COLLET", True)
 
                 lDBOpened = False
-
-                cdx.Dispose()
-                cdx = Nothing
             Catch ex As Exception
-                MsgBox(ex.Message & " " & ex.StackTrace, MsgBoxStyle.Critical, "ICollection Letter Database Connection - SQL Error")
+                If MsgBox(ex.Message & " " & ex.StackTrace, MsgBoxStyle.Critical Or MsgBoxStyle.RetryCancel, "ICollection Letter Database Connection - SQL Error") = MsgBoxResult.Cancel Then
+                    lDBOpened = False
+                End If
+            Finally
+                If cdx IsNot Nothing Then
+                    If cdx.SelectCommand IsNot Nothing Then cdx.SelectCommand.Dispose()
+                    cdx.Dispose()
+                    cdx = Nothing
+                End If
             End Try
         End While
 
@@ -490,6 +495,8 @@ Public Class FrmCollet
         Dim nRowInt As Integer
 
         nMaxRows = DbGColl.Splits(0).Rows.Count    'Set nMaxRows equal to total number of rows. 
+        ' The grid may hold no row (a load cancelled after an error).
+        If nMaxRows = 0 Then Exit Sub
         nRowCount = DbGColl.Row                    'Set nRowCount equal to currently selected row.
         nRowInt = (nRowCount + 1) Mod nMaxRows
 
