@@ -10,6 +10,7 @@ Public Class FrmCorrespond
     Private cMode As String
     Private cCellServer As String
     Private cCellNum As String
+    Private bSMSFailed As Boolean
 #End Region
 
 #Region "Class Routines"
@@ -364,6 +365,7 @@ Public Class FrmCorrespond
         cMsg = txtMessage.Text.ToString.Trim
 
         Dim lmsgl As Boolean
+        bSMSFailed = False
 
         lmsgl = False
 
@@ -403,7 +405,7 @@ Public Class FrmCorrespond
 
         cMsg = Nothing : lmsgl = False
 
-        SetupSMSText = True
+        SetupSMSText = Not bSMSFailed
 
     End Function
 
@@ -473,8 +475,10 @@ Public Class FrmCorrespond
             objSendMail.Send(objMessage)
         Catch ex As Exception
             MsgBox("There was an error sending the message: " & ex.Message)
+            bSMSFailed = True
         End Try
 
+        objMessage.Dispose() : objSendMail.Dispose()
         objMessage = Nothing : Host = Nothing : FromEmail = Nothing : objSendMail = Nothing : objFrom = Nothing
 
         SMTPPwd = Nothing : SMTPUser = Nothing : ToEMail = Nothing
@@ -595,16 +599,16 @@ Public Class FrmCorrespond
             objSendMail.Send(objMessage)
 
             MsgBox("E-Mail Sent", MsgBoxStyle.Information, "E-Mail Queued")
+            SendEmailNowToCust = True
 
         Catch ex As Exception
             MsgBox("There was an error sending the message: " & ex.ToString)
         End Try
 
+        objMessage.Dispose() : objSendMail.Dispose()
         objMessage = Nothing : Host = Nothing : FromEmail = Nothing : objSendMail = Nothing : objFrom = Nothing
         cTest = Nothing : cCC2 = Nothing : cCC3 = Nothing : SMTPPwd = Nothing : SMTPUser = Nothing : SMtpPort = 0
 
-
-        SendEmailNowToCust = True
 
         GC.Collect()
 
