@@ -377,7 +377,7 @@ Public Class FrmCrossPart
                     ' Stored cross records for this part are walked in index order. Any record
                     ' whose CrossId no longer appears in the list was removed by the user and is
                     ' deleted here. Delete moves the cursor, so Next is called only when a record
-                    ' is kept.
+                    ' is kept or cannot be locked.
                     Do While DBFOpen.GetStrData(SysVar.TCrossPartTable, "PartNo").ToString.Trim = Me.cPartNo.ToString.Trim And Not SysVar.TCrossPartTable.EndOfTable
                         nId = DBFOpen.GetInt64Data(SysVar.TCrossPartTable, "CrossId")
                         lCanSave = True
@@ -393,6 +393,8 @@ Public Class FrmCrossPart
                                 SysVar.TCrossPartTable.Delete()
                                 SysVar.TCrossPartTable.Post()
                                 SysVar.TCrossPartTable.Unlock(SysVar.TCrossPartTable.CurrentRow.RowId)
+                            Else
+                                SysVar.TCrossPartTable.Next()
                             End If
                         Else
                             SysVar.TCrossPartTable.Next()
@@ -425,7 +427,8 @@ Public Class FrmCrossPart
             End If
         Else
             ' An empty list clears every cross record for the part. Find is repeated from the
-            ' start each pass, and the loop ends only when no record for the part remains.
+            ' start each pass, and the loop ends when no record for the part remains or a record
+            ' cannot be locked.
             lCanSave = True
             Do While lCanSave = True
                 If SysVar.TCrossPartTable.Find("PARTNO:" & SysFunc.PrepareStr(cPartNo.ToString), "CROSSPART_PARTNO", False, False) = True Then
@@ -433,6 +436,9 @@ Public Class FrmCrossPart
                         SysVar.TCrossPartTable.Delete()
                         SysVar.TCrossPartTable.Post()
                         SysVar.TCrossPartTable.Unlock(SysVar.TCrossPartTable.CurrentRow.RowId)
+                    Else
+                        lCanSave = False
+                        Exit Do
                     End If
                 Else
                     lCanSave = False
