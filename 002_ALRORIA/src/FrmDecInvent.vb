@@ -46,14 +46,14 @@ Public Class FrmDecInvent
         CmdSql = cSearch.ToString().Trim.ToUpper
         Dim GetDecal As VistaDB.Provider.VistaDBDataAdapter
         Dim ds As New System.Data.DataSet
-        ' Repeats the query after every error message. It leaves only once both the fill and the
-        ' grid binding succeed.
+        ' Repeats the query after each error message on Retry. It leaves once both the fill and the
+        ' grid binding succeed, or on Cancel.
         While lTablesOpen = True
             Try
                 GetDecal = New VistaDB.Provider.VistaDBDataAdapter
                 If CmdSql.ToString.Trim.Length > 0 Then
                     ' Prefix match: a search of "AB1" becomes the pattern "AB1%".
-                    CmdSql = CmdSql.ToString.Trim + "%"
+                    CmdSql = cSearch.ToString.Trim.ToUpper + "%"
                     ' An unused decal has CUST_ID either NULL or a single space, so both forms are
                     ' tested.
                     If ChkUnUsed.Checked Then
@@ -87,10 +87,16 @@ Public Class FrmDecInvent
                 GetDecal.Fill(ds, "DECINV")
                 DbGDecals.SetDataBinding(ds, "DECINV", True)
                 lTablesOpen = False
-                GetDecal.Dispose()
-                GetDecal = Nothing
             Catch oExcept As Exception
-                MsgBox(oExcept.Message, MsgBoxStyle.Critical, "Decal Database Connection - SQL Error")
+                If MsgBox(oExcept.Message, MsgBoxStyle.Critical Or MsgBoxStyle.RetryCancel, "Decal Database Connection - SQL Error") = MsgBoxResult.Cancel Then
+                    lTablesOpen = False
+                End If
+            Finally
+                If GetDecal IsNot Nothing Then
+                    If GetDecal.SelectCommand IsNot Nothing Then GetDecal.SelectCommand.Dispose()
+                    GetDecal.Dispose()
+                    GetDecal = Nothing
+                End If
             End Try
         End While
         CmdSql = Nothing
@@ -207,7 +213,7 @@ Public Class FrmDecInvent
                     If SysVar.TDecInvTable.Find("DECAL:" & SysFunc.PrepareStr(cDecal.ToString), "DECINV_DECAL", False, False) Then
                         ' The record is deleted only when this lock succeeds. Otherwise nothing
                         ' changes and the grid is not reloaded.
-                        If DBFOpen.LockRecord(SysVar.TDecalTable, "Decal Record") Then
+                        If DBFOpen.LockRecord(SysVar.TDecInvTable, "Decal Record") Then
                             SysVar.TDecInvTable.Delete()
                             SysVar.TDecInvTable.Post()
                             lChanged = True
