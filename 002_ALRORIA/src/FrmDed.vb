@@ -153,6 +153,7 @@ Public Class FrmDed
             Exit Sub
         End If
 
+        Try
         SysVar.TInvoiceTable.PutString("InsPhone", Me.TdbInsPhone.Value.ToString.Trim)
         SysVar.TInvoiceTable.PutString("Insured", Me.txtInsured.Text.ToString.Trim)
         SysVar.TInvoiceTable.PutString("InsAddr1", Me.txtInsAddr1.Text.ToString.Trim)
@@ -169,7 +170,9 @@ Public Class FrmDed
         SysVar.TInvoiceTable.PutString("UserId", SysVar.iUserId.ToString.Trim)
         SysVar.TInvoiceTable.PutDateTime("ChgDate", Now)
         SysVar.TInvoiceTable.Post()
+        Finally
         SysVar.TInvoiceTable.Unlock(SysVar.TInvoiceTable.CurrentRow.RowId)
+        End Try
         Me.DialogResult = DialogResult.OK
     End Sub
 
