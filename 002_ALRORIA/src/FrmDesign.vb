@@ -13,7 +13,7 @@ Public Class FrmDesign
 
     '------------------------------------------------------------------------------------------------
     ' private data
-    Private _fileName As String
+    Private _fileName As String = ""
     Private _dirty As Boolean
     ''' <summary>
     ''' Report names found in the last file passed to GetReportInfo.
@@ -146,10 +146,10 @@ Public Class FrmDesign
     Private Sub UpdateUI()
 
         ' update status
-        _fileName = ""
+        Dim status As String = ""
         If _fileName.Length > 0 Then
-            _fileName = String.Format("{0} - [{1}]", "", _fileName)
-            If _dirty Then _fileName &= " *"
+            status = String.Format("{0} - [{1}]", "", _fileName)
+            If _dirty Then status &= " *"
         End If
 
         ' update UI
@@ -181,7 +181,7 @@ Public Class FrmDesign
         End If
 
         ' update report
-        If Not design Then
+        If Not design AndAlso Not IsNothing(_c1rd.Report) Then
 
             ' copy report from designer
             _c1ppv.Document = Nothing
@@ -248,11 +248,12 @@ Public Class FrmDesign
         End If
 
         ' get list of report names in the file
+        ReportsXML = Nothing
         Try
             ReportsXML = _c1r.GetReportInfo(fn.ToString())
         Catch
-            ' This check runs only when GetReportInfo throws. A name list from an earlier open
-            ' stays in ReportsXML, so only a failure with no list held stops here.
+            ' This check runs only when GetReportInfo throws. ReportsXML is cleared before the
+            ' call, so any failure stops here.
             If IsNothing(ReportsXML) OrElse ReportsXML.Length = 0 Then
                 MessageBox.Show("Invalid (or empty) report defintion file")
                 Return False
