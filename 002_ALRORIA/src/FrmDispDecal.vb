@@ -59,18 +59,20 @@ Public Class FrmDispDecal
         Dim lFillTable As Boolean
         lFillTable = True
         Dim dsRep = New DataSet
-        ' Each failure shows the message and runs the same query again; the loop ends only once
-        ' Fill and SetDataBinding both succeed.
+        ' Each failure shows the message and, on Retry, runs the same query again; the loop ends
+        ' once Fill and SetDataBinding both succeed, or on Cancel, which leaves the grid as it was.
         Do While lFillTable = True
+            Dim daMyTruck As VistaDBDataAdapter = Nothing
             Try
-                Dim daMyTruck As VistaDBDataAdapter = New VistaDBDataAdapter With {.SelectCommand = New VistaDBCommand(sSQLStr.ToString, SysVar.TConn)}
+                daMyTruck = New VistaDBDataAdapter With {.SelectCommand = New VistaDBCommand(sSQLStr.ToString, SysVar.TConn)}
                 If (sCust_ID.ToString.Length > 0) Then daMyTruck.SelectCommand.Parameters.AddWithValue("@CUST_ID", sCust_ID.ToString)
                 daMyTruck.Fill(dsRep, "TRUCK")
                 DbGTruck.SetDataBinding(dsRep, "TRUCK", True)
                 lFillTable = False
-                daMyTruck.Dispose() : daMyTruck = Nothing
             Catch ex As Exception
-                MsgBox(ex.Message, MsgBoxStyle.Critical, "Decal Expiry Database Connection - SQL Error")
+                If MsgBox(ex.Message, MsgBoxStyle.Critical Or MsgBoxStyle.RetryCancel, "Decal Expiry Database Connection - SQL Error") = MsgBoxResult.Cancel Then lFillTable = False
+            Finally
+                If daMyTruck IsNot Nothing Then daMyTruck.SelectCommand.Dispose() : daMyTruck.Dispose()
             End Try
         Loop
 
