@@ -12,14 +12,14 @@ Public Class FrmEmployee
 
         cOrder = "ID, LASTNAME, FIRSTNAME, ADDR1, CITY, PHONE, CELLNO, EMAIL"
         cCodeSearch = cSearch.ToString.Trim.ToUpper
-        ' The query repeats after each error message and only stops once a fill succeeds.
+        ' The query repeats after each error message until a fill succeeds or the user cancels.
         Do While lAns
             Try
                 Adapter = New VistaDBDataAdapter()
                 If cCodeSearch.ToString.Trim.Length > 0 Then
                     ' Adds a trailing wildcard so the search matches by prefix. For example, "SMI"
                     ' becomes "SMI%" and finds SMITH and SMIDT.
-                    cCodeSearch = cCodeSearch.ToString.Trim + "%"
+                    cCodeSearch = cSearch.ToString.Trim.ToUpper + "%"
                     If cWhich = "CODE" Then
                         cSql = "SELECT " + cOrder.ToString + " FROM STAFF Where ID Like @cSearch ORDER BY ID"
                         Adapter.SelectCommand = New VistaDBCommand(cSql, TConn)
@@ -43,11 +43,17 @@ Public Class FrmEmployee
                 ' survives every requery.
                 DbGEmp.SetDataBinding(ds, "STAFF", True)
                 lAns = False
-                Adapter.Dispose()
-                Adapter = Nothing
 
             Catch oExcept As Exception
-                MsgBox(oExcept.Message, MsgBoxStyle.Critical, "Employee Database Connection - SQL Error")
+                If MsgBox(oExcept.Message, MsgBoxStyle.Critical Or MsgBoxStyle.RetryCancel, "Employee Database Connection - SQL Error") = MsgBoxResult.Cancel Then
+                    lAns = False
+                End If
+            Finally
+                If Adapter IsNot Nothing Then
+                    If Adapter.SelectCommand IsNot Nothing Then Adapter.SelectCommand.Dispose()
+                    Adapter.Dispose()
+                    Adapter = Nothing
+                End If
             End Try
         Loop
         cCodeSearch = Nothing
@@ -308,6 +314,8 @@ Public Class FrmEmployee
         Dim multiplier As Integer
 
         totalRows = DbGEmp.Splits(0).Rows.Count
+        ' The grid may hold no row (a load cancelled after an error).
+        If totalRows = 0 Then Exit Sub
         startRow = DbGEmp.Row
         multiplier = (startRow + 1) Mod totalRows
         ' Searches in a circle, starting after the current row and wrapping with Mod. With 5 rows
