@@ -152,6 +152,7 @@ Public Class FrmEnv
                     cCustId = SysFunc.FillInSpace(cCustId.ToString, 20)
                 End If
                 If SysVar.TVendorTable.Find("VENDOR:" & SysFunc.PrepareStr(cCustId.ToString), "VENDOR_VENDOR", False, False) = True Then
+                    rpt.Fields("CONTACT").Text = " "
                     If DBFOpen.GetStrData(SysVar.TVendorTable, "Contact").ToString.Trim.Length > 0 Then
                         rpt.Fields("CONTACT").Text = "Attn: " & DBFOpen.GetStrData(SysVar.TVendorTable, "Contact").ToString.Trim
                     End If
@@ -164,8 +165,10 @@ Public Class FrmEnv
             End If
         End If
         ' Nothing prints unless the user confirms the print dialog.
+        Dim doc As System.Drawing.Printing.PrintDocument = rpt.Document
+        PrDialog.Document = doc
         If PrDialog.ShowDialog = DialogResult.OK Then
-            rpt.Document.Print()
+            doc.Print()
         End If
         rpt = Nothing
         cCty = Nothing
