@@ -29,6 +29,7 @@ Public Class FrmEst
                 lblFax.Text = ReturnPhoneFormat(DBFOpen.GetStrData(TCustomerTable, "Fax").ToString)
                 lblPstNo.Text = DBFOpen.GetStrData(TCustomerTable, "PstNo").ToString.Trim
             Else
+                lblFax.ResetText()
                 ' With no matching account customer, the contact is looked up among cash customers
                 ' by the estimate's phone instead.
                 cPhone = DBFOpen.GetStrData(TEstimateTable, "Phone").ToString
