@@ -8,19 +8,21 @@ Public Class FrmPartCat
  Private Sub OpenDatabases()
   Dim lDone As Boolean = True
   Dim dSet As DataSet = New DataSet()
-  ' Retries until the fill succeeds, showing each error; there is no other way out of this loop,
-  ' so a lasting connection fault keeps the form here.
+  ' Retries until the fill succeeds, showing each error; the user may cancel the retries,
+  ' which leaves the grid as it was.
   Do While lDone = True  ' OPEN ALL DABABASES
+   Dim PartCatAdapter As VistaDBDataAdapter = New VistaDBDataAdapter()
    Try
-    Dim PartCatAdapter As VistaDBDataAdapter = New VistaDBDataAdapter()
     PartCatAdapter.SelectCommand = New VistaDBCommand("SELECT * FROM PARTCAT ORDER BY CATCODE", SysVar.TConn)
     PartCatAdapter.Fill(dSet, "PARTCAT")
     ' Each call binds a new DataSet, so the grid always shows a fresh read of PARTCAT.
     DbGPartCat.SetDataBinding(dSet, "PARTCAT", True)
     lDone = False
-    PartCatAdapter.Dispose()
    Catch ex As Exception
-    MsgBox(ex.Message, MsgBoxStyle.Critical, "Part Category Database Connection - SQL Error")
+    If MsgBox(ex.Message, MsgBoxStyle.Critical Or MsgBoxStyle.RetryCancel, "Part Category Database Connection - SQL Error") = MsgBoxResult.Cancel Then lDone = False
+   Finally
+    If PartCatAdapter.SelectCommand IsNot Nothing Then PartCatAdapter.SelectCommand.Dispose()
+    PartCatAdapter.Dispose()
    End Try
   Loop
   lDone = False
@@ -169,10 +171,11 @@ Public Class FrmPartCat
  Private Sub HighlightRec(ByVal cCode As String)
   ' Highlight Record
   Dim NoOfRows As Integer = DbGPartCat.Splits(0).Rows.Count
+  ' The grid may hold no row (a load cancelled after an error).
+  If NoOfRows = 0 Then Exit Sub
   Dim tPointer As Integer = DbGPartCat.Row
   ' The search wraps from the row after the current one, so with 5 rows and current row 3 it
-  ' checks 4, 0, 1 and 2. If nothing matches, the row stays where it was. It expects at least one
-  ' row.
+  ' checks 4, 0, 1 and 2. If nothing matches, the row stays where it was.
   Dim bPointer As Integer = (tPointer + 1) Mod NoOfRows
   While bPointer <> tPointer
    If DbGPartCat(bPointer, 0).ToString.ToString.Trim = cCode.ToString.Trim Then
