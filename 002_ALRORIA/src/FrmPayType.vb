@@ -6,7 +6,7 @@ Public Class FrmPayType
         Dim TSet As New DataSet
         Dim dataadapter1 As VistaDB.Provider.VistaDBDataAdapter
         ' Loops until the query and grid binding both succeed; each failure shows the error and
-        ' tries again, so the form cannot finish loading without data.
+        ' tries again unless the user cancels, which leaves the grid as it was.
         While lRetry
             Try
                 dataadapter1 = New VistaDB.Provider.VistaDBDataAdapter()
@@ -16,10 +16,15 @@ Public Class FrmPayType
                 ' must be restored by the caller, as HighlightRec does after add and edit.
                 DbGPType.SetDataBinding(TSet, "PAYTYPE", True)
                 lRetry = False
-                dataadapter1.Dispose()
             Catch ex As Exception
 
-                MsgBox(ex.Message, MsgBoxStyle.Critical, "Payment Type Database Connection - SQL Error")
+                If MsgBox(ex.Message, MsgBoxStyle.Critical Or MsgBoxStyle.RetryCancel, "Payment Type Database Connection - SQL Error") = MsgBoxResult.Cancel Then lRetry = False
+            Finally
+                If dataadapter1 IsNot Nothing Then
+                    If dataadapter1.SelectCommand IsNot Nothing Then dataadapter1.SelectCommand.Dispose()
+                    dataadapter1.Dispose()
+                    dataadapter1 = Nothing
+                End If
             End Try
         End While
         lRetry = False
@@ -139,8 +144,9 @@ Public Class FrmPayType
     ''' the current row selected.
     ''' </summary>
     Private Sub HighlightRec(ByVal cCode As String)
-        ' With no rows, the Mod below divides by zero and throws.
         Dim iNumRows As Integer = DbGPType.Splits(0).Rows.Count
+        ' The grid may hold no row (a load cancelled after an error).
+        If iNumRows = 0 Then Exit Sub
         Dim iCurRow As Integer = DbGPType.Row
         Dim iRow As Integer = (iCurRow + 1) Mod iNumRows
 
@@ -157,6 +163,7 @@ Public Class FrmPayType
     End Sub
 
     Private Sub btnEdit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnEdit.Click
+        If DbGPType.Bookmark < 0 Then Exit Sub
         If SysFunc.ScrAccess(2, "W") Then
             Dim lPayCode As String = ""
             lPayCode = DbGPType(DbGPType.Bookmark, 0).ToString.Trim.ToUpper
