@@ -31,12 +31,13 @@ Partial Public Class FrmWO
         dateToday = Now.Date
 
         ' These are cleared first so that a customer missing from the customer or cash customer
-        ' table does not leave the previous order's contact, phone, e-mail, fleet or balance
+        ' table does not leave the previous order's contact, phone, fax, e-mail, fleet or balance
         ' showing.
         llEMail.Visible = False
         lblContact.ResetText()
         lblPhone.ResetText()
         lblCellNo.ResetText()
+        lblFax.ResetText()
         lblFleet.Visible = False
         lblCustBal.Visible = False
         ' The prefix is reset on every load because the user id and change date are appended to it
