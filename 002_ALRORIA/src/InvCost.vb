@@ -47,7 +47,7 @@ Public Class InvCost
         lblPartDiff.Text = Format(dTemp, "$###,###,##0.00")
         ' Margin is taken over the sale, not the cost: sale 100 and cost 60 give 0.40, which the %
         ' format shows as 40.00%.
-        dTemp = (dTemp / dSale)
+        If dSale <> 0 Then dTemp = (dTemp / dSale) Else dTemp = 0
         lblPartPercent.Text = Format(dTemp, "#,##0.00%")
 
 
@@ -85,7 +85,7 @@ Public Class InvCost
         dTemp -= dLCost
         dTemp -= dSubLet
         lblLabourDiff.Text = Format(dTemp, "$###,###,##0.00")
-        dTemp = (dTemp / dSale)
+        If dSale <> 0 Then dTemp = (dTemp / dSale) Else dTemp = 0
         lblLabourPercent.Text = Format(dTemp, "#,##0.00%")
 
         dSale = DBFOpen.GetDoubleData(SysVar.TInvoiceTable, "SUBTOT")
