@@ -53,8 +53,8 @@ Public Class InvNote
     End Sub
 
     Private Sub btnSave_Click(sender As Object, e As EventArgs) Handles btnSave.Click
-        ' Blank or whitespace-only text writes nothing, leaving any stored note unchanged, yet the
-        ' dialog still returns OK.
+        ' Blank or whitespace-only text deletes a stored note, as Delete Notes does, so no notes
+        ' page prints; with no note stored it writes nothing. The dialog returns OK either way.
         If txtNotes.Text.ToString.Trim.ToString.Length > 0 Then
             If Not SysVar.TInvNoteTable.Find("INVOICE:" & nInvoice, "INVNOTE_INVOICE", False, False) Then
                 SysVar.TInvNoteTable.Insert()
@@ -73,6 +73,12 @@ Public Class InvNote
             SysVar.TInvNoteTable.Post()
             ' The row is unlocked after Post for new and existing notes alike.
             SysVar.TInvNoteTable.Unlock(SysVar.TInvNoteTable.CurrentRow.RowId)
+        ElseIf SysVar.TInvNoteTable.Find("INVOICE:" & nInvoice, "INVNOTE_INVOICE", False, False) Then
+            If Not DBFOpen.LockRecord(SysVar.TInvNoteTable, "Invoice Notes Record") Then
+                MsgBox("Invoice Notes Record Locked by another.  Cannot Save record.", MsgBoxStyle.Critical, "Save Changes to Invoice Notes Record")
+                Exit Sub
+            End If
+            SysVar.TInvNoteTable.Delete()
         End If
         DialogResult = DialogResult.OK
     End Sub
