@@ -53,7 +53,7 @@ Public Class MergePart
 
     ''' <summary>
     ''' Validates the request and then hands off to MergePartCode. Both codes must be non-blank and
-    ''' on file, and their selling prices must be equal.
+    ''' on file, the two must differ, and their selling prices must be equal.
     ''' </summary>
     Private Sub btnMerge_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnMerge.Click
         Dim iStrFromPartNo As String = txtFromPartNo.Text.ToString.Trim
@@ -70,6 +70,11 @@ Public Class MergePart
 
             If iStrToPartNo.ToString.Length < 20 Then
                 iStrToPartNo = SysFunc.FillInSpace(iStrToPartNo.ToString, 20)
+            End If
+
+            If iStrFromPartNo = iStrToPartNo Then
+                MsgBox("FROM and TO Merge Part Codes must be different.", MsgBoxStyle.Critical, "Part Code Validation")
+                Exit Sub
             End If
 
             If Not SysVar.TPartsTable.Find("PARTNO:" & SysFunc.PrepareStr(iStrFromPartNo.ToString), "PARTS_PARTNO", False, False) Then
@@ -226,13 +231,13 @@ Public Class MergePart
             lblMsg.Visible = True
             lblMsg.Text = "Processing Parts Inventory and all Linked Records...."
             lblMsg.Refresh()
-            Cursor.Current = Cursors.Hand
+            Cursor.Current = Cursors.WaitCursor
             btnMerge.Enabled = False
             btnExit.Enabled = False
             txtFromPartNo.Enabled = False
             txtToPartNo.Enabled = False
 
-            Dim iSQLConnect As VistaDBConnection
+            Dim iSQLConnect As VistaDBConnection = Nothing
 
             'Update Records
             Try
@@ -312,6 +317,15 @@ Public Class MergePart
                 iSQLConnect.Close()
             Catch ex As Exception
                 MsgBox(ex.Message, MsgBoxStyle.Critical, "Parts Inventory Database Connection - SQL Error")
+                btnMerge.Enabled = True
+                btnExit.Enabled = True
+                txtFromPartNo.Enabled = True
+                txtToPartNo.Enabled = True
+                lblMsg.Visible = False
+                Cursor.Current = Cursors.Default
+                Exit Sub
+            Finally
+                If iSQLConnect IsNot Nothing Then iSQLConnect.Dispose()
             End Try
             iSQLConnect = Nothing
 
@@ -319,6 +333,7 @@ Public Class MergePart
             Dim iLongInitQty As Int64 = 0
             Dim iLongQtyIn As Int64 = 0
             Dim iLongQtyOut As Int64 = 0
+            Dim iBoolAdded As Boolean = False
 
             ' Source totals are read before the cursor moves to the target. For example, a From
             ' Qty of 5 and a To Qty of 12 leave the target at 17; InitQty, QtyIn and QtyOut are
@@ -343,13 +358,14 @@ Public Class MergePart
                         SysVar.TPartsTable.PutInt64("QtyIn", iLongQtyIn)
                         SysVar.TPartsTable.PutInt64("QtyOut", iLongQtyOut)
                         SysVar.TPartsTable.Post()
+                        iBoolAdded = True
                         SysVar.TPartsTable.Unlock(SysVar.TPartsTable.CurrentRow.RowId)
                     End If
                 End If
 
                 ' The cursor is on the To record after the update above, so the From record has to
                 ' be found again before it is deleted.
-                If SysVar.TPartsTable.Find("PARTNO:" & SysFunc.PrepareStr(iStrFromPartNo.ToString), "PARTS_PARTNO", False, False) Then
+                If iBoolAdded AndAlso SysVar.TPartsTable.Find("PARTNO:" & SysFunc.PrepareStr(iStrFromPartNo.ToString), "PARTS_PARTNO", False, False) Then
                     If DBFOpen.LockRecord(SysVar.TPartsTable, "Inventory Parts Record") Then
                         SysVar.TPartsTable.Delete()
                         SysVar.TPartsTable.Post()
