@@ -208,7 +208,7 @@ Public Class MergeUnitNo
         lblMsg.Visible = True
         lblMsg.Text = "Processing Customer Vehicle Records...."
         lblMsg.Refresh()
-        System.Windows.Forms.Cursor.Current = Cursors.Hand
+        System.Windows.Forms.Cursor.Current = Cursors.WaitCursor
         ' Inputs and Exit stay disabled until the merge ends, so the selection cannot change and
         ' the form cannot close part way.
         btnMerge.Enabled = False
@@ -218,7 +218,8 @@ Public Class MergeUnitNo
         txtFromUnitNo.Enabled = False
 
         'Move all records of the FROM unit (TRUCKID = ioUnitFrom) over to the TO unit (TRUCKID = ioUnitTo)
-        Dim VistaDBCon As VistaDBConnection
+        Dim VistaDBCon As VistaDBConnection = Nothing
+        Dim iMerged As Boolean = False
         Try
             VistaDBCon = New VistaDBConnection()
             VistaDBCon.ConnectionString = DBFOpen.ConStr("W")
@@ -288,14 +289,16 @@ Public Class MergeUnitNo
             VistaDBCon.Close()
             oVistaDBAdapter.Dispose()
             VistaDBCon.Dispose()
+            iMerged = True
         Catch ex As Exception
+            If VistaDBCon IsNot Nothing Then VistaDBCon.Dispose()
             MsgBox(ex.Message, MsgBoxStyle.OkOnly + MsgBoxStyle.Critical, "Customer Vehicle Database Connection - SQL Error")
         End Try
         VistaDBCon = Nothing
 
         ' The FROM vehicle is removed only after its rows in all nine tables have been moved to
         ' the TO vehicle.
-        If SysVar.TTruckTable.Find("TRUCKID:" & ioUnitFrom, "TRUCK_TRUCKID", False, False) = True Then
+        If iMerged AndAlso SysVar.TTruckTable.Find("TRUCKID:" & ioUnitFrom, "TRUCK_TRUCKID", False, False) = True Then
             ' The record is deleted only while the lock is held, and Post writes the deletion
             ' before the row is unlocked.
             If DBFOpen.LockRecord(SysVar.TTruckTable, "Customer Vehicle Record") = True Then
@@ -309,7 +312,7 @@ Public Class MergeUnitNo
         nCust = Nothing
         ioUnitTo = 0
         ioUnitFrom = 0
-        MsgBox("Customer Vehicle Unit Number Merge Complete.", MsgBoxStyle.OkOnly, "Merge Customer Vehicle Unit Number")
+        If iMerged Then MsgBox("Customer Vehicle Unit Number Merge Complete.", MsgBoxStyle.OkOnly, "Merge Customer Vehicle Unit Number")
         ' Controls come back only after the completion message is closed, so a second merge cannot
         ' start before then.
         btnMerge.Enabled = True
