@@ -183,6 +183,7 @@ Public Class NewSet
          '............................................................
          'Create Path.Txt and DataFile.Txt ASCII Files in the System Folder
          '............................................................
+         Try
          File.Copy(Application.StartupPath() + "\Repair.VDB5", cFolder.ToString() + cDBFile.ToString())
 
          SysVar.iDataFilePath = cFolder.ToString()
@@ -201,6 +202,9 @@ Public Class NewSet
          Write(1, SysVar.iDataFileName.ToString())
          FileClose(1)
          DialogResult = DialogResult.OK
+         Catch ex As Exception
+            MsgBox("Cannot Create Data File or Save the Data File Path: " + ex.Message, MsgBoxStyle.Critical, "Set System Data File Path")
+         End Try
       Else
          MsgBox("Cannot Create Duplicate Data Files!", MsgBoxStyle.Critical, "Set System Data File Path")
       End If
@@ -245,6 +249,7 @@ Public Class NewSet
    Private Sub txtFileName_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles txtFileName.Validating
       ' Clearing the box and cancelling keeps focus here until an unused name is entered.
       If CheckVdbName() = False Then
+         If txtPath.Text.ToString().Trim().Length() = 0 Then Exit Sub
          txtFileName.Text = ""
          e.Cancel = True
          Exit Sub
