@@ -155,6 +155,7 @@ Module PartsLoad
             row("PRICE") = DBFOpen.GetDoubleData(SysVar.TPartsTable, "Price").ToString()
             row("CATCODE") = DBFOpen.GetStrData(SysVar.TPartsTable, "CatCode").ToString()
             row("MAKE") = DBFOpen.GetStrData(SysVar.TPartsTable, "Make").ToString()
+            row("PRODCODE") = DBFOpen.GetStrData(SysVar.TPartsTable, "ProdCode").ToString()
             row("BARCODE") = DBFOpen.GetStrData(SysVar.TPartsTable, "BarCode").ToString()
             row("UNIT") = DBFOpen.GetStrData(SysVar.TPartsTable, "Unit").ToString()
             row("VENDOR") = DBFOpen.GetStrData(SysVar.TPartsTable, "Vendor").ToString()
