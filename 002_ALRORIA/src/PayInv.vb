@@ -169,7 +169,7 @@ Public Class PayInv
         Cursor.Current = Cursors.Default
     End Sub
     Friend Shared Sub LoadPayType(ByVal CmbPayType As ComboBox)
-        Dim nTypeFnd As Long = 0
+        Dim nTypeFnd As Long = -1
         Dim nCount As Long = 0
         SysVar.TPayTypeTable.ActiveIndex = "PAYTYPE_PAYTYPE"
         SysVar.TPayTypeTable.First()
@@ -181,7 +181,7 @@ Public Class PayInv
             nCount += 1
             SysVar.TPayTypeTable.Next()
         Loop
-        If nTypeFnd > 0 Then
+        If nTypeFnd >= 0 Then
             CmbPayType.SelectedIndex = CInt(nTypeFnd)
         Else
             CmbPayType.Items.Add(Space(20))
@@ -864,25 +864,28 @@ Public Class PayInv
                             If nApply < nOwe Then
                                 MsgBox("Amount Entered greater then Amount Outstanding!", MsgBoxStyle.Critical, "Amount Entered Validation")
                                 e.Cancel = True
-                            ElseIf nApply > nToApply Then
+                            ElseIf nApply > nToApply + OldVal Then
                                 MsgBox("Amount Entered greater then Amount left to apply!", MsgBoxStyle.Critical, "Amount Entered Validation")
                                 e.Cancel = True
                             Else
-                                nToApply = nToApply - nApply
-                                nApplied += nApply
+                                nToApply = nToApply - (nApply - OldVal)
+                                nApplied += nApply - OldVal
                             End If
                         Else
                             If nApply > nOwe Then
                                 MsgBox("Amount Entered greater then Amount Outstanding!", MsgBoxStyle.Critical, "Amount Entered Validation")
                                 e.Cancel = True
-                            ElseIf nApply > nToApply Then
+                            ElseIf nApply > nToApply + OldVal Then
                                 MsgBox("Amount Entered greater then Amount left to apply!", MsgBoxStyle.Critical, "Amount Entered Validation")
                                 e.Cancel = True
                             Else
-                                nToApply = nToApply - nApply
-                                nApplied += nApply
+                                nToApply = nToApply - (nApply - OldVal)
+                                nApplied += nApply - OldVal
                             End If
                         End If
+                    Else
+                        nToApply += OldVal
+                        nApplied -= OldVal
                     End If
                     nApply = 0
                     nOwe = 0
@@ -949,7 +952,6 @@ Public Class PayInv
                 Else
                     LookCustName()
                     If ValidateCustName() = True Then
-                        MsgBox("Customer Name NOT on File.", MsgBoxStyle.Critical, "Customer Name Validation")
                         e.Cancel = True
                     End If
                 End If
@@ -1104,7 +1106,7 @@ Public Class PayInv
     End Sub
 
     Private Sub C1CCardList_Validating(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles C1CCardList.Validating
-        If C1CCardList.ListCount >= 0 Then
+        If C1CCardList.ListCount > 0 AndAlso C1CCardList.SelectedIndex >= 0 Then
             txtCCNumber.Text = C1CCardList.Columns(0).CellText(C1CCardList.SelectedIndex).ToString()
             Dim cMon As String = ""
             Dim cYear As String = ""
