@@ -49,10 +49,20 @@ Public Class PrCRunTot
     End Sub
 
     ''' <summary>
-    ''' Dates are not validated here, unlike Preview and Print.
+    ''' Empty dates are rejected here; the date range is not checked, unlike Preview and Print.
     ''' </summary>
     Private Sub btnEMail_Click(sender As Object, e As EventArgs) Handles btnEMail.Click
         If MsgBox("E-Mail Customer Outstanding List by Invoice Date in PDF format?", MsgBoxStyle.YesNo, "E-Mail Customer Outstanding List by Invoice Date") = MsgBoxResult.Yes Then
+
+            If C1DToDate.ValueIsDbNull = True Then
+                MsgBox("Error in To Invoice Date!", MsgBoxStyle.OkOnly, "TO Invoice Date Validation")
+                Exit Sub
+            End If
+
+            If C1DFromDate.ValueIsDbNull = True Then
+                MsgBox("Error in From Invoice Date!", MsgBoxStyle.OkOnly, "From Invoice Date Validation")
+                Exit Sub
+            End If
 
             btnPreview.Enabled = False
             btnExit.Enabled = False
