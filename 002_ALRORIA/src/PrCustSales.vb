@@ -167,6 +167,7 @@ Public Class PrCustSales
             End If
         Else
             txtUnitNo.Enabled = False
+            txtUnitNo.Clear()
         End If
         iCustId = Nothing
     End Sub
@@ -349,7 +350,7 @@ Public Class PrCustSales
         End Try
 
 
-        If iDs.Tables("INVOICE").DefaultView.Count >= 0 Then
+        If iDs.Tables("INVOICE") IsNot Nothing AndAlso iDs.Tables("INVOICE").DefaultView.Count >= 0 Then
             iOldCustId = ""
             For iCnt = 0 To iDs.Tables("INVOICE").DefaultView.Count - 1
 
@@ -396,7 +397,7 @@ Public Class PrCustSales
                             iRow = iRow + 1
 
                             ' Five spanning blank rows are written, and the page breaks after the
-                            ' next row. This happens only when listing all customers and the check
+                            ' last of them. This happens only when listing all customers and the check
                             ' box is set.
                             If ChkPageBreak.Checked = True And iCustID.ToString.Trim.Length = 0 Then
                                 iTable.Cells(iRow, 0).SpanCols = 11
@@ -414,7 +415,7 @@ Public Class PrCustSales
                                 iTable.Cells(iRow, 0).SpanCols = 11
                                 iTable.Cells(iRow, 0).Text = "  "
                                 iRow = iRow + 1
-                                iTable.Rows(iRow).PageBreakBehavior = PageBreakBehaviorEnum.After
+                                iTable.Rows(iRow - 1).PageBreakBehavior = PageBreakBehaviorEnum.After
                             End If
                             For i = 1 To 10
                                 iTotFlds(i) = 0.0
