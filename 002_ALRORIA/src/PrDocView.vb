@@ -70,10 +70,10 @@ Public Class PrDocView
         Dim cPath As String = SysFunc.ReturnUserDataPath.ToString
         Dim rImage As New RenderImage
         If cWhich.ToString.Trim.ToUpper = "TRUCK" Then
-            rImage.Image = Image.FromFile(cPath.ToString & "DOC.Bmp")
+            rImage.Image = Image.FromStream(New MemoryStream(File.ReadAllBytes(cPath.ToString & "DOC.Bmp")))
 
         Else
-            rImage.Image = Image.FromFile(cPath.ToString & "DOC2.Bmp")
+            rImage.Image = Image.FromStream(New MemoryStream(File.ReadAllBytes(cPath.ToString & "DOC2.Bmp")))
         End If
         rImage.Height = "25cm"
         rImage.Width = "19cm"
