@@ -27,8 +27,8 @@ Public Class PrInspect
         '
         sSql = "INSTYPE, UNITNO, PLATENO, CUST_ID, INSDATE, DECAL, MVEXPIRY, EMPID, MILEAGE, INSID"
         lDB = True
-        ' The query repeats after each error message. The loop ends only once Fill and the grid
-        ' binding both succeed.
+        ' The query repeats after each error message unless the user cancels. Otherwise the loop
+        ' ends only once Fill and the grid binding both succeed.
         Do While lDB
             Try
                 daTemp = New VistaDBDataAdapter
@@ -37,9 +37,13 @@ Public Class PrInspect
                 daTemp.Fill(dsTemp, "INSPECT")
                 DbGInspect.SetDataBinding(dsTemp, "INSPECT", True)
                 lDB = False
-                daTemp.Dispose()
             Catch exc As Exception
-                MsgBox(exc.Message, MsgBoxStyle.Critical, "User Defined Inspection Database Connection - SQL Error")
+                If MsgBox(exc.Message, MsgBoxStyle.Critical Or MsgBoxStyle.RetryCancel, "User Defined Inspection Database Connection - SQL Error") = MsgBoxResult.Cancel Then
+                    lDB = False
+                End If
+            Finally
+                If cDbCmd IsNot Nothing Then cDbCmd.Dispose()
+                If daTemp IsNot Nothing Then daTemp.Dispose()
             End Try
         Loop
         '
@@ -650,6 +654,7 @@ Public Class PrInspect
         Dim sCust As String = ""
         Dim sMessage As String = ""
         Dim sSubject As String = ""
+        If DBGSel.Splits(0).Rows.Count < 1 Then Exit Sub
         If MsgBox("E-Mail Inspection in PDF format?", MsgBoxStyle.YesNo, "E-Mail Inspection") = MsgBoxResult.Yes Then
             btnPreview.Enabled = False
             BtnExit.Enabled = False
