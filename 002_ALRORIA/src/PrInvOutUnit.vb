@@ -406,7 +406,7 @@ Public Class PrInvOutUnit
                             End If
                             ' The heading shows a unit number only when the list is filtered to
                             ' one unit.
-                            If xUnitNo.ToString.Length > 0 Then xDetail = xDetail.ToString & "   UNIT #: " & xUnitNo.ToString.Trim
+                            If xCustId.ToString.Trim.Length > 0 And xUnitNo.ToString.Length > 0 Then xDetail = xDetail.ToString & "   UNIT #: " & xUnitNo.ToString.Trim
                             If GetStrData(SysVar.TCustomerTable, "Contact").ToString.Trim.Length > 0 Then xDetail = xDetail.ToString & "   " & GetStrData(SysVar.TCustomerTable, "Contact").ToString.Trim
                             xDetail = xDetail.ToString & "   TELEPHONE: " & ReturnPhoneFormat(GetStrData(SysVar.TCustomerTable, "Phone").ToString) & "   FAX: " & ReturnPhoneFormat(GetStrData(SysVar.TCustomerTable, "Fax").ToString) & "   CELL: " & ReturnPhoneFormat(GetStrData(SysVar.TCustomerTable, "CellNo").ToString)
 
