@@ -760,8 +760,8 @@ Public Class PrInvProfit
 
         RetPerProfit = 0.0
 
-        If nP = nD Then
-            RetPerProfit = 0.0
+        If nP = nD AndAlso nD <> 0.0 Then
+            RetPerProfit = 1.0
         ElseIf nP = 0.0 And nD = 0.0 Then
             RetPerProfit = 0.0
         ElseIf nP <> 0.0 And nD = 0.0 Then
