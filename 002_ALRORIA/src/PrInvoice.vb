@@ -20,6 +20,7 @@ Partial Public Class PrInvoice
     Private cWhich As String
     Private dvInv As DataView
     Private cMulti As String
+    Private imgLogo As Image
     Dim fs As FileStream
 
     Public Sub New()
@@ -132,6 +133,7 @@ Partial Public Class PrInvoice
         End If
         ' The last assignment wins, so Customer takes priority over Office, and Office over
         ' Accounting. This label goes on the first page's footer before StartDoc.
+        cWhich = ""
         If ChkAccounting.Checked = True Then
             cWhich = "ACCOUNTING"
         End If
@@ -211,20 +213,21 @@ Partial Public Class PrInvoice
             Dim lMulti As Boolean = True
             Dim cInvNums As String
             cInvNums = cMulti.ToString
+            Dim cRest As String = cMulti.ToString
             Dim nCount As Long = 0
             nWhich = 0
             While lMulti = True
                 cInvNums = ""
-                ' cMulti is semicolon-separated and is shortened as each number is taken off
+                ' cRest, a copy of cMulti, is semicolon-separated and is shortened as each number is taken off
                 ' its front. For example, "101;102;;103" yields 101, then 102, then an empty
                 ' piece that is skipped, then 103 as the last piece. A trailing ";" leaves an
                 ' empty last piece, which is also skipped.
-                ix = InStr(cMulti.ToString, ";")
+                ix = InStr(cRest.ToString, ";")
                 If ix > 0 Then
-                    cInvNums = Mid(cMulti.ToString, 1, ix - 1)
-                    cMulti = Mid(cMulti.ToString, ix + 1)
+                    cInvNums = Mid(cRest.ToString, 1, ix - 1)
+                    cRest = Mid(cRest.ToString, ix + 1)
                 Else
-                    cInvNums = cMulti.ToString.Trim
+                    cInvNums = cRest.ToString.Trim
                     lMulti = False 'last
                 End If
                 If cInvNums.ToString.Trim.Length > 0 Then
@@ -519,6 +522,10 @@ Partial Public Class PrInvoice
         End If
         ' Pdoc is disposed here, so the form cannot build another document after it closes.
         Pdoc.Dispose()
+        If imgLogo Is Nothing = False Then
+            imgLogo.Dispose()
+            imgLogo = Nothing
+        End If
         nInvoice = Nothing
         lNotes = Nothing
         cStat = Nothing
@@ -1075,6 +1082,7 @@ Partial Public Class PrInvoice
         Else
             rCust.Cells(1, 0).Text = cAddr(1).ToString + "          " + cCustid.ToString.Trim + vbCrLf + cAddr(2).ToString + vbCrLf + cAddr(3).ToString + vbCrLf + cAddr(4).ToString + vbCrLf + cAddr(5).ToString + vbCrLf + cAddr(6).ToString
         End If
+        cCS = ""
         If cContact.ToString.ToString.Trim.Length > 0 Then
             cCS = "Telephone: " + cContact.ToString.Trim + vbCrLf
         End If
@@ -1350,8 +1358,11 @@ Partial Public Class PrInvoice
 
         ' The logo must exist as Logo.Bmp in the user data path, or Image.FromFile throws
         ' FileNotFoundException. GDI+ keeps the file locked while the loaded Image is alive,
-        ' and the file is loaded again on every header build.
-        rImage.Image = Image.FromFile(cRootDir.ToString + "Logo.Bmp")
+        ' and the file is loaded once and kept until the form closes.
+        If imgLogo Is Nothing Then
+            imgLogo = Image.FromFile(cRootDir.ToString + "Logo.Bmp")
+        End If
+        rImage.Image = imgLogo
 
         rImage.Height = "2.4cm"
         If lColor = False Then
