@@ -15,11 +15,13 @@ Imports C1.C1Preview.Export
 
 Public Class PrLetterH
     Dim cFileName As String
+    Dim LogoImage As Image
 
 #Region "ROUTINES TO HANDLE THE MENU OPTIONS"
     Private Sub PrLetterH_FormClosing(sender As Object, e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         ' THE PRINT DOCUMENT IS KEPT FOR THE LIFE OF THE FORM AND RELEASED ONLY ON CLOSE.
         Pdoc.Dispose()
+        If LogoImage IsNot Nothing Then LogoImage.Dispose()
         GC.Collect()
     End Sub
     Private Sub PrLetterH_KeyDown(sender As Object, e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
@@ -93,7 +95,10 @@ Public Class PrLetterH
         MyPic = New RenderImage
         ' THE DATA PATH IS JOINED TO "Logo.Bmp" WITH NO SEPARATOR, SO ReturnUserDataPath MUST END
         ' WITH A BACKSLASH. Image.FromFile THROWS IF THE LOGO FILE IS MISSING.
-        MyPic.Image = Image.FromFile(iDataDrive.ToString + "Logo.Bmp")
+        If LogoImage Is Nothing Then
+            LogoImage = Image.FromFile(iDataDrive.ToString + "Logo.Bmp")
+        End If
+        MyPic.Image = LogoImage
         MyPic.Height = "2cm"
         RC1.Cells(0, 0).RenderObject = MyPic
         ' THE LOGO SPANS THE NAME ROW PLUS THE THREE DETAIL ROWS BELOW IT.
