@@ -230,6 +230,7 @@ Public Class PrPartCat
         t1RowCnt = 1
         '
         Dim bCheckOK As Boolean
+        Dim bFound As Boolean = True
         Dim PFirst As Boolean = False
         Dim LRecCount As Long = 0
         Dim AllRecCount As Long = 0
@@ -252,10 +253,10 @@ Public Class PrPartCat
             ' Codes are padded to the 20-character key width, the same as in the Validating check,
             ' so the key search can match.
             sPCatCode = SysFunc.FillInSpace(sPCatCode.ToString(), 20)
-            SysVar.TPartsTable.Find("CATCODE:" & SysFunc.PrepareStr(sPCatCode.ToString()), "PARTS_CATCODE", True, False)
+            bFound = SysVar.TPartsTable.Find("CATCODE:" & SysFunc.PrepareStr(sPCatCode.ToString()), "PARTS_CATCODE", True, False)
         End If
 
-        Do While Not SysVar.TPartsTable.EndOfTable()
+        Do While bFound And Not SysVar.TPartsTable.EndOfTable()
             If Not (LastCat.ToString().Trim() = DBFOpen.GetStrData(SysVar.TPartsTable, "CatCode").ToString().Trim()) Then
                 LastCat = DBFOpen.GetStrData(SysVar.TPartsTable, "CatCode").ToString().Trim()
                 PFirst = True
