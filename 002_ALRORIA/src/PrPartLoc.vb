@@ -94,7 +94,7 @@ Public Class PrPartLoc
         Dim RecCount As Int32 = 0
         Dim RowCount As Int32 = 0
         Dim tbl As New DataSet
-        Dim OpenTable As VistaDB.Provider.VistaDBDataAdapter
+        Dim OpenTable As VistaDB.Provider.VistaDBDataAdapter = Nothing
         Dim CurrentItem As Boolean
 
         'Renamed for easier reference
@@ -122,9 +122,12 @@ Public Class PrPartLoc
             ' A query error is shown to the user and is not rethrown.
             OpenTable = New VistaDB.Provider.VistaDBDataAdapter(SqlStr.ToString, SysVar.TConn)
             OpenTable.Fill(tbl, "PARTS")
-            OpenTable.Dispose()
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "Parts Inventory - SQL Error")
+            lblMsg.Visible = False
+            Exit Sub
+        Finally
+            If OpenTable IsNot Nothing Then OpenTable.Dispose()
         End Try
         Dim st As C1.C1Preview.RenderTable
         Dim RowTotal As Double = 0
