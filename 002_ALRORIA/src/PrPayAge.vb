@@ -11,7 +11,7 @@ Public Class PrPayAge
       ' On OK, txtVendor takes SysVar.iStrData as it stands. It is reset first so a code from an
       ' earlier lookup is not carried over.
       SysVar.iStrData = " "
-      Dim mLook As New LookVend(txtVendor.ToString)
+      Dim mLook As New LookVend(txtVendor.Text.ToString)
       If mLook.ShowDialog = Windows.Forms.DialogResult.OK Then
          txtVendor.Text = SysVar.iStrData.ToString
       End If
