@@ -244,6 +244,7 @@ Public Class PrPayDet
         'Init the amount in Array variables
         For PayTrans = 1 To MaxColm
             ArrAmount(PayTrans) = 0
+            If ArrPayType(PayTrans) Is Nothing Then ArrPayType(PayTrans) = ""
         Next
         '==========Declare C1 objects=========
         Dim MasterTable As C1.C1Preview.RenderTable
