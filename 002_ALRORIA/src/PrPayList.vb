@@ -235,7 +235,7 @@ Public Class PrPayList
 
         ' The code is brought to 20 characters the same way as in txtVendor_Validating, so the
         ' VENDOR filter compares against the same key.
-        mVendor = txtVendor.Text.ToString.Trim
+        mVendor = txtVendor.Text.ToString.ToUpper.Trim
         If mVendor.ToString.Length > 0 Then
             If mVendor.ToString.Length < 20 Then
                 mVendor = SysFunc.FillInSpace(mVendor.ToString, 20)
