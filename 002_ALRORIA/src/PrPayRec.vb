@@ -16,6 +16,8 @@ Public Class PrPayRec
 
 	Dim nTransNo As Long
 
+	Dim imgLogo As System.Drawing.Image
+
 	Public Sub New()
 		MyBase.New()
 		InitializeComponent()
@@ -62,6 +64,10 @@ Public Class PrPayRec
 
 		' Pdoc is disposed here, so no receipt can be produced once the form starts closing.
 		Me.Pdoc.Dispose()
+		If imgLogo IsNot Nothing Then
+			imgLogo.Dispose()
+			imgLogo = Nothing
+		End If
 		GC.Collect()
 	End Sub
 
@@ -179,9 +185,14 @@ Public Class PrPayRec
 		Dim sPath As String = ReturnUserDataPath.ToString
 		' Add logo
 		Dim ri As New RenderImage
-		' Image.FromFile throws when Logo.Bmp is missing from the user data path. It also keeps
-		' the file locked while the image is alive.
-		ri.Image = System.Drawing.Image.FromFile(sPath.ToString & "Logo.Bmp")
+		' Image.FromFile throws when Logo.Bmp is missing from the user data path. A copy of the
+		' logo is kept for the life of the form, so the file itself is not held open.
+		If imgLogo Is Nothing Then
+			Using img As System.Drawing.Image = System.Drawing.Image.FromFile(sPath.ToString & "Logo.Bmp")
+				imgLogo = New System.Drawing.Bitmap(img)
+			End Using
+		End If
+		ri.Image = imgLogo
 		ri.Height = "2.25cm"
 		' Rows 0 and 1 repeat at the top of every page.
 		rt.RowGroups(0, 2).Header = TableHeaderEnum.Page
@@ -676,6 +687,8 @@ Public Class PrPayRec
 
 		If sCustPhone.ToString.ToString.Trim.Length > 0 Then
 			sCustCity = "Telephone: " & sCustPhone.ToString.Trim & vbCrLf
+		Else
+			sCustCity = ""
 		End If
 
 		rCust.Cells(nR, 0).Text = " "
@@ -751,7 +764,8 @@ Public Class PrPayRec
 					End If
 				End If
 			Else
-				Dim sCustId As String = GetStrData(SysVar.TInvoiceTable, "Cust_Id").ToString
+				Dim sCustId As String = GetStrData(SysVar.TCashTable, "Cust_Id").ToString.Trim
+				sCustId = FillInSpace(sCustId.ToString, 20)
 				If (SysVar.TCustomerTable.Find("CUST_ID:" & PrepareStr(sCustId.ToString), "CUSTOMER_CUSTID", False, False)) Then
 
 					If GetStrData(SysVar.TCustomerTable, "PstNo").ToString.Trim.Length > 0 Then
