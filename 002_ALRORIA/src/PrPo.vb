@@ -161,6 +161,7 @@ Public Class PrPo
             ' The PDF goes to a fixed name in the user data folder, and each e-mail overwrites the
             ' previous file. The EMail form is given only the file name.
             Pdoc.Export(SysFunc.ReturnUserDataPath().ToString & "PO.PDF", True)
+            Pdoc.Clear()
             Cursor.Current = Cursors.WaitCursor
             wait.Dispose()
             Dim PopID As String = ""
@@ -439,7 +440,9 @@ Public Class PrPo
         Dim FileOn As New RenderImage
         ' Logo.Bmp must exist in the user data folder. Image.FromFile throws when the file is
         ' missing, and this stops the whole document build.
-        FileOn.Image = System.Drawing.Image.FromFile(DataDir.ToString & "Logo.Bmp")
+        Using imgLogo As Image = System.Drawing.Image.FromFile(DataDir.ToString & "Logo.Bmp")
+            FileOn.Image = New Bitmap(imgLogo)
+        End Using
         FileOn.Height = "2.25cm"
         rTableHead.RowGroups(0, 2).Header = TableHeaderEnum.Page
         rTableHead.Cells(0, 0).RenderObject = FileOn
