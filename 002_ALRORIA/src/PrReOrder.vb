@@ -289,7 +289,7 @@ Public Class PrReOrder
                         If lVendok = False Then
                             iCnt = 1
                             While iCnt <= 5
-                                If cVendObj.ToString.Trim = cFindVendor(iCnt).ToString.Trim Then
+                                If cVendObj.ToString.Trim.Length > 0 AndAlso cVendObj.ToString.Trim = cFindVendor(iCnt).ToString.Trim Then
                                     lFirst = True
                                     ' If this vendor already holds a slot, that slot is emptied
                                     ' and written again with this record's cost. Each vendor
