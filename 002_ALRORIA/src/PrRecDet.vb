@@ -121,6 +121,7 @@ Public Class PrRecDet
             ' This file name must match the "CUSTREC.PDF" passed to the EMail form below, so
             ' change both together.
             Pdoc.Export(SysFunc.ReturnUserDataPath.ToString & "CUSTREC.PDF", True)
+            Pdoc.Clear()
             Cursor.Current = Cursors.WaitCursor
             frmStat.Dispose()
             Dim iCustId As String = ""
@@ -345,6 +346,7 @@ Public Class PrRecDet
         ' A VB array declared with (iPayTyp) has slots 0 to iPayTyp. Slot 0 is never used, and pay
         ' types fill slots 1 to iPayTyp, so with 3 pay types both arrays hold 4 slots.
         Dim sPayTypArray(iPayTyp) As String
+        sPayTypArray(1) = ""
         Dim dPayTypTotArray(iPayTyp) As Double
         ' lTraNo serves here as the slot counter. It is reused later for the receipt transaction
         ' number.
