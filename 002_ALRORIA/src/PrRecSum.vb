@@ -280,6 +280,7 @@ Public Class PrRecSum
         '******************************************
         For xCustCount = 1 To xPTotal
             xRPart(xCustCount) = 0
+            If (xPaytype(xCustCount) Is Nothing) Then xPaytype(xCustCount) = ""
         Next xCustCount
 
         '****************************************************
