@@ -326,7 +326,7 @@ Public Class PrState
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "Invoice Database Connection - SQL Error")
         End Try
-        If ds.Tables("INVOICE").DefaultView.Count >= 0 Then
+        If ds.Tables("INVOICE") IsNot Nothing AndAlso ds.Tables("INVOICE").DefaultView.Count > 0 Then
             Dim PrinvDialog As PrInvoice
             PrinvDialog = New PrInvoice(0, ds, "STATEMENT", " ")
             PrinvDialog.ShowDialog(Me)
@@ -554,7 +554,7 @@ Public Class PrState
         End While
         ' With ChkPrInv each statement was already ended inside the loop, so only the other path
         ' closes the document here.
-        If Not ChkPrInv.Checked And lQual Then
+        If Not ChkPrInv.Checked And lPrintInv Then
             Pdoc.EndDoc()
         End If
         lNewPage = False : cCust = Nothing
@@ -954,9 +954,9 @@ Public Class PrState
                                         rDetail.Rows(iCount).Style.TextColor = Color.Blue
                                         rDetail.Cells(iCount, 1).Text = "CREDIT NOTE - Invoice #: " & DBFOpen.GetInt64Data(TTransTable, "Invoice")
                                         rDetail.Cells(iCount, 2).Text = cDesc.ToString.Trim
-                                        ' Unlike payments, the credit-note amount is formatted as
-                                        ' stored, not multiplied by -1.
-                                        rDetail.Cells(iCount, 4).Text = Format(DBFOpen.GetDoubleData(TTransTable, "Total"), "($###,###,##0.00)")
+                                        ' Like payments, the credit-note amount is multiplied by
+                                        ' -1 before formatting.
+                                        rDetail.Cells(iCount, 4).Text = Format(DBFOpen.GetDoubleData(TTransTable, "Total") * -1.0, "($###,###,##0.00)")
                                         rDetail.Cells(iCount, 5).Text = Format(nTotal, "$###,###,##0.00")
                                         rDetail.Cells(iCount, 4).Style.FontSize = 9
                                         iCount = iCount + 1
@@ -1068,8 +1068,10 @@ Public Class PrState
         '******************************************************************************************************
         oImage = New RenderImage()
         ' Image.FromFile throws if Logo.Bmp is not in the user data path. The file is read on
-        ' every header build.
-        oImage.Image = System.Drawing.Image.FromFile(cPath.ToString & "Logo.Bmp")
+        ' every header build and released once copied.
+        Using imgLogo As Image = System.Drawing.Image.FromFile(cPath.ToString & "Logo.Bmp")
+            oImage.Image = New Bitmap(imgLogo)
+        End Using
         oImage.Height = "2.25cm"
 
         '******************************************************************************************************
