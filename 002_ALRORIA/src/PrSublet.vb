@@ -33,8 +33,8 @@ Public Class PrSublet
     End Sub
 
     ''' <summary>
-    ''' Appends one set of pages per checked copy to Pdoc.Body and never clears it first. btnPreview
-    ''' and btnPrint call Pdoc.Clear afterwards. With no box checked, nothing is added.
+    ''' Appends one set of pages per checked copy to Pdoc.Body and never clears it first. btnPreview,
+    ''' btnPrint and btnEMail call Pdoc.Clear afterwards. With no box checked, nothing is added.
     ''' </summary>
     Private Sub PrHead()
 
@@ -177,6 +177,7 @@ Public Class PrSublet
         ' Each run overwrites SUBLET.PDF in the user data path. The e-mail form is given only that
         ' file name.
         Pdoc.Export(SysFunc.ReturnUserDataPath.ToString & "SUBLET.PDF", True)
+        Pdoc.Clear()
         System.Windows.Forms.Cursor.Current = Cursors.WaitCursor
 
         aForm.Dispose()
@@ -527,6 +528,7 @@ Public Class PrSublet
             End If
         End If
 
+        cAddr = ""
         If cPhone.ToString.ToString.Trim.Length > 0 Then
             cAddr = "Telephone: " + cPhone.ToString.Trim + vbCrLf
         End If
@@ -684,7 +686,9 @@ Public Class PrSublet
         Dim img As RenderImage = New RenderImage()
         ' Logo.Bmp is read from the user data path once per copy. Image.FromFile throws if the
         ' file is missing or is not a valid image.
-        img.Image = Bitmap.FromFile(LogoPath.ToString & "Logo.Bmp")
+        Using bmpLogo As Image = Bitmap.FromFile(LogoPath.ToString & "Logo.Bmp")
+            img.Image = New Bitmap(bmpLogo)
+        End Using
         img.Height = "2.25cm"
 
 
