@@ -504,42 +504,42 @@ Public Class PrTaxSub
             End If
 
             If GetDoubleData(TInvoiceTable, "Parts") <> 0 Then
-                CreditMemo(1) = CreditMemo(1) + (GetDoubleData(TInvoiceTable, "Parts") / (dTemp))
-                CreditMemo(5) = CreditMemo(5) + (GetDoubleData(TInvoiceTable, "Parts") / (dTemp))
+                CreditMemo(1) = CreditMemo(1) + (GetDoubleData(TInvoiceTable, "Parts") * (dTemp))
+                CreditMemo(5) = CreditMemo(5) + (GetDoubleData(TInvoiceTable, "Parts") * (dTemp))
             End If
 
             If GetDoubleData(TInvoiceTable, "Labour") <> 0 Then
-                CreditMemo(2) = CreditMemo(2) + (GetDoubleData(TInvoiceTable, "Labour") / (dTemp))
-                CreditMemo(5) = CreditMemo(5) + (GetDoubleData(TInvoiceTable, "Labour") / (dTemp))
+                CreditMemo(2) = CreditMemo(2) + (GetDoubleData(TInvoiceTable, "Labour") * (dTemp))
+                CreditMemo(5) = CreditMemo(5) + (GetDoubleData(TInvoiceTable, "Labour") * (dTemp))
             End If
 
             If GetDoubleData(TInvoiceTable, "Supplies") <> 0 Then
-                CreditMemo(3) = CreditMemo(3) + (GetDoubleData(TInvoiceTable, "Supplies") / (dTemp))
-                CreditMemo(5) = CreditMemo(5) + (GetDoubleData(TInvoiceTable, "Supplies") / (dTemp))
+                CreditMemo(3) = CreditMemo(3) + (GetDoubleData(TInvoiceTable, "Supplies") * (dTemp))
+                CreditMemo(5) = CreditMemo(5) + (GetDoubleData(TInvoiceTable, "Supplies") * (dTemp))
             End If
 
             If GetDoubleData(TInvoiceTable, "Discount") <> 0 Then
-                CreditMemo(4) = CreditMemo(4) + (GetDoubleData(TInvoiceTable, "Discount") / (dTemp))
+                CreditMemo(4) = CreditMemo(4) + (GetDoubleData(TInvoiceTable, "Discount") * (dTemp))
             End If
 
             If GetDoubleData(TInvoiceTable, "Interest") <> 0 Then
-                CreditMemo(6) = CreditMemo(6) + (GetDoubleData(TInvoiceTable, "Interest") / (dTemp))
+                CreditMemo(6) = CreditMemo(6) + (GetDoubleData(TInvoiceTable, "Interest") * (dTemp))
             End If
 
             If GetDoubleData(TInvoiceTable, "Gst") <> 0 Then
-                CreditMemo(7) = CreditMemo(7) + (GetDoubleData(TInvoiceTable, "Gst") / (dTemp))
+                CreditMemo(7) = CreditMemo(7) + (GetDoubleData(TInvoiceTable, "Gst") * (dTemp))
             End If
 
             If GetDoubleData(TInvoiceTable, "PST") <> 0 Then
-                CreditMemo(8) = CreditMemo(8) + (GetDoubleData(TInvoiceTable, "Pst") / (dTemp))
+                CreditMemo(8) = CreditMemo(8) + (GetDoubleData(TInvoiceTable, "Pst") * (dTemp))
             End If
 
             If GetDoubleData(TInvoiceTable, "OtherTax1") <> 0 Then
-                CreditMemo(9) = CreditMemo(9) + (GetDoubleData(TInvoiceTable, "OtherTax1") / (dTemp))
+                CreditMemo(9) = CreditMemo(9) + (GetDoubleData(TInvoiceTable, "OtherTax1") * (dTemp))
             End If
 
             If GetDoubleData(TInvoiceTable, "OtherTax2") <> 0 Then
-                CreditMemo(10) = CreditMemo(10) + (GetDoubleData(TInvoiceTable, "OtherTax2") / (dTemp))
+                CreditMemo(10) = CreditMemo(10) + (GetDoubleData(TInvoiceTable, "OtherTax2") * (dTemp))
             End If
 
 
