@@ -14,6 +14,7 @@ Public Class PrWO
 
     Dim nOrderNum As Long
     Dim lPrint As Boolean
+    Dim logoImage As Image
     Public Sub New()
         InitializeComponent()
     End Sub
@@ -59,6 +60,7 @@ Public Class PrWO
         ' the document.
         SaveSigOf()
         Pdoc.Dispose()
+        If logoImage IsNot Nothing Then logoImage.Dispose()
         lPrint = False
         nOrderNum = 0
         GC.Collect()
@@ -419,9 +421,13 @@ Public Class PrWO
         rHead.Style.MeasureTrailingSpaces = True
         Dim str1 As String = ReturnUserDataPath.ToString
         Dim logo As C1.C1Preview.RenderImage = New C1.C1Preview.RenderImage
-        ' Logo.Bmp must exist in the user data folder, or Image.FromFile throws here. The loaded
-        ' image keeps the file open while the image lives.
-        logo.Image = Image.FromFile(str1.ToString & "Logo.Bmp")
+        ' Logo.Bmp must exist in the user data folder, or Image.FromFile throws here. The file is
+        ' copied and closed at once, and the copy is kept until the next run or the form closes.
+        If logoImage IsNot Nothing Then logoImage.Dispose()
+        Using img As Image = Image.FromFile(str1.ToString & "Logo.Bmp")
+            logoImage = New Bitmap(img)
+        End Using
+        logo.Image = logoImage
         logo.Height = "2.25cm"
         rHead.RowGroups(0, 2).Header = TableHeaderEnum.Page
 
