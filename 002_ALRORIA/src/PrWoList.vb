@@ -290,9 +290,9 @@ Public Class PrWoList
         Rp.Cells(0, 5).Text = "UNIT #"
         Rp.Cells(0, 6).Text = "TOTAL"
         Rp.Cells(0, 7).Text = "GL CODE"
-        ' Column widths add up to 10.8 and must fit across the landscape page between the .3in
+        ' Column widths add up to 10.4 and must fit across the landscape page between the .3in
         ' margins.
-        Rp.Cols(0).Width = 3.5
+        Rp.Cols(0).Width = 3.1
         Rp.Cols(1).Width = 1.1
         Rp.Cols(2).Width = 1.0
         Rp.Cols(3).Width = 1.0
@@ -338,9 +338,9 @@ Public Class PrWoList
         SysVar.TWOrderTable.First()
         Do While SysVar.TWOrderTable.EndOfTable = False
             zWorkOrd = DBFOpen.GetInt64Data(SysVar.TWOrderTable, "OrderNum")
+            zCustID = DBFOpen.GetStrData(SysVar.TWOrderTable, "Cust_ID").ToString.Trim
             lblMsg.Text = "Processing Customer: " + zCustID.ToString.Trim
             lblMsg.Refresh()
-            zCustID = DBFOpen.GetStrData(SysVar.TWOrderTable, "Cust_ID").ToString.Trim
             ' Trimmed and refilled to width 20 so the Find key has the same form as in
             ' txtCust_Code_Validating.
             zCustID = SysFunc.FillInSpace(zCustID.ToString, 20)
