@@ -364,14 +364,14 @@ Public Class PrWordDet
                     lblMsg.Refresh()
                     itbl1.Cells(mRowCtr, 0).Style.Font = New Font("TIMES NEW ROMAN", 9, FontStyle.Bold)
                     itbl1.Rows(mRowCtr).Style.BackColor = Color.FromArgb(225, 225, 225)
-                    itbl1.Cells(mRowCtr, 0).SpanCols = 13
+                    itbl1.Cells(mRowCtr, 0).SpanCols = 14
                     xCustName = ""
                     ' If the customer is not found, the heading shows no name or code, and only
                     ' the unit part when a unit is given.
                     If SysVar.TCustomerTable.Find("CUST_ID:" & SysFunc.PrepareStr(xGroupCode.ToString), "CUSTOMER_CUSTID", False, False) Then
                         xCustName = DBFOpen.GetStrData(SysVar.TCustomerTable, "Company").ToString.Trim & "  " & xGroupCode.ToString.Trim
                     End If
-                    If xUnitNo.ToString.Length > 0 Then
+                    If xCustId.ToString.Trim.Length > 0 AndAlso xUnitNo.ToString.Length > 0 Then
                         xCustName = xCustName.ToString & "   UNIT #: " & xUnitNo.ToString.Trim
                     End If
                     itbl1.Cells(mRowCtr, 0).Text = xCustName.ToString
