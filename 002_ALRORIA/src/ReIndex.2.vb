@@ -270,13 +270,16 @@ Partial Public Class ReIndex
                                                                  VistaDBDatabaseOpenMode.ExclusiveReadWrite, _
                                                                  Nothing)
         Catch ex As VistaDBException
-            ' Only this error id shows the message and sets lClosed. Returning here leaves the
-            ' result False, which makes Load close the form.
+            ' Only this error id shows the exclusive-mode message; any other error shows its own
+            ' text. Either way lClosed is set, and returning here leaves the result False, which
+            ' makes Load close the form.
             If ex.ErrorId = 117 Then
                 MsgBox("CANNOT Open Database in exclusive Mode. Log all the users out of the system before proceeding.", MsgBoxStyle.Critical, "System Data File Access")
-                lClosed = True
-                Exit Function
+            Else
+                MsgBox(ex.Message, MsgBoxStyle.Critical, "System Data File Access")
             End If
+            lClosed = True
+            Exit Function
         End Try
 
         ' IndexExists drops every regular index on INDDATE. The index is then recreated so the
@@ -483,9 +486,7 @@ Partial Public Class ReIndex
         If LoadIndFile() = False Then
             ' Setting DialogResult on a modal form closes it, so a failed open ends the screen.
             Me.DialogResult = Windows.Forms.DialogResult.OK
-        End If
-
-        If lIndexAllNow Then
+        ElseIf lIndexAllNow Then
             ' Runs indexing straight away with the Load arguments, after the boxes have been
             ' filled.
             btnIndex_Click(sender, e)
