@@ -50,12 +50,17 @@ Partial Public Class ReIndex
                        "Data file open by another user. " & _
                        " Please log all the users out of the Truck Repair Shop Invoicing System before proceeding.", _
                        MsgBoxStyle.Critical, "System Data File Access")
-
-                ' lClosed is set only where vDb is closed: here, after the failed exclusive open
-                ' left vDb on the connection closed above, and again at the end of the run.
-                lClosed = True
-                Exit Sub
+            Else
+                MsgBox(ex.Message, MsgBoxStyle.Critical, "System Data File Access")
             End If
+
+            ' lClosed is set only where vDb is closed: here, after the failed exclusive open
+            ' left vDb on the connection closed above, and again at the end of the run.
+            lClosed = True
+            Cursor.Current = Cursors.Default
+            btnIndex.Enabled = True
+            btnExit.Enabled = True
+            Exit Sub
 
         End Try
 
@@ -980,7 +985,7 @@ Partial Public Class ReIndex
                 tTable.Post()
                 tTable.Close()
 
-                UpDateIndDate("GLCODE")
+                UpDateIndDate("GCODE")
                 PBar.PerformStep()
             End If
 
@@ -2040,7 +2045,7 @@ Partial Public Class ReIndex
                 lblMsg.Text = "Indexing Work Order Parts Index File 1"
                 lblMsg.Refresh()
 
-                IndexExists("WOLAB")
+                IndexExists("WOPART")
                 tTable.CreateIndex("WOPART_ORDERNUM", "ORDERNUM", False, False)
                 PBar.PerformStep()
                 lblMsg.Text = "Indexing Work Order Part Index File 2"
