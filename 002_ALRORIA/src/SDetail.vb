@@ -131,7 +131,9 @@ Public Class SDetail
     End Function
 
     Private Sub dpStart_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles dpStart.ValueChanged
+        Dim tOD As TimeSpan = tpStart.Value.TimeOfDay
         tpStart.MinDate = dpStart.Value.Date
+        tpStart.Value = dpStart.Value.Date.Add(tOD)
         Dim sP As DateTime = dpStart.Value.Date.Add(tpStart.Value.TimeOfDay)
         Dim eP As DateTime = dpEnd.Value.Date.Add(tpEnd.Value.TimeOfDay)
 
