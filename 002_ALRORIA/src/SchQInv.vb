@@ -49,9 +49,8 @@ Partial Public Class SchQInv
 
         nInvoiceNum = C1NSchInv.Value
         nOrderNum = C1NSchWO.Value
-        ' Negative entries pass this check but neither lookup runs for them, so OK is returned
-        ' with SysVar.iInvoiceNum as set in Load.
-        If nInvoiceNum = 0 And nOrderNum = 0 Then
+        ' Zero or negative entries in both fields stop here, since neither lookup runs for them.
+        If nInvoiceNum <= 0 And nOrderNum <= 0 Then
             MsgBox("Please Enter Invoice or Work Order Number to search Invoice by.", MsgBoxStyle.Critical, "Search Invoice")
             Exit Sub
         End If
