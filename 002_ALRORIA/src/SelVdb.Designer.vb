@@ -165,7 +165,7 @@ Partial Class SelVdb
         Me.ChkSample.BackColor = System.Drawing.Color.Transparent
         Me.ChkSample.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.ChkSample.ForeColor = System.Drawing.Color.Azure
-        Me.CNetHelpProvider.SetHelpKeyword(Me.ChkSample, "GenInv_Form_SelVdb.htm#SelVdb_ChkNew")
+        Me.CNetHelpProvider.SetHelpKeyword(Me.ChkSample, "Invoicing_Form_SelVdb.htm#SelVdb_ChkSample")
         Me.CNetHelpProvider.SetHelpNavigator(Me.ChkSample, System.Windows.Forms.HelpNavigator.Topic)
         Me.ChkSample.Location = New System.Drawing.Point(196, 157)
         Me.ChkSample.Name = "ChkSample"
