@@ -18,6 +18,10 @@ Public Class SelVdb
     ''' The stored SYSUpdate read during the upgrade, set to 118 once an upgrade goes ahead.
     ''' </summary>
     Private nUpDate As Int64
+    ''' <summary>
+    ''' The stored SYSUpdate as first read during the upgrade, before any stamp is changed.
+    ''' </summary>
+    Private nOldStamp As Int64
 
     Sub New()
         InitializeComponent()
@@ -420,6 +424,7 @@ Public Class SelVdb
             ' Kept in a field because UpdateSysValDefaults runs later, against the new file, and
             ' branches on it.
             nUpDate = DBFOpen.GetInt64Data(vTable, "SYSUpdate")
+            nOldStamp = nUpDate
             ' SYSUpdate 118 marks a file that has already been upgraded. The leftover BLANK.VDB5
             ' is deleted and False is returned, so the caller skips the import. For any other
             ' value, nUpDate is forced to 118, which makes UpdateSysValDefaults run its 118 block
@@ -471,23 +476,28 @@ Public Class SelVdb
                     Status = Nothing
                     Return False
                 End If
-
+                Cursor.Current = Cursors.Default
+                Status.Dispose()
+                Throw
             End Try
             ' Regular indexes are dropped only on the three tables whose ids are renumbered in
             ' UpdateSysValDefaults.
-            DropAllIndexes(vDb)
-            vDb.ClearXmlTransferList()
-            ' Only slots 1 to 64 are used. LoadDBFileList must have filled them first, or ToString
-            ' fails on an empty slot.
-            For nCntr = 1 To 64
-                vDb.AddToXmlTransferList(aFile(nCntr).ToString)
-            Next
-            vDb.ExportXml(SysVar.iDataFilePath.ToString & cFile.ToString, VistaDB.DDA.VistaDBXmlWriteMode.All)
-            vDb.Close()
-            vDb.Dispose()
-            Status.Dispose()
-            Status = Nothing
-            Cursor.Current = Cursors.Default
+            Try
+                DropAllIndexes(vDb)
+                vDb.ClearXmlTransferList()
+                ' Only slots 1 to 64 are used. LoadDBFileList must have filled them first, or ToString
+                ' fails on an empty slot.
+                For nCntr = 1 To 64
+                    vDb.AddToXmlTransferList(aFile(nCntr).ToString)
+                Next
+                vDb.ExportXml(SysVar.iDataFilePath.ToString & cFile.ToString, VistaDB.DDA.VistaDBXmlWriteMode.All)
+            Finally
+                vDb.Close()
+                vDb.Dispose()
+                Status.Dispose()
+                Status = Nothing
+                Cursor.Current = Cursors.Default
+            End Try
         Catch oExcept As VistaDB.Diagnostic.VistaDBException
             nValid = False
             MsgBox("CANNOT Open Database. Database locked by Another User. " & oExcept.Message, MsgBoxStyle.OkOnly + MsgBoxStyle.Critical, "System Data File Access")
@@ -537,6 +547,12 @@ Public Class SelVdb
             vDb.Close()
         Catch oExcept As VistaDB.Diagnostic.VistaDBException
             MsgBox("CANNOT Open Database. Database locked by Another User." & oExcept.Message, MsgBoxStyle.OkOnly + MsgBoxStyle.Critical, "System Data File Access")
+            ' The data file stays as it is; the template copy goes, so the next try can copy it again.
+            If vDb IsNot Nothing Then vDb.Close()
+            IO.File.Delete(SysVar.iDataFilePath.ToString.Trim & "BLANK.VDB5")
+            Status.Dispose()
+            Cursor.Current = Cursors.Default
+            Exit Sub
         End Try
         vDb = Nothing
         cFile = Nothing
@@ -604,7 +620,7 @@ Public Class SelVdb
             vSysValue.Post()
         End If
         vSysValue.First()
-        If DBFOpen.GetInt64Data(vSysValue, "SYSUpdate") = 114 Then
+        If DBFOpen.GetInt64Data(vSysValue, "SYSUpdate") = 114 Or nOldStamp = 114 Then
             If DBFOpen.LockRecord(vSysValue, "Systems File Record") Then
                 vSysValue.PutBoolean("ShowDollarsWO", True)
                 vSysValue.Post()
