@@ -32,11 +32,11 @@ Public Class TaxDefault
         ' path writes that same date when the box is left empty, so a cleared date comes back as
         ' 1980-01-01 and null is never written from this form.
         If SysVar.TSysValueTable.Get("GstDate").IsNull Then
-            C1DGstDate.Value = CDate("JANUARY 1, 1980")
+            C1DGstDate.Value = New DateTime(1980, 1, 1)
         Else : C1DGstDate.Value = SysVar.TSysValueTable.Get("GstDate").Value
         End If
         If SysVar.TSysValueTable.Get("PstDate").IsNull Then
-            C1DPstDate.Value = CDate("JANUARY 1, 1980")
+            C1DPstDate.Value = New DateTime(1980, 1, 1)
         Else : C1DPstDate.Value = SysVar.TSysValueTable.Get("PstDate").Value
         End If
         C1NOldPstRate.Value = DBFOpen.GetDoubleData(SysVar.TSysValueTable, "OldPstRate")
@@ -133,8 +133,8 @@ Public Class TaxDefault
 
 #Region "btnSave_Click ( )"
     Private Sub btnSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSave.Click
-        ' The row is positioned before locking. If LockRecord returns False, nothing is written,
-        ' but LoadDefaults and Close below still run, so the form closes without saving.
+        ' The row is positioned before locking. If LockRecord returns False, nothing is written
+        ' and the form stays open with the edits in place.
         SysVar.TSysValueTable.First()
         If DBFOpen.LockRecord(SysVar.TSysValueTable, "System Tax Defaults Record") = True Then
             SysVar.TSysValueTable.PutDouble("GstRate", CDbl(C1NGstRate.Value))
@@ -160,20 +160,22 @@ Public Class TaxDefault
             ' stored as January 1, 1980, matching what LoadSysRec shows for a null field.
             If Not C1DGstDate.ValueIsDbNull Then
                 SysVar.TSysValueTable.PutDateTime("GstDate", CDate(C1DGstDate.Value))
-            Else : SysVar.TSysValueTable.PutDateTime("GstDate", CDate("JANUARY 1, 1980"))
+            Else : SysVar.TSysValueTable.PutDateTime("GstDate", New DateTime(1980, 1, 1))
             End If
             If Not C1DPstDate.ValueIsDbNull Then
                 SysVar.TSysValueTable.PutDateTime("PstDate", CDate(C1DPstDate.Value))
-            Else : SysVar.TSysValueTable.PutDateTime("PstDate", CDate("JANUARY 1, 1980"))
+            Else : SysVar.TSysValueTable.PutDateTime("PstDate", New DateTime(1980, 1, 1))
             End If
             ' Post comes before Unlock so the changes are written while the row is still held.
             ' Unlock uses the id of the current row, which is the first row.
             SysVar.TSysValueTable.Post()
             SysVar.TSysValueTable.Unlock(SysVar.TSysValueTable.CurrentRow.RowId)
 
+        Else
+            Exit Sub
         End If
 
-        ' This runs whether or not the lock was taken.
+        ' This runs only when the lock was taken and the row was written.
         LoadDefaults()
 
 
