@@ -43,6 +43,10 @@ Public Class UpdateStru
             ' Only error 117 is treated as the file being in use.
             If ex.ErrorId = 117 Then
                 SysVar.iFileAccess = False
+            Else
+                MsgBox(ex.Message, MsgBoxStyle.Critical, "System Data file upgrade")
+                Me.DialogResult = Windows.Forms.DialogResult.No
+                Exit Sub
             End If
         End Try
 
@@ -115,18 +119,6 @@ Public Class UpdateStru
         tSysValue.Dispose()
         tSysValue = Nothing
 
-        Dim SysValueTable As IVistaDBTable
-        SysValueTable = vDb.OpenTable("SYSVALUE", True, False)
-        SysValueTable.First()
-        ' SYSUPDATE is stamped before the INVOICE and new-table changes below. A failure after
-        ' this Post leaves the stored number at 1, and those changes are not retried.
-        SysValueTable.PutInt64("SYSUPDATE", 1)
-        SysValueTable.PutInt64("INSDETID", 1)
-        SysValueTable.Post()
-        ' Moves the loop on so UpdateNumber1 runs next.
-        nUpdate = 1
-        SysValueTable.Close()
-
         Dim tInvoice As IVistaDBTableSchema
         tInvoice = vDb.TableSchema("INVOICE")
         tInvoice.AddColumn("INCPST", VistaDBType.Money)
@@ -162,7 +154,7 @@ Public Class UpdateStru
         tInspect.DefineIndex("UNITNO", "UNITNO;CUST_ID", False, False)
         ' CreateTable returns an open table; it is closed at once because only the structure is
         ' needed.
-        vDb.CreateTable(tInspect, True, False).Close()
+        If Not vDb.ContainsTable("INSPECT") Then vDb.CreateTable(tInspect, True, False).Close()
         tInspect.Dispose()
         tInspect = Nothing
 
@@ -188,7 +180,7 @@ Public Class UpdateStru
         ' Keys are separated by ';', and DESC sorts INSID from highest to lowest within each
         ' INSTYPE.
         tInsDet.DefineIndex("INSTYPE", "INSTYPE;DESC(INSID)", False, False)
-        vDb.CreateTable(tInsDet, True, False).Close()
+        If Not vDb.ContainsTable("INSDET") Then vDb.CreateTable(tInsDet, True, False).Close()
         tInsDet.Dispose()
         tInsDet = Nothing
 
@@ -197,9 +189,21 @@ Public Class UpdateStru
         tIns = vDb.NewTable("INSTAB")
         tIns.AddColumn("DETDATA", VistaDBType.Char, 50, R)
         tIns.DefineIndex("DETDATA", "DETDATA", False, False)
-        vDb.CreateTable(tIns, True, False).Close()
+        If Not vDb.ContainsTable("INSTAB") Then vDb.CreateTable(tIns, True, False).Close()
         tIns.Dispose()
         tIns = Nothing
+
+        Dim SysValueTable As IVistaDBTable
+        SysValueTable = vDb.OpenTable("SYSVALUE", True, False)
+        SysValueTable.First()
+        ' SYSUPDATE is stamped only after the INVOICE and new-table changes above, so a failed step
+        ' runs again in full; tables already made are skipped.
+        SysValueTable.PutInt64("SYSUPDATE", 1)
+        SysValueTable.PutInt64("INSDETID", 1)
+        SysValueTable.Post()
+        ' Moves the loop on so UpdateNumber1 runs next.
+        nUpdate = 1
+        SysValueTable.Close()
     End Sub
     Private Sub UpdateNumber1()
         '
@@ -207,15 +211,6 @@ Public Class UpdateStru
         '
         Dim R As Integer
         R = 1250
-
-        Dim SysValueTable As IVistaDBTable
-        SysValueTable = vDb.OpenTable("SYSVALUE", True, False)
-        SysValueTable.First()
-        ' As in UpdateNumber0, the number is stored before the columns below are added.
-        SysValueTable.PutInt64("SYSUPDATE", 2)
-        SysValueTable.Post()
-        nUpdate = 2
-        SysValueTable.Close()
 
         Dim Inspect As IVistaDBTableSchema
         Inspect = vDb.TableSchema("INSPECT")
@@ -230,6 +225,15 @@ Public Class UpdateStru
         vDb.AlterTable("INSDET", Insdet)
         Insdet.Dispose()
         Insdet = Nothing
+
+        Dim SysValueTable As IVistaDBTable
+        SysValueTable = vDb.OpenTable("SYSVALUE", True, False)
+        SysValueTable.First()
+        ' As in UpdateNumber0, the number is stored after the columns above are added.
+        SysValueTable.PutInt64("SYSUPDATE", 2)
+        SysValueTable.Post()
+        nUpdate = 2
+        SysValueTable.Close()
         R = 0
     End Sub
 End Class
