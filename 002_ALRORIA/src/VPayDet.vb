@@ -47,12 +47,12 @@ Public Class VPayDet
 
     Private Sub OpenDatabases()
 
-        Dim ADORepTrans As VistaDB.Provider.VistaDBDataAdapter
+        Dim ADORepTrans As VistaDB.Provider.VistaDBDataAdapter = Nothing
         Dim bConFail As Boolean = True
         Dim tdsTrans As New DataSet
 
-        ' Repeats until a fill succeeds; each failure shows the error and tries again, so Load
-        ' does not return while the query keeps failing.
+        ' Repeats until a fill succeeds; each failure shows the error and lets the user retry or
+        ' cancel, and cancelling leaves the grid unbound.
         Do While bConFail
 
             Try
@@ -69,10 +69,17 @@ Public Class VPayDet
                 DbGPayDet.SetDataBinding(tdsTrans, "TRANS", True)
 
                 bConFail = False
-                ADORepTrans.Dispose()
 
             Catch excpt As Exception
-                MsgBox(excpt.Message, MsgBoxStyle.Critical, "Invoice Receipts Database Connection - SQL Error")
+                If MsgBox(excpt.Message, MsgBoxStyle.Critical Or MsgBoxStyle.RetryCancel, "Invoice Receipts Database Connection - SQL Error") = MsgBoxResult.Cancel Then
+                    bConFail = False
+                End If
+            Finally
+                If ADORepTrans IsNot Nothing Then
+                    If ADORepTrans.SelectCommand IsNot Nothing Then ADORepTrans.SelectCommand.Dispose()
+                    ADORepTrans.Dispose()
+                    ADORepTrans = Nothing
+                End If
             End Try
 
         Loop
