@@ -50,8 +50,8 @@ Public Class WODefault
     ' *************************************************************
     Private Sub WODefault_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Me.KeyPress
         ' KeyPreview sends keys here first, so Enter moves to the next field instead of reaching
-        ' the control.
-        If e.KeyChar = Microsoft.VisualBasic.ChrW(Keys.Enter) Then
+        ' the control, except in the legal text, where it starts a new line.
+        If e.KeyChar = Microsoft.VisualBasic.ChrW(Keys.Enter) AndAlso Not txtLegalWo.Focused Then
             e.Handled = True
             SendKeys.Send("{Tab}")
         End If
@@ -73,15 +73,15 @@ Public Class WODefault
 
         ' Locking and the Put calls act on the current row, so move to the defaults record first.
         SysVar.TSysValueTable.First()
-        ' Values are written only while the lock is held; if it fails, the form still closes
-        ' without saving.
+        ' Values are written only while the lock is held; if it fails, the form stays open with
+        ' the edits.
         If LockRecord(SysVar.TSysValueTable, "Work Order Defaults Record") Then
             Call SysVar.TSysValueTable.PutInt64("OrderNum", C1NOrderNum.Value)
             Call SysVar.TSysValueTable.PutString("LegalWo", txtLegalWo.Text.ToString)
             SysVar.TSysValueTable.Post()
             SysVar.TSysValueTable.Unlock(SysVar.TSysValueTable.CurrentRow.RowId)
+            Me.Close()
         End If
-        Me.Close()
 
     End Sub
 #End Region 'Button Press Event
@@ -89,19 +89,19 @@ Public Class WODefault
 #Region "C1Numeric Edit Validating"
     ''' <summary>
     ''' A zero or blank entry becomes the highest order number on file plus one. A positive number
-    ''' already on file is replaced the same way unless it is the highest one. For example, with
-    ''' 1042 on file and 1050 the highest, 1042 becomes 1051.
+    ''' already on file is replaced the same way. For example, with 1042 on file and 1050 the
+    ''' highest, 1042 becomes 1051.
     ''' </summary>
     Private Sub C1NOrderNum_Validating(sender As Object, e As System.ComponentModel.CancelEventArgs) Handles C1NOrderNum.Validating
         Dim lngWOOrderNum As Long
-        lngWOOrderNum = CInt(C1NOrderNum.Value)
+        lngWOOrderNum = If(C1NOrderNum.Value Is Nothing OrElse Convert.IsDBNull(C1NOrderNum.Value), 0L, CLng(C1NOrderNum.Value))
         If lngWOOrderNum > 0 Then
             If SysVar.TWOrderTable.Find("ORDERNUM:" & lngWOOrderNum, "WORDER_ORDERNUM", False, False) Then
                 ' The active index is set before Last so that Last lands on the highest order
                 ' number.
                 SysVar.TWOrderTable.ActiveIndex = "WORDER_ORDERNUM"
                 SysVar.TWOrderTable.Last()
-                If lngWOOrderNum <> GetInt64Data(SysVar.TWOrderTable, "OrderNum") Then
+                If lngWOOrderNum <= GetInt64Data(SysVar.TWOrderTable, "OrderNum") Then
                     MsgBox("Work Order Number Already on File. Resetting to Last Work Order Number on File.", MsgBoxStyle.Critical, "Set Next Work Order Number")
                     SysVar.TWOrderTable.ActiveIndex = "WORDER_ORDERNUM"
                     SysVar.TWOrderTable.Last()
