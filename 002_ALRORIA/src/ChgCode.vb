@@ -144,37 +144,44 @@ Public Class ChgCode
 
     ''' <summary>
     ''' Swaps the padded FROM code for the padded TO code in every listed column, on one write
-    ''' connection; a table with no such rows is left as it is.
+    ''' connection in one transaction; a table with no such rows is left as it is.
     ''' </summary>
     Private Sub ChangeCode(ByVal cFrom As String, ByVal cTo As String)
-        Dim iconn As VistaDBConnection
+        Dim iconn As VistaDBConnection = Nothing
         Dim iCmd As VistaDBCommand
         Dim a() As String
+        Dim lDone As Boolean = False
         lblMsg.Visible = True
         lblMsg.Text = "Processing " & cWhat & " and all Linked Records...."
         lblMsg.Refresh()
-        Cursor.Current = Cursors.Hand
+        Cursor.Current = Cursors.WaitCursor
         btnMerge.Enabled = False : btnExit.Enabled = False : txtFrom.Enabled = False : txtTo.Enabled = False
         Try
             iconn = New VistaDBConnection
             iconn.ConnectionString = DBFOpen.ConStr("W")
             iconn.Open()
+            Dim iTrans As VistaDBTransaction = iconn.BeginTransaction()
             BeforeChange(cFrom, cTo, iconn)
             For Each cCol As String In aCols
                 a = cCol.Split("."c)
                 iCmd = New VistaDBCommand("UPDATE " & a(0) & " SET " & a(1) & " = @ToCode WHERE " & a(1) & " = @FromCode", iconn)
+                iCmd.Transaction = iTrans
                 iCmd.Parameters.AddWithValue("@ToCode", cTo)
                 iCmd.Parameters.AddWithValue("@FromCode", cFrom)
                 iCmd.ExecuteNonQuery()
                 iCmd.Dispose()
             Next
+            iTrans.Commit()
             iconn.Close()
             iconn.Dispose()
             AfterChange(cFrom, cTo)
+            lDone = True
         Catch ex As Exception
+            ' Closing the connection rolls back whatever was not committed.
+            If iconn IsNot Nothing Then iconn.Dispose()
             MsgBox(ex.Message, MsgBoxStyle.Critical, cWhat & " Database Connection - SQL Error")
         End Try
-        MsgBox(Text & " Complete", MsgBoxStyle.OkOnly, Text)
+        If lDone Then MsgBox(Text & " Complete", MsgBoxStyle.OkOnly, Text)
         btnMerge.Enabled = True : btnExit.Enabled = True : txtFrom.Enabled = True : txtTo.Enabled = True
         lblMsg.Visible = False
         lblFrom.ResetText() : lblTo.ResetText()
