@@ -122,8 +122,8 @@ Public Class SysDefault
             SysVar.TSysValueTable.Post()
             SysVar.TSysValueTable.Unlock(SysVar.TSysValueTable.CurrentRow.RowId)
             SysFunc.LoadDefaults()
+            Me.Close()
         End If
-        Me.Close()
     End Sub
 
     ''' <summary>
