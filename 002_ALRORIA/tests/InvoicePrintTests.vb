@@ -58,6 +58,31 @@ Public Class InvoicePrintTests
         Assert.All(aWords, Sub(w) Assert.True(page.Contains(w.Value), w.Key))
     End Sub
 
+    ''' <summary>The invoice print screen previews an invoice with every copy box cleared: no copy, no fault.</summary>
+    <Fact>
+    Public Sub AnInvoiceWithNoCopyCheckedIsPreviewed()
+        Dim cShown As String = Nothing
+        Ui.Run(Sub()
+                   Dim m As FrmMain = Ui.StartOn("SAMPLE.VDB5")
+                   InvoiceTests.OnNewInvoice(m, "ACME", Sub(f)
+                                                            InvoiceTests.AnswerPast(Of PrInvoice)(Sub(p)
+                                                                                                      p.ChkCustomer.Checked = False
+                                                                                                      p.ChkOffice.Checked = False
+                                                                                                      p.ChkAccounting.Checked = False
+                                                                                                      Ui.Answer(Of PreviewNew)(Sub(v)
+                                                                                                                                   cShown = v.Text
+                                                                                                                                   v.btnExit.PerformClick()
+                                                                                                                               End Sub)
+                                                                                                      p.btnPreview.PerformClick()
+                                                                                                      p.BtnExit.PerformClick()
+                                                                                                  End Sub)
+                                                            f.mnuInvPrintInvoice.PerformClick()
+                                                        End Sub)
+                   Ui.ExitProgram(m)
+               End Sub)
+        Assert.Equal("Print Invoice", cShown)
+    End Sub
+
     ''' <summary>
     ''' Address on Envelope prints the Size 10 envelope as its layout places it (issue 29): the shop's name top
     ''' left at 1500 twips in, the customer's name, contact and city at 6000 twips in, 3000 down, inside the page.

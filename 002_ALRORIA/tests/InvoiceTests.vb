@@ -150,7 +150,7 @@ Public Class InvoiceTests
     Public Sub NotesAreEnteredAndDeleted()
         Ui.Run(Sub()
                    Dim m As FrmMain = Ui.StartOn("SAMPLE.VDB5")
-                   Dim nInv As Long, cSaved As String = Nothing
+                   Dim nInv As Long, cSaved As String = Nothing, cDeleted As String = Nothing
                    OnNewInvoice(m, "", Sub(f)
                                            nInv = CLng(f.lblInvoice.Text)
                                            Ui.Answer(Of InvNote)(Sub(n)
@@ -161,8 +161,21 @@ Public Class InvoiceTests
                                            cSaved = Value("SELECT NOTES FROM INVNOTE WHERE INVOICE = " & nInv)
                                            Ui.AnswerBox("Yes")
                                            f.mnuInvNotesDeleteNotes.PerformClick()
+                                           cDeleted = Value("SELECT NOTES FROM INVNOTE WHERE INVOICE = " & nInv)
+                                           ' A note whose text is erased and saved is deleted too.
+                                           Ui.Answer(Of InvNote)(Sub(n)
+                                                                     n.txtNotes.Text = "CALL CUSTOMER"
+                                                                     n.btnSave.PerformClick()
+                                                                 End Sub)
+                                           f.mnuInvNotesEnterEditNotes.PerformClick()
+                                           Ui.Answer(Of InvNote)(Sub(n)
+                                                                     n.txtNotes.Text = ""
+                                                                     n.btnSave.PerformClick()
+                                                                 End Sub)
+                                           f.mnuInvNotesEnterEditNotes.PerformClick()
                                        End Sub)
                    Assert.Equal("CHECK BRAKES AGAIN", cSaved)
+                   Assert.Null(cDeleted)
                    Assert.Null(Value("SELECT NOTES FROM INVNOTE WHERE INVOICE = " & nInv))
                    Ui.ExitProgram(m)
                End Sub)

@@ -186,6 +186,32 @@ Public Class ReceiptsTests
                    Ui.ExitProgram(m)
                End Sub)
     End Sub
+    ''' <summary>An apply amount changed on the payables payment screen gives the old amount back to the amount left to apply.</summary>
+    <Fact>
+    Public Sub AChangedPayablesApplyAmountLeavesTheRestToApply()
+        Ui.Run(Sub()
+                   Dim m As FrmMain = Ui.StartOn("SAMPLE.VDB5")
+                   SystemTests.Exec("INSERT INTO PAYABLE (PAYID, Vendor, InvoiceNum, InvDate, DueDate, ApCode, Amount, Total, Amt_Paid, OutSTand, Status) VALUES (1, 'PARTSRUS', 'A-1', '2024-03-01', '2024-03-01', 'PARTS', 105, 105, 0, 105, 'DUE')")
+                   Dim cTotals As String = Nothing
+                   Ui.Answer(Of APPay)(Sub(f)
+                                           f.txtVendor.Text = "PARTSRUS"
+                                           Assert.True(Leave(f.txtVendor))
+                                           f.C1NAmount.Value = 105.0
+                                           f.btnDistribute.PerformClick()
+                                           For Each cAmount As String In {"50", "40"}
+                                               f.DbGPay.CurrentCell = f.DbGPay.Rows(0).Cells(4)
+                                               f.DbGPay.BeginEdit(True)
+                                               f.DbGPay.EditingControl.Text = cAmount
+                                               f.DbGPay.EndEdit()
+                                           Next
+                                           cTotals = f.lblApply.Text & " " & f.lblApplied.Text
+                                           f.BtnExit.PerformClick()
+                                       End Sub)
+                   m.mnuPayablesPayments.PerformClick()
+                   Assert.Equal("$65.00 $40.00", cTotals)
+                   Ui.ExitProgram(m)
+               End Sub)
+    End Sub
     ''' <summary>Payables payments: a cheque for the amount applied to the vendor's invoices, ready to print.</summary>
     Friend Shared Sub PayByCheque(ByVal f As APPay, ByVal cVendor As String, ByVal nAmount As Double)
         f.txtVendor.Text = cVendor
@@ -387,6 +413,7 @@ Public Class ReceiptsTests
                    m.mnuReportsStatements.PerformClick()
                    Assert.Contains("DEBIT NOTE - Invoice #: " & nInv & " ", cText)
                    Assert.Contains("CREDIT NOTE - Invoice #: " & nInv & " ", cText)
+                   Assert.Matches("CREDIT NOTE - Invoice #: " & nInv & " [^\n]* \(\$4\.00\) ", cText)
                    PayAcme(m, nTotal + 6)
                    Assert.Equal({"Debit / Credit Note", "Debit Note - Invoice " & nInv, "Debit / Credit Note", "Credit Note - Invoice " & nInv, "Post Payment", "Print Receipt"}, Ui.Seen)
                    Assert.Equal(0.0, CDbl(Q("SELECT OUTSTAND FROM INVOICE").Rows(0)(0)), 2)

@@ -153,6 +153,21 @@ Public Class Reports14Tests
         Assert.Contains(cExpect, cText)
     End Sub
 
+    ''' <summary>The sales summary with taxes writes off only the unpaid share of a bad debt: with 40% paid, 60% of its labour.</summary>
+    <Fact>
+    Public Sub TheTaxSummaryWritesOffTheUnpaidShareOfABadDebt()
+        Dim cText As String = Nothing, nLabour As Double
+        Ui.Run(Sub()
+                   Dim m As FrmMain = Ui.StartOn("SAMPLE.VDB5")
+                   MakeInvoices(m, {"", "WALK IN JOE", "OIL", "CB"})
+                   SystemTests.Exec("UPDATE INVOICE SET AMT_PAID = TOTAL * 0.4")
+                   nLabour = CDbl(EditTable.SqlTable("SELECT LABOUR FROM INVOICE").Rows(0)(0))
+                   cText = Preview(m, "mnuReportsSalesSummaryTaxes", 0, "")
+                   Ui.ExitProgram(m)
+               End Sub)
+        Assert.Contains(Format(nLabour * 0.6, "($###,###,##0.00)"), cText)
+    End Sub
+
     ''' <summary>
     ''' The list reports whose columns are set wider in all than the page leaves them are previewed with their
     ''' tables narrowed to the page: nothing is drawn past the right margin (issue 21).

@@ -132,6 +132,24 @@ Public Class StartTests
     End Sub
 
     <Fact>
+    Public Sub ABackupIntoTheDataFolderItselfIsRefused()
+        Ui.Run(Sub()
+                   Dim m As FrmMain = Ui.StartOn("SAMPLE.VDB5")
+                   Dim nSize As Long = New IO.FileInfo(SysVar.iDataFilePath & SysVar.iDataFileName).Length
+                   Ui.Answer(Of Backup)(Sub(f)
+                                            f.txtPath.Text = SysVar.iDataFilePath
+                                            Ui.AnswerBox("OK")
+                                            f.btnBackup.PerformClick()
+                                            f.btnExit.PerformClick()
+                                        End Sub)
+                   m.mnuFileBackup.PerformClick()
+                   Assert.Equal({"Folder and File Name Validation"}, Ui.Seen)
+                   Assert.Equal(nSize, New IO.FileInfo(SysVar.iDataFilePath & SysVar.iDataFileName).Length)
+                   Ui.ExitProgram(m)
+               End Sub)
+    End Sub
+
+    <Fact>
     Public Sub TheMainMenuAndToolbarButtonsCanBeSeen()
         Ui.Run(Sub()
                    Dim m As FrmMain = Ui.StartOn("Repair.VDB5")

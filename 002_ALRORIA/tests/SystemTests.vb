@@ -119,11 +119,16 @@ Public Class SystemTests
                                              f.txtRetype.Text = "NEWPAS"
                                              Ui.AnswerBox("OK")
                                              f.btnLogin.PerformClick()
+                                             ' A blank new password does not wipe the stored one.
+                                             f.txtNewPassword.Text = ""
+                                             f.txtRetype.Text = ""
+                                             Ui.AnswerBox("OK")
+                                             f.btnLogin.PerformClick()
                                              f.btnExit.PerformClick()
                                          End Sub)
                    m.mnuSystemChangePassword.PerformClick()
                    Assert.Equal("ADMINSYS", Q("SELECT PASSWORD FROM PASSWD WHERE LOGINID = 'ADMINSYS'"))
-                   Assert.Equal({"User", "Change Password"}, Ui.Seen)
+                   Assert.Equal({"User", "Change Password", "Change Password"}, Ui.Seen)
                    Ui.ExitProgram(m)
                End Sub)
     End Sub
@@ -224,6 +229,30 @@ Public Class SystemTests
                                             End Sub)
                    m.mnuSystemSalesTax.PerformClick()
                    Assert.Equal({"HST Rate %:", "TIRE LEVY Rate %:", "Apply HST on TIRE LEVY"}, aCap)
+                   Ui.ExitProgram(m)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub SalesTaxEditsStayWhileAnotherUserHoldsTheRecord()
+        Ui.Run(Sub()
+                   Dim m As FrmMain = Ui.StartOn("SAMPLE.VDB5")
+                   Dim vDb = VistaDB.DDA.VistaDBEngine.Connections.OpenDDA().OpenDatabase(SysVar.iDataFilePath & SysVar.iDataFileName, VistaDB.VistaDBDatabaseOpenMode.NonexclusiveReadWrite, Nothing)
+                   Dim vOther = vDb.OpenTable("SYSVALUE", False, False)
+                   vOther.First()
+                   vOther.Lock(vOther.CurrentRow.RowId)
+                   Ui.Answer(Of TaxDefault)(Sub(f)
+                                                f.txtGstNo.Text = "R123"
+                                                Ui.AnswerBox("OK")
+                                                f.btnSave.PerformClick()
+                                                Assert.Equal(DialogResult.None, f.DialogResult)
+                                                vOther.Unlock(vOther.CurrentRow.RowId)
+                                                f.btnSave.PerformClick()
+                                            End Sub)
+                   m.mnuSystemSalesTax.PerformClick()
+                   vDb.Close()
+                   Assert.Equal({"Record lock failed"}, Ui.Seen)
+                   Assert.Equal("R123", Q("SELECT GSTNO FROM SYSVALUE"))
                    Ui.ExitProgram(m)
                End Sub)
     End Sub
@@ -443,6 +472,17 @@ Public Class SystemTests
                                        End Sub)
                    m.mnuPayablesPayments.PerformClick()
                    Assert.Equal(9220.0, nCheque)
+
+                   ' Saved again under the name the Save dialog proposes, the layout goes back to the file it came from.
+                   Ui.Answer(Of FrmDesign)(Sub(f)
+                                               f._c1rd.Report.Fields("CHEQUEDATE").Left = 9700
+                                               Ui.Answer(Function(d) d.Text = "Save Report Definition File", Sub(d) Ui.Press(d, "Save"))
+                                               Ui.AnswerBox("OK")
+                                               f.SaveFile()
+                                               f.Close()
+                                           End Sub)
+                   m.mnuSystemChequelayout.PerformClick()
+                   Assert.Contains("Name=""CHEQUEDATE"" Text=""CHEQUE DATE"" Left=""9700""", IO.File.ReadAllText(cFile.Replace("\", "/")))
                    Ui.ExitProgram(m)
                End Sub)
     End Sub
@@ -493,6 +533,10 @@ Public Class SystemTests
                    Exec("UPDATE PARTS SET PRICE = 49.95 WHERE PARTNO = 'OF-10'")
                    Exec("INSERT INTO WORDER (ORDERNUM, CUST_ID, TRUCKID, UNITNO) VALUES (7, 'ACME', 1, 'UNIT 1')")
                    Exec("INSERT INTO TRDOC (DOCID, DOCDESC, TRUCKID) VALUES (1, 'REGISTRATION', 1)")
+                   ' A part merged into itself is refused; it keeps its stock and stays on file.
+                   Change(Of MergePart)("AF-20", "AF-20", "txtFromPartNo", "txtToPartNo")
+                   m.mnuGlobalChangeMergePart.PerformClick()
+                   Assert.Equal("10", Q("SELECT QTY FROM PARTS WHERE PARTNO = 'AF-20'"))
                    Change(Of MergeCust)("BAKER", "DELTA", "txtFrom", "txtTo")
                    m.mnuGlobalChangeMergeCust.PerformClick()
                    Change(Of MergePart)("OF-10", "AF-20", "txtFromPartNo", "txtToPartNo")

@@ -358,6 +358,16 @@ Public Class TablesTests
                                                                              f.txtMessage.Text = "CALLED ABOUT THE ACCOUNT"
                                                                              Ui.AnswerBox("OK")
                                                                              f.btnSend.PerformClick()
+                                                                             ' An e-mail the server does not take is not kept as sent.
+                                                                             SysVar.TSysValueTable.First()
+                                                                             SysVar.TSysValueTable.PutString("EMailServer", "127.0.0.1")
+                                                                             SysVar.TSysValueTable.PutInt32("SmTpPort", 1)
+                                                                             SysVar.TSysValueTable.Post()
+                                                                             SysVar.iUserEmail = "shop@example.com"
+                                                                             f.CmbMsgType.Text = "E-MAIL"
+                                                                             Ui.AnswerBox("Yes")
+                                                                             Ui.AnswerBox("OK")
+                                                                             f.btnSend.PerformClick()
                                                                              f.CmbMsgType.Text = "NOTES"
                                                                              f.btnSend.PerformClick()
                                                                          End Sub)
@@ -368,7 +378,7 @@ Public Class TablesTests
                    Assert.Equal(1, nColl)
                    Assert.Equal("ACME", Value("SELECT CUST_ID FROM COLLET"))
                    Assert.Equal("pat@example.com", cEMail)
-                   Assert.Equal({"Send SMS Text"}, Ui.Seen)
+                   Assert.Equal({"Send SMS Text", "Send E-Mail to Customer", "ALRORIA"}, Ui.Seen)
                    Assert.Equal("NOTES", Value("SELECT MSGTYPE FROM CUSTMSG WHERE CUST_ID = 'ACME' AND MSGTEXT = 'CALLED ABOUT THE ACCOUNT'"))
                    Ui.ExitProgram(m)
                End Sub)
