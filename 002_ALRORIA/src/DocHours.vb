@@ -8,7 +8,7 @@ Public Class DocHours
     Public Sub New(ByVal nDoc As Long, ByVal cWhich As String)
         MyBase.New("Employee Hours", SysVar.TEmpHoursTable, "EMPHOURS_EHID", {"EHID:L:Entry No.", "EMPID:20:Employee Code", "HOURDATE:D:Date", "HOURS:M:Hours Worked", "TOTAL:M:Labour Cost"}, "SELECT EHID, EMPID, HOURDATE, HOURS, TOTAL FROM EMPHOURS WHERE " & If(cWhich.Trim.ToUpper = "WO", "ORDERNUM", "INVOICE") & " = @P ORDER BY HOURDATE, EMPID")
         SetParent(If(cWhich.Trim.ToUpper = "WO", "ORDERNUM", "INVOICE"), nDoc.ToString)
-        nRight = If(cWhich.Trim.ToUpper = "WO", 10, 6)
+        nRight = If(cWhich.Trim.ToUpper = "WO", SysVar.WORKORDER_MAINTENANCE, SysVar.INVOICE_MAINTENANCE)
         cTitle = If(cWhich.Trim.ToUpper = "WO", "Work Order ", "Invoice ") & nDoc & " Employee Hours"
     End Sub
 

@@ -178,7 +178,7 @@ Public Class FrmCollet
 
     Private Sub btnAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAdd.Click
 
-        If SysFunc.ScrAccess(5, "W") Then
+        If SysFunc.ScrAccess(SysVar.AR_MAINTENANCE, "W") Then
             BtnSet(True)
             lNewRec = True
 
@@ -208,7 +208,7 @@ Public Class FrmCollet
         If DbGColl.Bookmark < 0 Then
             Exit Sub
         End If
-        If Not SysFunc.ScrAccess(5, "W") Then
+        If Not SysFunc.ScrAccess(SysVar.AR_MAINTENANCE, "W") Then
             Exit Sub
         End If
 
@@ -263,7 +263,7 @@ Public Class FrmCollet
 
         nCollNum = Val(DbGColl(DbGColl.Bookmark, 4))
 
-        If SysFunc.ScrAccess(5, "W") Then
+        If SysFunc.ScrAccess(SysVar.AR_MAINTENANCE, "W") Then
             lNewRec = False
 
             LoadCollLetterRec()

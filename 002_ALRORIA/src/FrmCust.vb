@@ -7,7 +7,7 @@ Public Class FrmCust
 
     Public Sub New()
         MyBase.New("Customer", SysVar.TCustomerTable, "CUSTOMER_CUSTID", {"CUST_ID:20:Customer Code"}, "SELECT CUST_ID, COMPANY, CONTACT, PHONE, CITY, BALANCE, ACTIVE FROM CUSTOMER ORDER BY CUST_ID")
-        nRight = 4
+        nRight = SysVar.CUSTOMER_MAINTENANCE
         AddLink(SysVar.TInvoiceTable, "INVOICE_CUSTINV", "CUST_ID", "Invoice")
         AddButton("Ve&hicles", "Vehicles of the Customer Highlighted", AddressOf btnVehicles_Click)
         AddButton("Credit A&pp.", "Credit Application of the Customer Highlighted", AddressOf btnApp_Click)
@@ -41,11 +41,11 @@ Public Class FrmCust
     End Sub
 
     Private Sub btnVehicles_Click(ByVal sender As Object, ByVal e As System.EventArgs)
-        If CurKey() <> "" AndAlso SysFunc.ScrAccess(4, "WV") Then OpenForm(New FrmTruck(CurKey(), Not SysFunc.ScrAccess(4, "W")))
+        If CurKey() <> "" AndAlso SysFunc.ScrAccess(SysVar.CUSTOMER_MAINTENANCE, "WV") Then OpenForm(New FrmTruck(CurKey(), Not SysFunc.ScrAccess(SysVar.CUSTOMER_MAINTENANCE, "W")))
     End Sub
 
     Private Sub btnApp_Click(ByVal sender As Object, ByVal e As System.EventArgs)
-        If CurKey() <> "" AndAlso SysFunc.ScrAccess(4, "W") Then OpenForm(New CustApp(CurKey()))
+        If CurKey() <> "" AndAlso SysFunc.ScrAccess(SysVar.CUSTOMER_MAINTENANCE, "W") Then OpenForm(New CustApp(CurKey()))
     End Sub
 
     Private Sub btnCollet_Click(ByVal sender As Object, ByVal e As System.EventArgs)
@@ -53,7 +53,7 @@ Public Class FrmCust
     End Sub
 
     Private Sub btnCorrespond_Click(ByVal sender As Object, ByVal e As System.EventArgs)
-        If CurKey() <> "" AndAlso SysFunc.ScrAccess(4, "W") Then OpenForm(New FrmCorrespond(CurKey(), 0, "ADD"))
+        If CurKey() <> "" AndAlso SysFunc.ScrAccess(SysVar.CUSTOMER_MAINTENANCE, "W") Then OpenForm(New FrmCorrespond(CurKey(), 0, "ADD"))
     End Sub
 
     Private Sub btnEnv_Click(ByVal sender As Object, ByVal e As System.EventArgs)

@@ -171,7 +171,7 @@ Public Class FrmDecInvent
 
 
     Private Sub btnAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAdd.Click
-        If SysFunc.ScrAccess(11, "W") = True Then
+        If SysFunc.ScrAccess(SysVar.DECAL_MAINTENANCE, "W") = True Then
             Dim EditDialog As New EditDecal(" ", "ADD")
             BtnSet(False)
             ' Reloads with a blank search so the added record is in the grid before HighlightRec
@@ -194,7 +194,7 @@ Public Class FrmDecInvent
         Dim cDecal As String = ""
         ' A negative Bookmark means no row is selected, so nothing happens.
         If DbGDecals.Bookmark >= 0 Then
-            If SysFunc.ScrAccess(1, "W") = True Then
+            If SysFunc.ScrAccess(SysVar.INVOICE_SUPERVISOR, "W") = True Then
                 BtnSet(False)
                 If MsgBox("Delete Decal Selected?", MsgBoxStyle.YesNo, "Delete Decal Record") = vbYes Then
                     cDecal = DbGDecals(DbGDecals.Bookmark, 1).ToString.Trim.ToUpper
@@ -239,7 +239,7 @@ Public Class FrmDecInvent
         Dim cDecal As String = ""
         If DbGDecals.Bookmark >= 0 Then
             cDecal = DbGDecals(DbGDecals.Bookmark, 1).ToString
-            If SysFunc.ScrAccess(11, "W") = True Then
+            If SysFunc.ScrAccess(SysVar.DECAL_MAINTENANCE, "W") = True Then
                 Dim EditDialog As New EditDecal(cDecal.ToString, "EDIT")
                 BtnSet(False)
                 If EditDialog.ShowDialog(Me) = DialogResult.OK Then

@@ -118,7 +118,7 @@ Public Class FrmDecPurch
     End Sub
     '-- Add Button
     Private Sub btnAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAdd.Click
-        If SysFunc.ScrAccess(11, "W") Then
+        If SysFunc.ScrAccess(SysVar.DECAL_MAINTENANCE, "W") Then
             Dim EditOrder As New EditOrder(" ", True, "ADD")
             ' The buttons stay disabled until the dialog closes and the grid has been refreshed.
             BtnSet(False)
@@ -141,7 +141,7 @@ Public Class FrmDecPurch
         Dim lFound As Boolean = False
         Dim cKey, cOrder As String
         If DbGPurch.Bookmark >= 0 Then
-            If SysFunc.ScrAccess(1, "W") Then
+            If SysFunc.ScrAccess(SysVar.INVOICE_SUPERVISOR, "W") Then
                 BtnSet(False)
                 If MsgBox("Delete Decal Purchase Record Selected?", MsgBoxStyle.YesNo, "Delete Decal Purchase Record") = MsgBoxResult.Yes Then
                     ' Column 0 of the selected row is read as the order number.
@@ -201,7 +201,7 @@ Public Class FrmDecPurch
         Dim cOrdNo As String = ""
         If DbGPurch.Bookmark >= 0 Then
             cOrdNo = DbGPurch(DbGPurch.Bookmark, 0).ToString
-            If SysFunc.ScrAccess(11, "W") Then
+            If SysFunc.ScrAccess(SysVar.DECAL_MAINTENANCE, "W") Then
                 Dim EditOrder As New EditOrder(cOrdNo.ToString, False, "EDIT")
                 BtnSet(False)
                 If EditOrder.ShowDialog(Me) = System.Windows.Forms.DialogResult.OK Then

@@ -125,7 +125,7 @@ Public Class FrmEmployee
     End Sub
 
     Private Sub btnAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAdd.Click
-        If ScrAccess(2, "W") Then
+        If ScrAccess(SysVar.TABLEDATA_MAINTENANCE, "W") Then
             Dim FrEEdit As New EmpEdit(" ", True)
             BtnSet(False)
             If FrEEdit.ShowDialog(Me) = Windows.Forms.DialogResult.OK Then
@@ -149,7 +149,7 @@ Public Class FrmEmployee
         If DbGEmp.Bookmark < 0 Then
             lDel = False
         Else
-            If ScrAccess(1, "W") Then
+            If ScrAccess(SysVar.INVOICE_SUPERVISOR, "W") Then
                 Dim cCode As String
                 BtnSet(False)
                 If MsgBox("Delete Employee Record Selected?", MsgBoxStyle.YesNo, "Delete Employee Record") = MsgBoxResult.Yes Then
@@ -208,7 +208,7 @@ Public Class FrmEmployee
         If DbGEmp.Bookmark < 0 Then
         Else
             cCode = DbGEmp.Item(DbGEmp.Bookmark, 0).ToString
-            If ScrAccess(2, "W") Then
+            If ScrAccess(SysVar.TABLEDATA_MAINTENANCE, "W") Then
                 Dim FrEEdit2 As New EmpEdit(cCode.ToString, False)
                 BtnSet(False)
                 If FrEEdit2.ShowDialog(Me) = Windows.Forms.DialogResult.OK Then
@@ -231,7 +231,7 @@ Public Class FrmEmployee
         If DbGEmp.Bookmark < 0 Then
         Else
             cCode = DbGEmp.Item(DbGEmp.Bookmark, 0).ToString
-            If ScrAccess(2, "W") Then
+            If ScrAccess(SysVar.TABLEDATA_MAINTENANCE, "W") Then
                 Dim FrEmpNote As New EmpNote(cCode.ToString)
                 BtnSet(False)
                 FrEmpNote.ShowDialog(Me)
@@ -251,7 +251,7 @@ Public Class FrmEmployee
         If DbGEmp.Bookmark < 0 Then
         Else
             cCode = DbGEmp.Item(DbGEmp.Bookmark, 0).ToString
-            If ScrAccess(2, "W") Then
+            If ScrAccess(SysVar.TABLEDATA_MAINTENANCE, "W") Then
                 Dim FrprEmpNotes As New PrEmpNotes(cCode.ToString)
                 BtnSet(False)
                 FrprEmpNotes.ShowDialog(Me)
@@ -362,7 +362,7 @@ Public Class FrmEmployee
         If DbGEmp.Bookmark < 0 Then
         Else
             cCode = DbGEmp.Item(DbGEmp.Bookmark, 0).ToString
-            If ScrAccess(2, "W") Then
+            If ScrAccess(SysVar.TABLEDATA_MAINTENANCE, "W") Then
                 Dim FrvEmpHour As New VEmpHours(cCode.ToString)
                 BtnSet(False)
                 FrvEmpHour.ShowDialog(Me)
@@ -378,7 +378,7 @@ Public Class FrmEmployee
         If DbGEmp.Bookmark < 0 Then
         Else
             cCode = DbGEmp.Item(DbGEmp.Bookmark, 0).ToString
-            If ScrAccess(2, "W") Then
+            If ScrAccess(SysVar.TABLEDATA_MAINTENANCE, "W") Then
                 Dim FrvEmpTime As New EmpNH(cCode.ToString)
                 BtnSet(False)
                 FrvEmpTime.ShowDialog(Me)

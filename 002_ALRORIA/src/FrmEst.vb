@@ -148,7 +148,7 @@ Public Class FrmEst
         nCustNum = Me.lblCust_Id.Text.ToString.Trim
         ' With a blank customer code the customer editor is never opened.
         If nCustNum.ToString.Length > 0 Then
-            If ScrAccess(4, "W") Then
+            If ScrAccess(SysVar.CUSTOMER_MAINTENANCE, "W") Then
                 ' The estimate number is taken before the dialog so the same estimate can be found
                 ' and reloaded afterwards.
                 Dim nEstNum As Long = Val(Me.lblEstimate.Text.ToString)
@@ -167,7 +167,7 @@ Public Class FrmEst
     Private Sub mnuEditEstHeader_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuEditEstHeader.Click
         Dim iEstNum As Long = 0
         Dim cAction As String = "EDIT"
-        If ScrAccess(6, "W") Then
+        If ScrAccess(SysVar.INVOICE_MAINTENANCE, "W") Then
             iEstNum = Val(Me.lblEstimate.Text.ToString)
             Dim EstH As New EstHead(iEstNum, cAction.ToString)
             If EstH.ShowDialog(Me) = Windows.Forms.DialogResult.OK Then
@@ -184,7 +184,7 @@ Public Class FrmEst
     Private Sub mnuEditEstLabour_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuEditEstLabour.Click
         Dim iEstNum As Long = 0
         Dim cAction As String = "EDIT"
-        If ScrAccess(6, "W") Then
+        If ScrAccess(SysVar.INVOICE_MAINTENANCE, "W") Then
             iEstNum = Val(Me.lblEstimate.Text.ToString)
             Dim EstLb As New EstLab(iEstNum, cAction)
             If EstLb.ShowDialog(Me) = Windows.Forms.DialogResult.OK Then
@@ -199,7 +199,7 @@ Public Class FrmEst
     Private Sub mnuEditEstParts_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuEditEstParts.Click
         Dim iEstNum As Long = 0
         Dim cAction As String = "EDIT"
-        If ScrAccess(6, "W") Then
+        If ScrAccess(SysVar.INVOICE_MAINTENANCE, "W") Then
             iEstNum = Val(Me.lblEstimate.Text.ToString)
             Dim EstP As New EstPart(iEstNum, cAction.ToString)
             If EstP.ShowDialog(Me) = Windows.Forms.DialogResult.OK Then
@@ -234,7 +234,7 @@ Public Class FrmEst
         Call mnuEditEstLabour_Click(sender, e)
     End Sub
     Private Sub mnuNewEstimate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuNewEstimate.Click
-        If ScrAccess(6, "W") Then
+        If ScrAccess(SysVar.INVOICE_MAINTENANCE, "W") Then
             Dim EstNew As New EstHead(0, "ADD")
             If EstNew.ShowDialog(Me) = Windows.Forms.DialogResult.OK Then
                 ' The number of the estimate just added is read from iEstimateNum after the header
@@ -266,7 +266,7 @@ Public Class FrmEst
     End Sub
     Private Sub mnuPrintEstimate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuPrintEstimate.Click
         Dim iEstNum As Long = 0
-        If ScrAccess(6, "WV") = True Then
+        If ScrAccess(SysVar.INVOICE_MAINTENANCE, "WV") = True Then
             Cursor.Current = Cursors.WaitCursor
             iEstNum = Val(Me.lblEstimate.Text.ToString)
             Dim PrntEst As New PrEst(iEstNum)
@@ -278,7 +278,7 @@ Public Class FrmEst
     End Sub
     Private Sub mnuInvoiceEstimate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuInvoiceEstimate.Click
         Dim nEstNum As Long = 0
-        If ScrAccess(6, "WV") = True Then
+        If ScrAccess(SysVar.INVOICE_MAINTENANCE, "WV") = True Then
             Cursor.Current = Cursors.WaitCursor
             nEstNum = Val(Me.lblEstimate.Text.ToString)
             ' The estimate is re-found by the displayed number, and the rest of this handler runs

@@ -8,7 +8,7 @@ Public Class FrmInsTab
 
     Public Sub New()
         MyBase.New("Inspection Definition", SysVar.TInsTabTable, "INSTAB_LINENUM", {"LINENUM:L:Line No.", "DETDATA:50:Inspection Detail"}, "SELECT LINENUM, DETDATA FROM INSTAB ORDER BY LINENUM")
-        nRight = 11
+        nRight = SysVar.DECAL_MAINTENANCE
     End Sub
 
     Protected Overrides Function NewEditor(ByVal cKey As String, ByVal cMode As String) As EditTable

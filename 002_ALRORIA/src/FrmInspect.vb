@@ -8,7 +8,7 @@ Public Class FrmInspect
 
     Public Sub New()
         MyBase.New("Inspection", SysVar.TInspectTable, "INSPECT_INSID", {"INSID:L:Inspection No.", "INSTYPE:7:Inspection Type", "INSDATE:D:Inspection Date", "CUST_ID:20:Customer Code (F5)", "UNITNO:15:Unit No.", "PLATENO:15:Plate No.", "MILEAGE:M:Mileage", "KMMP:2:KM/MI", "EMPID:20:Mechanic (Employee Id)", "INSSTICKER:20:Inspection Sticker", "DECAL:15:Decal", "MVEXPIRY:D:Safety Expiry", "ROADTEST:20:Road Test", "NOTES:T:Notes"}, "SELECT INSID, INSDATE, CUST_ID, UNITNO, PLATENO, INSTYPE, DECAL, MVEXPIRY FROM INSPECT ORDER BY INSID DESC")
-        nRight = 11
+        nRight = SysVar.DECAL_MAINTENANCE
         AddButton("De&tails", "Enter the Inspection Details of the Inspection Highlighted", AddressOf btnDetail_Click)
         AddButton("&Print", "Print the Inspection Highlighted", AddressOf btnPrint_Click)
     End Sub
@@ -118,7 +118,7 @@ Public Class FrmInspect
         Public Sub New(ByVal nIns As Long)
             MyBase.New("Inspection Detail", SysVar.TInsDetTable, "INSDET_INSDETID", {"INSDETID:L:Detail Id", "LINENUM:L:Line No.", "DATATYPE:6:Type (HEADER/DETAIL)", "DETDATA:50:Description", "PASSED:10:Status", "LEFTNUM:12:Left", "RIGHTNUM:12:Right", "EXTRADATA:15:Extra Note"}, "SELECT INSDETID, LINENUM, DATATYPE, DETDATA, PASSED, LEFTNUM, RIGHTNUM, EXTRADATA FROM INSDET WHERE INSID = @P ORDER BY LINENUM")
             SetParent("INSID", nIns.ToString)
-            nRight = 11
+            nRight = SysVar.DECAL_MAINTENANCE
         End Sub
     End Class
 End Class

@@ -302,7 +302,7 @@ Partial Public Class FrmInv
 #Region " New / Edit / View "
 
     Private Sub mnuInvNew_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuInvNew.Click
-        If Not SysFunc.ScrAccess(6, "W") Then Exit Sub
+        If Not SysFunc.ScrAccess(SysVar.INVOICE_MAINTENANCE, "W") Then Exit Sub
         Dim Head As New InvHead(0, "ADD")
         If Head.ShowDialog(Me) = Windows.Forms.DialogResult.OK Then
             ReFindInv(SysVar.iInvoiceNum)
@@ -316,7 +316,7 @@ Partial Public Class FrmInv
     Private Sub OpenDetail(ByVal cForm As String, ByVal cMode As String)
         Dim nInv As Long = CurInv()
         If nInv <= 0 Then Exit Sub
-        If Not SysFunc.ScrAccess(6, IIf(cMode = "VIEW", "WV", "W")) Then Exit Sub
+        If Not SysFunc.ScrAccess(SysVar.INVOICE_MAINTENANCE, IIf(cMode = "VIEW", "WV", "W")) Then Exit Sub
         Dim f As Form = Nothing
         Select Case cForm
             Case "HEAD" : f = New InvHead(nInv, cMode)
@@ -378,7 +378,7 @@ Partial Public Class FrmInv
 
     Private Sub mnuInvNotesDeleteNotes_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuInvNotesDeleteNotes.Click
         Dim nInv As Long = CurInv()
-        If nInv <= 0 Or Not SysFunc.ScrAccess(6, "W") Then Exit Sub
+        If nInv <= 0 Or Not SysFunc.ScrAccess(SysVar.INVOICE_MAINTENANCE, "W") Then Exit Sub
         If Not SysVar.TInvNoteTable.Find("INVOICE:" & nInv, "INVNOTE_INVOICE", False, False) Then
             MsgBox("No Notes on file for this Invoice.", MsgBoxStyle.Information, "Delete Invoice Notes")
             Exit Sub
@@ -390,7 +390,7 @@ Partial Public Class FrmInv
     Private Sub mnuInvEditShopSupplies_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuInvEditShopSupplies.Click
         Dim nInv As Long = CurInv()
         If nInv <= 0 Or lblPosted.Text.ToUpper <> "OPEN" Then Exit Sub
-        If Not SysFunc.ScrAccess(6, "W") Then Exit Sub
+        If Not SysFunc.ScrAccess(SysVar.INVOICE_MAINTENANCE, "W") Then Exit Sub
         If Not SysVar.TInvoiceTable.Find("INVOICE:" & nInv, "INVOICE_INVOICE", False, False) Then Exit Sub
         Dim cAmt As String = InputBox("Enter Shop Supplies Amount (blank to calculate automatically):", "Shop Supplies", _
                                       CStr(DBFOpen.GetDoubleData(SysVar.TInvoiceTable, "Supplies")))
@@ -444,7 +444,7 @@ Partial Public Class FrmInv
             MsgBox("Invoice Displayed is not for an On-Account customer.", MsgBoxStyle.Information, "Customer")
             Exit Sub
         End If
-        If Not SysFunc.ScrAccess(4, IIf(cMode = "VIEW", "WV", "W")) Then Exit Sub
+        If Not SysFunc.ScrAccess(SysVar.CUSTOMER_MAINTENANCE, IIf(cMode = "VIEW", "WV", "W")) Then Exit Sub
         Dim nInv As Long = CurInv()
         Dim CustEd As New CustEdit(cCust, False, cMode)
         If CustEd.ShowDialog(Me) = Windows.Forms.DialogResult.OK Then ReFindInv(nInv)
@@ -457,7 +457,7 @@ Partial Public Class FrmInv
             MsgBox("Invoice Displayed was not created from a Work Order.", MsgBoxStyle.Information, "Work Order Detail")
             Exit Sub
         End If
-        If Not SysFunc.ScrAccess(10, "WV") Then Exit Sub
+        If Not SysFunc.ScrAccess(SysVar.WORKORDER_MAINTENANCE, "WV") Then Exit Sub
         Dim WO As New WODet(nOrd, "VIEW")
         WO.ShowDialog(Me)
         WO.Dispose()
@@ -510,7 +510,7 @@ Partial Public Class FrmInv
 
     Private Sub mnuInvStatusCloseDisplayedInvoice_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuInvStatusCloseDisplayedInvoice.Click
         Dim nInv As Long = CurInv()
-        If nInv <= 0 Or Not SysFunc.ScrAccess(6, "W") Then Exit Sub
+        If nInv <= 0 Or Not SysFunc.ScrAccess(SysVar.INVOICE_MAINTENANCE, "W") Then Exit Sub
         If Not SysVar.TInvoiceTable.Find("INVOICE:" & nInv, "INVOICE_INVOICE", False, False) Then Exit Sub
         If DBFOpen.GetStrData(SysVar.TInvoiceTable, "InvStat").ToString.Trim.ToUpper <> "OPEN" Or DBFOpen.GetBooleanData(SysVar.TInvoiceTable, "Void") Then
             MsgBox("Only an Open Invoice can be Closed and Posted.", MsgBoxStyle.Critical, "Close Invoice")
@@ -535,7 +535,7 @@ Partial Public Class FrmInv
 
     Private Sub mnuInvStatusReOpenClosedInvoice_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuInvStatusReOpenClosedInvoice.Click
         Dim nInv As Long = CurInv()
-        If nInv <= 0 Or Not SysFunc.ScrAccess(7, "W") Then Exit Sub
+        If nInv <= 0 Or Not SysFunc.ScrAccess(SysVar.INVOICE_REOPEN, "W") Then Exit Sub
         If Not SysVar.TInvoiceTable.Find("INVOICE:" & nInv, "INVOICE_INVOICE", False, False) Then Exit Sub
         If DBFOpen.GetStrData(SysVar.TInvoiceTable, "InvStat").ToString.Trim.ToUpper <> "CLOSED" Then
             MsgBox("Only a Closed Invoice can be Re-Opened.", MsgBoxStyle.Critical, "Re-Open Invoice")
@@ -567,7 +567,7 @@ Partial Public Class FrmInv
 
     Private Sub mnuInvStatusVOIDInvoiceDisplayed_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuInvStatusVOIDInvoiceDisplayed.Click
         Dim nInv As Long = CurInv()
-        If nInv <= 0 Or Not SysFunc.ScrAccess(1, "W") Then Exit Sub
+        If nInv <= 0 Or Not SysFunc.ScrAccess(SysVar.INVOICE_SUPERVISOR, "W") Then Exit Sub
         If Not SysVar.TInvoiceTable.Find("INVOICE:" & nInv, "INVOICE_INVOICE", False, False) Then Exit Sub
         If DBFOpen.GetBooleanData(SysVar.TInvoiceTable, "Void") Then Exit Sub
         If MsgBox("VOID Invoice Displayed?", MsgBoxStyle.YesNo, "VOID Invoice") = MsgBoxResult.No Then Exit Sub
@@ -587,7 +587,7 @@ Partial Public Class FrmInv
 
     Private Sub mnuInvStatusMarkRemoveInvoiseDisplayedAsBadDebt_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuInvStatusMarkRemoveInvoiseDisplayedAsBadDebt.Click
         Dim nInv As Long = CurInv()
-        If nInv <= 0 Or Not SysFunc.ScrAccess(5, "W") Then Exit Sub
+        If nInv <= 0 Or Not SysFunc.ScrAccess(SysVar.AR_MAINTENANCE, "W") Then Exit Sub
         Dim BD As New BadDebt(nInv)
         BD.ShowDialog(Me)
         BD.Dispose()
@@ -600,7 +600,7 @@ Partial Public Class FrmInv
 
     Private Sub mnuInvPrintInvoice_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuInvPrintInvoice.Click
         Dim nInv As Long = CurInv()
-        If nInv <= 0 Or Not SysFunc.ScrAccess(6, "WV") Then Exit Sub
+        If nInv <= 0 Or Not SysFunc.ScrAccess(SysVar.INVOICE_MAINTENANCE, "WV") Then Exit Sub
         Cursor.Current = Cursors.WaitCursor
         SysVar.TInvoiceTable.Find("INVOICE:" & nInv, "INVOICE_INVOICE", False, False)
         Dim PrInv As New PrInvoice(nInv, Nothing, "ONE", " ")
@@ -616,7 +616,7 @@ Partial Public Class FrmInv
             MsgBox("Invoice Displayed was not created from a Work Order.", MsgBoxStyle.Information, "Print Work Order")
             Exit Sub
         End If
-        If Not SysFunc.ScrAccess(6, "WV") Then Exit Sub
+        If Not SysFunc.ScrAccess(SysVar.INVOICE_MAINTENANCE, "WV") Then Exit Sub
         Dim PrW As New PrWO(nOrd, False)
         PrW.ShowDialog(Me)
         PrW.Dispose()
@@ -625,7 +625,7 @@ Partial Public Class FrmInv
 
     Private Sub mnuInvPrintAddressOnEnvelope_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuInvPrintAddressOnEnvelope.Click
         Dim nInv As Long = CurInv()
-        If nInv <= 0 Or Not SysFunc.ScrAccess(6, "WV") Then Exit Sub
+        If nInv <= 0 Or Not SysFunc.ScrAccess(SysVar.INVOICE_MAINTENANCE, "WV") Then Exit Sub
         Dim Env As New FrmEnv(lblCust_Id.Text.Trim, nInv, "CUSTOMER")
         Env.ShowDialog(Me)
         Env.Dispose()
@@ -637,7 +637,7 @@ Partial Public Class FrmInv
             MsgBox("Invoice Displayed is not for an On-Account customer.", MsgBoxStyle.Information, "Print Outstanding Invoices")
             Exit Sub
         End If
-        If Not SysFunc.ScrAccess(6, "WV") Then Exit Sub
+        If Not SysFunc.ScrAccess(SysVar.INVOICE_MAINTENANCE, "WV") Then Exit Sub
         Dim nInv As Long = CurInv()
         Dim PrRun As New PrCRunTot(lblCust_Id.Text.Trim)
         PrRun.ShowDialog(Me)
@@ -652,7 +652,7 @@ Partial Public Class FrmInv
     Private Sub mnuInvPaymentOnAccountReceipts_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuInvPaymentOnAccountReceipts.Click, _
             mnuInvPaymentOnAccountPaymentOnInvoice.Click, mnuInvPaymentCashCustomersPayment.Click, mnuInvDeductiblePayment.Click
         Dim nInv As Long = CurInv()
-        If nInv <= 0 Or Not SysFunc.ScrAccess(5, "W") Then Exit Sub
+        If nInv <= 0 Or Not SysFunc.ScrAccess(SysVar.AR_MAINTENANCE, "W") Then Exit Sub
         If lblPosted.Text.ToUpper <> "CLOSED" Then
             MsgBox("Close (Post) the Invoice before entering a Payment.", MsgBoxStyle.Critical, "Payment")
             Exit Sub
@@ -676,7 +676,7 @@ Partial Public Class FrmInv
     ''' </summary>
     Private Sub mnuInvPaymentOnAccountCCForm_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuInvPaymentOnAccountCCForm.Click
         Dim nInv As Long = CurInv()
-        If nInv <= 0 Or Not SysFunc.ScrAccess(6, "WV") Then Exit Sub
+        If nInv <= 0 Or Not SysFunc.ScrAccess(SysVar.INVOICE_MAINTENANCE, "WV") Then Exit Sub
         Dim Pdoc As New C1.C1Preview.C1PrintDocument
         Dim tbl As New C1.C1Preview.RenderTable(Pdoc)
         Dim cItems() As String = {"Customer:", lblCompany.Text.Trim, "Invoice #:", Str(nInv).Trim, "Amount:", lblTotal.Text.Trim, _
@@ -708,7 +708,7 @@ Partial Public Class FrmInv
     ''' </summary>
     Private Sub mnuInvPaymentOnAccountOverdueChargesApply_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuInvPaymentOnAccountOverdueChargesApply.Click
         Dim nInv As Long = CurInv()
-        If nInv <= 0 Or Not SysFunc.ScrAccess(5, "W") Then Exit Sub
+        If nInv <= 0 Or Not SysFunc.ScrAccess(SysVar.AR_MAINTENANCE, "W") Then Exit Sub
         If Not SysVar.TInvoiceTable.Find("INVOICE:" & nInv, "INVOICE_INVOICE", False, False) Then Exit Sub
         Dim nOut As Double = DBFOpen.GetDoubleData(SysVar.TInvoiceTable, "OutStand")
         If lblCust_Id.Text.Trim.Length = 0 Or lblPosted.Text.ToUpper <> "CLOSED" Or nOut <= 0.0 OrElse SysVar.TInvoiceTable.Get("DueDate").IsNull OrElse _
@@ -769,7 +769,7 @@ Partial Public Class FrmInv
 
     Private Sub mnuInvPaymentCashCustomersReversePayment_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuInvPaymentCashCustomersReversePayment.Click
         Dim nInv As Long = CurInv()
-        If nInv <= 0 Or Not SysFunc.ScrAccess(5, "W") Then Exit Sub
+        If nInv <= 0 Or Not SysFunc.ScrAccess(SysVar.AR_MAINTENANCE, "W") Then Exit Sub
         Dim Rev As New PayRev(lblCust_Id.Text.Trim)
         Rev.txtSchCustCode.ReadOnly = (lblCust_Id.Text.Trim.Length = 0)
         Rev.ShowDialog(Me)
@@ -779,7 +779,7 @@ Partial Public Class FrmInv
 
     Private Sub mnuInvPaymentAllTransactions_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuInvPaymentAllTransactions.Click
         Dim nInv As Long = CurInv()
-        If nInv <= 0 Or Not SysFunc.ScrAccess(5, "WV") Then Exit Sub
+        If nInv <= 0 Or Not SysFunc.ScrAccess(SysVar.AR_MAINTENANCE, "WV") Then Exit Sub
         Dim Tr As New InvSch(nInv, "TRANS")
         If Tr.ShowDialog(Me) = Windows.Forms.DialogResult.OK Then
             Dim VP As New VPayDet(Val(SysVar.iRetData))
@@ -808,7 +808,7 @@ Partial Public Class FrmInv
 #Region " Calls into other screens "
 
     Private Sub mnuInvPartPO_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuInvPartPO.Click
-        If Not SysFunc.ScrAccess(3, "W") Then Exit Sub
+        If Not SysFunc.ScrAccess(SysVar.PARTS_MAINTENANCE, "W") Then Exit Sub
         Dim PO As New FrmPO()
         PO.ShowDialog(Me)
         PO.Dispose()
@@ -817,7 +817,7 @@ Partial Public Class FrmInv
 
     Private Sub mnuInvSubLet_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuInvSubLet.Click
         Dim nInv As Long = CurInv()
-        If nInv <= 0 Or Not SysFunc.ScrAccess(6, "W") Then Exit Sub
+        If nInv <= 0 Or Not SysFunc.ScrAccess(SysVar.INVOICE_MAINTENANCE, "W") Then Exit Sub
         Dim SubL As New InvSubLet(nInv)
         SubL.ShowDialog(Me)
         SubL.Dispose()
@@ -826,7 +826,7 @@ Partial Public Class FrmInv
 
     Private Sub mnuInvHours_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuInvHours.Click
         Dim nInv As Long = CurInv()
-        If nInv <= 0 Or Not SysFunc.ScrAccess(6, "W") Then Exit Sub
+        If nInv <= 0 Or Not SysFunc.ScrAccess(SysVar.INVOICE_MAINTENANCE, "W") Then Exit Sub
         Dim Hrs As New DocHours(nInv, "INVOICE")
         Hrs.ShowDialog(Me)
         Hrs.Dispose()
@@ -834,7 +834,7 @@ Partial Public Class FrmInv
     End Sub
 
     Private Sub mnuInvAppointment_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuInvAppointment.Click
-        If Not SysFunc.ScrAccess(6, "W") Then Exit Sub
+        If Not SysFunc.ScrAccess(SysVar.INVOICE_MAINTENANCE, "W") Then Exit Sub
         Dim Sch As New FrmSched(lblCust_Id.Text.Trim, lblUnitNo.Text.Trim)
         Sch.ShowDialog(Me)
         Sch.Dispose()
@@ -843,7 +843,7 @@ Partial Public Class FrmInv
 
     Private Sub mnuInvViewVehicleInvoiceHistory_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuInvViewVehicleInvoiceHistory.Click
         Dim nInv As Long = CurInv()
-        If nInv <= 0 Or Not SysFunc.ScrAccess(6, "WV") Then Exit Sub
+        If nInv <= 0 Or Not SysFunc.ScrAccess(SysVar.INVOICE_MAINTENANCE, "WV") Then Exit Sub
         Dim Sch As New InvSch(nInv, "TRUCK")
         If Sch.ShowDialog(Me) = Windows.Forms.DialogResult.OK Then nInv = SysVar.iInvoiceNum
         Sch.Dispose()

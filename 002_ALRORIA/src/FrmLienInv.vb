@@ -11,7 +11,7 @@ Public Class FrmLienInv
     Public Sub New(ByVal nTruck As Long, ByVal cCust As String, ByVal nInv As Long)
         MyBase.New("Lien Holder", SysVar.TTrOwnTable, "TROWN_TROWNID", {"TROWNID:L:Lien Holder Id", "COMPANY:50:Company", "CONTACT:30:Contact", "PHONE:P:Phone", "FROMDATE:D:From Date", "TODATE:D:To Date", "AMOUNT:M:Amount"}, "SELECT TROWNID, COMPANY, CONTACT, PHONE, FROMDATE, TODATE, AMOUNT FROM TROWN WHERE TRUCKID = @P ORDER BY FROMDATE")
         SetParent("TRUCKID", nTruck.ToString)
-        nRight = 6
+        nRight = SysVar.INVOICE_MAINTENANCE
         cCustId = cCust.ToString.Trim
         nInvoice = nInv
         AddLink(SysVar.TInvoiceTable, "INVOICE_LEINID", "LEINID", "Invoice")
@@ -30,7 +30,7 @@ Public Class FrmLienInv
     End Sub
 
     Private Sub btnLink_Click(ByVal sender As Object, ByVal e As System.EventArgs)
-        If CurKey() = "" OrElse Not SysFunc.ScrAccess(6, "W") Then Exit Sub
+        If CurKey() = "" OrElse Not SysFunc.ScrAccess(SysVar.INVOICE_MAINTENANCE, "W") Then Exit Sub
         If Not SysVar.TInvoiceTable.Find("INVOICE:" & nInvoice, "INVOICE_INVOICE", False, False) OrElse Not DBFOpen.LockRecord(SysVar.TInvoiceTable, "Invoice Record") Then
             MsgBox("Invoice Record Locked by another.  Cannot Save record.", MsgBoxStyle.Critical, "Link Lien Holder to Invoice")
             Exit Sub

@@ -93,7 +93,7 @@ Partial Public Class FrmMain
         SetStatusBar()
         lArDueList = False
         DbGCust.Visible = False
-        If SysFunc.ScrAccess(5, "WV") Then
+        If SysFunc.ScrAccess(SysVar.AR_MAINTENANCE, "WV") Then
             LoadArList()
             DbGCust.Visible = True
             lArDueList = True
@@ -182,7 +182,7 @@ Partial Public Class FrmMain
     End Sub
 
     Private Sub DbGCust_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles DbGCust.DoubleClick
-        If DbGCust.Row < 0 Or Not SysFunc.ScrAccess(5, "W") Then Exit Sub
+        If DbGCust.Row < 0 Or Not SysFunc.ScrAccess(SysVar.AR_MAINTENANCE, "W") Then Exit Sub
         ShowForm(New PayInv(DbGCust.Columns("Cust_Id").Value.ToString))
     End Sub
 
@@ -242,7 +242,7 @@ Partial Public Class FrmMain
     End Sub
 
     Private Sub mnuFileReIndex_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuFileReIndex.Click, mnuFileBackup.Click
-        If Not SysFunc.ScrAccess(13, "W") Then Exit Sub
+        If Not SysFunc.ScrAccess(SysVar.SYSTEM_MAINTENANCE, "W") Then Exit Sub
         CloseFiles()
         ' Both open the file exclusively, so this process holds no connection meanwhile.
         If sender Is mnuFileReIndex Then
@@ -262,15 +262,15 @@ Partial Public Class FrmMain
 
     '------------------------------------------------------------------------------ Menus
     Private Sub mnuWorkOrder_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuWorkOrder.Click
-        If SysFunc.ScrAccess(10, "WV") Then ShowForm(New FrmWO(0))
+        If SysFunc.ScrAccess(SysVar.WORKORDER_MAINTENANCE, "WV") Then ShowForm(New FrmWO(0))
     End Sub
 
     Private Sub mnuInvoicing_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuInvoicing.Click
-        If SysFunc.ScrAccess(6, "WV") Then ShowForm(New FrmInv(0))
+        If SysFunc.ScrAccess(SysVar.INVOICE_MAINTENANCE, "WV") Then ShowForm(New FrmInv(0))
     End Sub
 
     Private Sub mnuPrintInvoice_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuPrintInvoice.Click
-        If Not SysFunc.ScrAccess(6, "WV") Then Exit Sub
+        If Not SysFunc.ScrAccess(SysVar.INVOICE_MAINTENANCE, "WV") Then Exit Sub
         Dim fSch As New SchQInv(0)
         If fSch.ShowDialog(Me) = DialogResult.OK Then
             ShowForm(New PrInvoice(SysVar.iInvoiceNum, Nothing, "ONE", " "))
@@ -279,27 +279,27 @@ Partial Public Class FrmMain
     End Sub
 
     Private Sub mnuEstimates_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuEstimates.Click
-        If SysFunc.ScrAccess(6, "WV") Then ShowForm(New FrmEst)
+        If SysFunc.ScrAccess(SysVar.INVOICE_MAINTENANCE, "WV") Then ShowForm(New FrmEst)
     End Sub
 
     Private Sub mnuAppointments_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuAppointments.Click, mnuSystemScheduler.Click
-        If SysFunc.ScrAccess(10, "W") Then ShowForm(New FrmSched)
+        If SysFunc.ScrAccess(SysVar.WORKORDER_MAINTENANCE, "W") Then ShowForm(New FrmSched)
     End Sub
 
     Private Sub mnuSystemSchedulerRemove_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuSystemSchedulerRemove.Click
-        If SysFunc.ScrAccess(1, "W") Then FrmSched.RemoveAppointments()
+        If SysFunc.ScrAccess(SysVar.INVOICE_SUPERVISOR, "W") Then FrmSched.RemoveAppointments()
     End Sub
 
     Private Sub mnuReminder_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuReminder.Click
-        If SysFunc.ScrAccess(4, "WV") Then ShowForm(New FrmReminder)
+        If SysFunc.ScrAccess(SysVar.CUSTOMER_MAINTENANCE, "WV") Then ShowForm(New FrmReminder)
     End Sub
 
     Private Sub mnuCustomer_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuCustomer.Click, mnuTablesCustomer.Click
-        If SysFunc.ScrAccess(4, "WV") Then ShowForm(New FrmCust)
+        If SysFunc.ScrAccess(SysVar.CUSTOMER_MAINTENANCE, "WV") Then ShowForm(New FrmCust)
     End Sub
 
     Private Sub mnuParts_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuPartsInventory.Click, mnuTablesPartsInventory.Click, mnuPartsCategory.Click
-        If Not SysFunc.ScrAccess(3, "WV") Then Exit Sub
+        If Not SysFunc.ScrAccess(SysVar.PARTS_MAINTENANCE, "WV") Then Exit Sub
         Select Case CType(sender, ToolStripItem).Name
             Case "mnuPartsCategory" : ShowForm(New FrmPartCat)
             Case Else : ShowForm(New FrmParts)
@@ -307,7 +307,7 @@ Partial Public Class FrmMain
     End Sub
 
     Private Sub mnuPartsChange_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuPartsPO.Click, mnuPartsReceiveInAdj.Click, mnuPartsReturnsCore.Click, mnuPartsInventoryInActive.Click, mnuGlobalChangePartPrice.Click, mnuPartsInventoryZero.Click
-        If Not SysFunc.ScrAccess(3, "W") Then Exit Sub
+        If Not SysFunc.ScrAccess(SysVar.PARTS_MAINTENANCE, "W") Then Exit Sub
         Select Case CType(sender, ToolStripItem).Name
             Case "mnuPartsPO" : ShowForm(New FrmPO)
             Case "mnuPartsReceiveInAdj" : ShowForm(New FrmInAdj(""))
@@ -330,15 +330,15 @@ Partial Public Class FrmMain
     End Sub
 
     Private Sub mnuReceipts_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuReceiptsApplyPayments.Click
-        If SysFunc.ScrAccess(5, "W") Then ShowForm(New PayInv(""))
+        If SysFunc.ScrAccess(SysVar.AR_MAINTENANCE, "W") Then ShowForm(New PayInv(""))
     End Sub
 
     Private Sub mnuReceiptsRevPayment_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuReceiptsRevPayment.Click
-        If SysFunc.ScrAccess(5, "W") Then ShowForm(New PayRev)
+        If SysFunc.ScrAccess(SysVar.AR_MAINTENANCE, "W") Then ShowForm(New PayRev)
     End Sub
 
     Private Sub mnuReceiptsDBCR_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuReceiptsDBCR.Click
-        If Not SysFunc.ScrAccess(5, "W") Then Exit Sub
+        If Not SysFunc.ScrAccess(SysVar.AR_MAINTENANCE, "W") Then Exit Sub
         Dim fSch As New SchQInv(0)
         If fSch.ShowDialog(Me) = DialogResult.OK Then
             Dim nAns As MsgBoxResult = MsgBox("Enter a Debit Note? (No = Credit Note)", MsgBoxStyle.YesNoCancel, "Debit / Credit Note")
@@ -350,7 +350,7 @@ Partial Public Class FrmMain
     End Sub
 
     Private Sub mnuDecal_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuDecalPurchase.Click, mnuDecalAssignDecal.Click, mnuDecalExpiryRange.Click, mnuDecaltoExpire.Click, mnuInspectionInspectionDefinition.Click, mnuInspectionUserDefinedInspection.Click
-        If Not SysFunc.ScrAccess(11, "WV") Then Exit Sub
+        If Not SysFunc.ScrAccess(SysVar.DECAL_MAINTENANCE, "WV") Then Exit Sub
         Select Case CType(sender, ToolStripItem).Name
             Case "mnuDecalPurchase" : ShowForm(New FrmDecPurch)
             Case "mnuDecalAssignDecal" : ShowForm(New FrmDecInvent)
@@ -370,7 +370,7 @@ Partial Public Class FrmMain
     End Sub
 
     Private Sub mnuTables_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuTablesLabourRates.Click, mnuTablesVendor.Click, mnuTablesPaymentType.Click, mnuTablesEmployee.Click, mnuTablesGLCode.Click, mnuTablesVehicleMake.Click, mnuTablesCellProvider.Click, mnuTablesTxtMessages.Click
-        If Not SysFunc.ScrAccess(2, "WV") Then Exit Sub
+        If Not SysFunc.ScrAccess(SysVar.TABLEDATA_MAINTENANCE, "WV") Then Exit Sub
         Select Case CType(sender, ToolStripItem).Name
             Case "mnuTablesLabourRates" : ShowForm(New FrmLabour)
             Case "mnuTablesVendor" : ShowForm(New FrmVendor)
@@ -384,7 +384,7 @@ Partial Public Class FrmMain
     End Sub
 
     Private Sub mnuPayables_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuPayablesPayments.Click, mnuPayablesReverse.Click, mnuPayablesInvoices.Click, mnuPayablesType.Click
-        If Not SysFunc.ScrAccess(9, "W") Then Exit Sub
+        If Not SysFunc.ScrAccess(SysVar.AP_MAINTENANCE, "W") Then Exit Sub
         Select Case CType(sender, ToolStripItem).Name
             Case "mnuPayablesPayments" : ShowForm(New APPay)
             Case "mnuPayablesReverse" : ShowForm(New ApRev)
@@ -394,7 +394,7 @@ Partial Public Class FrmMain
     End Sub
 
     Private Sub mnuReports_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuReportsStatements.Click, mnuReportsInvListClosed.Click, mnuReportsInvListClosedInvNum.Click, mnuReportsInvoiceListOpen.Click, mnuReportsInvoiceListDueDate.Click, mnuReportsInvoiceListByCustomerUnit.Click, mnuReportsInvoiceListByGLCode.Click, mnuReportsInvoicePaidListByCustomer.Click, mnuReportsAgedAr.Click, mnuReportsSalesSummary.Click, mnuReportsOutInvoicebyCust.Click, mnuReportsOutStandingbyCust.Click, mnuReportsSubLetJobs.Click, mnuReportsInvoiceCostProfit.Click, mnuReportsSalesSummaryTaxes.Click, mnuReportsRecieptsList.Click, mnuReportsReceiptsSummary.Click, mnuReportsWorkOrderList.Click, mnuReportsWorkOrderDetailList.Click, mnuReportsQWOList.Click, mnuReportsTableCustomer.Click, mnuReportsTableLabour.Click, mnuReportsTableVendor.Click, mnuReportsPartsInventory.Click, mnuReportsPartsPurchasebyVendor.Click, mnuReportsPartsCategory.Click, mnuReportsPartsLocation.Click, mnuReportsPartsReorderList.Click, mnuReportsPartsCostList.Click, mnuReportsMVExpiry.Click, mnuReportsDecalExpiryFromVehicle.Click, mnuReportsVehicleLeinHolders.Click, mnuReportsScheduleMaint.Click, mnuReportsMiscLetterHead.Click, mnuPayablesReportsOutstandingList.Click, mnuPayablesReportsOutDueList.Click, mnuPayablesReportListbyInvDate.Click, mnuPayablesReportsListbyAcctype.Click, mnuPayablesReportsPaidList.Click, mnuReportsCashCustomerSalesOutstanding.Click, mnuReportsBadDebtListbyCust.Click, mnuReportsHoursList.Click, mnuReportsHoursCost.Click, mnuReportsDeposits.Click, mnuReportsInvLabCode.Click, mnuReportsPartsTransaction.Click, mnuReportsPartsSalesList.Click, mnuReportsPartsPOList.Click, mnuReportsPartsCoreList.Click, mnuReportsPartsCoreTrans.Click, mnuReportsPartsOutstandingCore.Click, mnuReportsDecalInspection.Click, mnuReportsMiscFaxCover.Click
-        If Not SysFunc.ScrAccess(8, "WV") Then Exit Sub
+        If Not SysFunc.ScrAccess(SysVar.REPORTS_ACCESS, "WV") Then Exit Sub
         Select Case CType(sender, ToolStripItem).Name
             Case "mnuReportsStatements" : ShowForm(New PrState)
             Case "mnuReportsInvListClosed" : ShowForm(New PrInvList)
@@ -453,7 +453,7 @@ Partial Public Class FrmMain
     End Sub
 
     Private Sub mnuGlobal_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuGlobalChangeLabourCode.Click, mnuGlobalChangeEmployeeCode.Click, mnuGlobalChangePartCat.Click, mnuGlobalChangeMergePart.Click, mnuGlobalChangeMergeUnitNo.Click, mnuGlobalChangeChangeInspectionDefinition.Click, mnuGlobalChangeCustCode.Click, mnuGlobalChangePartsCode.Click, mnuGlobalChangeVendor.Click, mnuGlobalChangeMergeCust.Click
-        If Not SysFunc.ScrAccess(13, "W") Then Exit Sub
+        If Not SysFunc.ScrAccess(SysVar.SYSTEM_MAINTENANCE, "W") Then Exit Sub
         Select Case CType(sender, ToolStripItem).Name
             Case "mnuGlobalChangeLabourCode" : ShowForm(New ChgLabNo)
             Case "mnuGlobalChangeEmployeeCode" : ShowForm(New ChgEmp)
@@ -471,7 +471,7 @@ Partial Public Class FrmMain
     End Sub
 
     Private Sub mnuSystem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuSystemSalesTax.Click, mnuSystemPostingPeriod.Click, mnuSystemEstimatesDefault.Click, mnuSystemWODefault.Click, mnuSystemChequelayout.Click, mnuSystemLicense.Click, mnuSystemFileUpdate.Click, mnuSystemUser.Click, mnuSystemSysDefaults.Click, mnuSystemPartsDefault.Click, mnuSystemEMailDef.Click, mnuSystemLogo.Click, mnuSystemGridLayout.Click, mnuSystemDataIntegrity.Click, mnuSystemTeamViewer.Click, mnuSystemVehUpdate.Click, mnuSystemTruckIDUpdate.Click, mnuSystemSPPartsImport.Click
-        If Not SysFunc.ScrAccess(13, "W") Then Exit Sub
+        If Not SysFunc.ScrAccess(SysVar.SYSTEM_MAINTENANCE, "W") Then Exit Sub
         Select Case CType(sender, ToolStripItem).Name
             Case "mnuSystemSalesTax"
                 ShowForm(New TaxDefault)

@@ -11,7 +11,7 @@ Public Class FrmMaintSch
     Public Sub New(ByVal cCust As String, ByVal nTruck As Long)
         MyBase.New("Service Reminder", SysVar.TMaintSchTable, "MAINTSCH_MAINTID", {"MAINTID:L:Reminder No.", "SCHDATE:D:Service Due Date", "MAINTDESC:40:Service Description"}, "SELECT MAINTID, SCHDATE, MAINTDESC FROM MAINTSCH WHERE TRUCKID = @P ORDER BY SCHDATE")
         SetParent("TRUCKID", nTruck.ToString)
-        nRight = 4
+        nRight = SysVar.CUSTOMER_MAINTENANCE
         cCustId = cCust.ToString.Trim
         nTruckId = nTruck
     End Sub

@@ -163,7 +163,7 @@ Public Class FrmPO
     End Sub
 
     Private Function SavePO() As Boolean
-        If Not SysFunc.ScrAccess(3, "W") Then Return False
+        If Not SysFunc.ScrAccess(SysVar.PARTS_MAINTENANCE, "W") Then Return False
         Dim cVend As String = txtVendor.Text.ToString.Trim.ToUpper
         If cVend.Length = 0 OrElse Not SysVar.TVendorTable.Find("VENDOR:" & SysFunc.PrepareStr(SysFunc.FillInSpace(cVend, 20)), "VENDOR_VENDOR", False, False) Then
             MsgBox("Vendor Code blank or not on File!", MsgBoxStyle.Critical, "Vendor Validation")

@@ -80,7 +80,7 @@ Public Class FrmPVOpen
 
     Private Sub btnPost_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnPost.Click
         If DbGOpen.CurrentRow Is Nothing Then Exit Sub
-        If Not SysFunc.ScrAccess(9, "W") Then Exit Sub
+        If Not SysFunc.ScrAccess(SysVar.AP_MAINTENANCE, "W") Then Exit Sub
         Dim cVend As String = Convert.ToString(DbGOpen.CurrentRow.Cells("VENDOR").Value).Trim
         Dim cInv As String = Convert.ToString(DbGOpen.CurrentRow.Cells("PAYABLEINVOICE").Value).Trim
         Dim nPO As Long = CLng(Val(Convert.ToString(DbGOpen.CurrentRow.Cells("PONUM").Value)))

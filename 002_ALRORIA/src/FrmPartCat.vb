@@ -61,7 +61,7 @@ Public Class FrmPartCat
  End Sub
 
  Private Sub btnAdd_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnAdd.Click
-  If SysFunc.ScrAccess(3, "W") Then
+  If SysFunc.ScrAccess(SysVar.PARTS_MAINTENANCE, "W") Then
     Dim DialogMan As New EditPartCat(" ", True)
     BtnSet(False)
     If DialogMan.ShowDialog(Me) = DialogResult.OK Then
@@ -81,7 +81,7 @@ Public Class FrmPartCat
   Dim lReBind As Boolean = False
   ' A negative bookmark means no row is selected, so there is nothing to delete.
   If DbGPartCat.Bookmark < 0 Then Exit Sub
-  If SysFunc.ScrAccess(3, "W") Then
+  If SysFunc.ScrAccess(SysVar.PARTS_MAINTENANCE, "W") Then
    BtnSet(False)
    If MsgBox("Delete Part Category Record Selected?", MsgBoxStyle.YesNo, "Delete Part Category Record") = MsgBoxResult.Yes Then
     Dim cCode As String = DbGPartCat(DbGPartCat.Bookmark, 0).ToString.Trim.ToUpper
@@ -120,7 +120,7 @@ Public Class FrmPartCat
 
  Private Sub btnEdit_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnEdit.Click
   If DbGPartCat.Bookmark < 0 Then Exit Sub
-  If SysFunc.ScrAccess(3, "W") Then
+  If SysFunc.ScrAccess(SysVar.PARTS_MAINTENANCE, "W") Then
    Dim cCode As String = ""
    cCode = DbGPartCat(DbGPartCat.Bookmark, 0).ToString.Trim.ToUpper
    If cCode.ToString.Length < 20 Then

@@ -31,7 +31,7 @@ Public Class FrmPartList
     End Sub
 
     Private Sub btnSave_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnSave.Click
-        If Not SysFunc.ScrAccess(3, "W") Then Exit Sub
+        If Not SysFunc.ScrAccess(SysVar.PARTS_MAINTENANCE, "W") Then Exit Sub
         DbGParts.EndEdit()
         Dim nCount As Integer = 0
         For Each r As DataRow In dsList.Tables("LKPARTS").Rows

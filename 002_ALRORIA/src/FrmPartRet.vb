@@ -77,7 +77,7 @@ Public Class FrmPartRet
     End Function
 
     Private Sub btnSave_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnSave.Click
-        If Not SysFunc.ScrAccess(3, "W") Then Exit Sub
+        If Not SysFunc.ScrAccess(SysVar.PARTS_MAINTENANCE, "W") Then Exit Sub
         DbGRet.EndEdit()
         Dim cVend As String = txtVendor.Text.Trim.ToUpper
         If cVend.Length = 0 OrElse Not SysVar.TVendorTable.Find("VENDOR:" & SysFunc.PrepareStr(SysFunc.FillInSpace(cVend, 20)), "VENDOR_VENDOR", False, False) Then

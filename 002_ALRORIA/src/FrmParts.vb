@@ -322,7 +322,7 @@ Public Class FrmParts
 #Region "Button Events"
 
     Private Sub btnAdd_Click(sender As Object, e As System.EventArgs) Handles btnAdd.Click
-        If Not SysFunc.ScrAccess(3, "W") Then
+        If Not SysFunc.ScrAccess(SysVar.PARTS_MAINTENANCE, "W") Then
             Exit Sub
         End If
         Dim PartsEdit As New PartEdit(" ", True)
@@ -346,7 +346,7 @@ Public Class FrmParts
         If DbGPart.Bookmark < 0 Then
             Exit Sub
         End If
-        If Not SysFunc.ScrAccess(3, "W") Then
+        If Not SysFunc.ScrAccess(SysVar.PARTS_MAINTENANCE, "W") Then
             Exit Sub
         End If
         Dim cPno As String = ""
@@ -376,7 +376,7 @@ Public Class FrmParts
         If DbGPart.Bookmark < 0 Then
             Exit Sub
         End If
-        If Not SysFunc.ScrAccess(1, "W") Then
+        If Not SysFunc.ScrAccess(SysVar.INVOICE_SUPERVISOR, "W") Then
             Exit Sub
         End If
         BtnSet(False)
@@ -510,7 +510,7 @@ Public Class FrmParts
         If DbGPart.Bookmark < 0 Then
             Exit Sub
         End If
-        If Not SysFunc.ScrAccess(3, "W") Then
+        If Not SysFunc.ScrAccess(SysVar.PARTS_MAINTENANCE, "W") Then
             Exit Sub
         End If
         Dim cPno As String = ""
@@ -664,7 +664,7 @@ Public Class FrmParts
         If DbGPart.Bookmark < 0 Then
             Exit Sub
         End If
-        If Not SysFunc.ScrAccess(3, "W") Then
+        If Not SysFunc.ScrAccess(SysVar.PARTS_MAINTENANCE, "W") Then
             Exit Sub
         End If
         Dim cPno As String = ""
@@ -704,7 +704,7 @@ Public Class FrmParts
             Exit Sub
         End If
         ' History screens check access with WV, where the edit actions use W.
-        If Not SysFunc.ScrAccess(3, "WV") Then
+        If Not SysFunc.ScrAccess(SysVar.PARTS_MAINTENANCE, "WV") Then
             Exit Sub
         End If
         Dim cPno As String = ""
@@ -721,7 +721,7 @@ Public Class FrmParts
         If DbGPart.Bookmark < 0 Then
             Exit Sub
         End If
-        If Not SysFunc.ScrAccess(3, "WV") Then
+        If Not SysFunc.ScrAccess(SysVar.PARTS_MAINTENANCE, "WV") Then
             Exit Sub
         End If
         Dim cPno As String = ""
@@ -735,7 +735,7 @@ Public Class FrmParts
     End Sub
 
     Private Sub mnuVendorInvoice_Click(sender As System.Object, e As System.EventArgs) Handles mnuVendorInvoice.Click
-        If Not SysFunc.ScrAccess(3, "W") Then
+        If Not SysFunc.ScrAccess(SysVar.PARTS_MAINTENANCE, "W") Then
             Exit Sub
         End If
         ' Rechecked here because the toolbar routes to this handler as well as the menu.
@@ -800,7 +800,7 @@ Public Class FrmParts
         If DbGPart.Bookmark < 0 Then
             Exit Sub
         End If
-        If Not SysFunc.ScrAccess(3, "W") Then
+        If Not SysFunc.ScrAccess(SysVar.PARTS_MAINTENANCE, "W") Then
             Exit Sub
         End If
         Dim cPno As String = ""
@@ -823,7 +823,7 @@ Public Class FrmParts
         If DBGCrossPart.Bookmark < 0 Then
             Exit Sub
         End If
-        If Not SysFunc.ScrAccess(3, "W") Then
+        If Not SysFunc.ScrAccess(SysVar.PARTS_MAINTENANCE, "W") Then
             Exit Sub
         End If
         Dim cCode As String = ""

@@ -67,7 +67,7 @@ Public Class FrmPayType
     End Sub
 
     Private Sub btnAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAdd.Click
-        If SysFunc.ScrAccess(2, "W") Then
+        If SysFunc.ScrAccess(SysVar.TABLEDATA_MAINTENANCE, "W") Then
             Dim cNewPay As New EditPayType(" ", True)
             ' Buttons stay disabled, Exit included, while the dialog is open.
             BtnSet(False)
@@ -89,7 +89,7 @@ Public Class FrmPayType
         Dim lOpen As Boolean = False
         ' A negative bookmark means no row is selected; leave before the buttons are disabled.
         If DbGPType.Bookmark < 0 Then Exit Sub
-        If SysFunc.ScrAccess(1, "W") Then
+        If SysFunc.ScrAccess(SysVar.INVOICE_SUPERVISOR, "W") Then
             BtnSet(False)
             If MsgBox("Delete Payment Type Record Selected?", MsgBoxStyle.YesNo, "Delete Payment Type Record") = MsgBoxResult.Yes Then
                 Dim lPayCode As String = DbGPType(DbGPType.Bookmark, 0).ToString.Trim.ToUpper
@@ -164,7 +164,7 @@ Public Class FrmPayType
 
     Private Sub btnEdit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnEdit.Click
         If DbGPType.Bookmark < 0 Then Exit Sub
-        If SysFunc.ScrAccess(2, "W") Then
+        If SysFunc.ScrAccess(SysVar.TABLEDATA_MAINTENANCE, "W") Then
             Dim lPayCode As String = ""
             lPayCode = DbGPType(DbGPType.Bookmark, 0).ToString.Trim.ToUpper
             If lPayCode.ToString.Length < 20 Then lPayCode = SysFunc.FillInSpace(lPayCode.ToString, 20)

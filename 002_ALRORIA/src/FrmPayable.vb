@@ -9,7 +9,7 @@ Public Class FrmPayable
     Public Sub New()
         MyBase.New("Payables Invoice", SysVar.TPayableTable, "PAYABLE_PAYID", {"PAYID:L:Payable Id", "VENDOR:20:Vendor Code (F5)", "INVOICENUM:40:Invoice No.", "INVDATE:D:Invoice Date", "DUEDATE:D:Due Date", "APCODE:20:Payable Type", "DESCRIPT:40:Description", "AMOUNT:M:Amount", "GST:M:" & TaxText(SysVar.iGstText, "GST"), "PST:M:" & TaxText(SysVar.iPstText, "PST")}, _
                    "SELECT PAYID, VENDOR, INVOICENUM, INVDATE, DUEDATE, APCODE, DESCRIPT, TOTAL, AMT_PAID, OUTSTAND, STATUS FROM PAYABLE ORDER BY STATUS, VENDOR, INVDATE")
-        nRight = 9
+        nRight = SysVar.AP_MAINTENANCE
         AddLink(SysVar.TPayDetTable, "PAYDET_PAYID", "PAYID", "Payables Payment")
         AddButton("&Pay", "Enter a Payment on the Payables Invoice Highlighted", AddressOf btnPay_Click)
     End Sub

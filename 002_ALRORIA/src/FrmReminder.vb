@@ -10,7 +10,7 @@ Public Class FrmReminder
     Public Sub New()
         MyBase.New("Service Reminder", SysVar.TMaintSchTable, "MAINTSCH_MAINTID", {"MAINTID:L:Reminder No.", "SCHDATE:D:Service Due Date", "MAINTDESC:40:Service Description"}, DUE_SQL)
         aPar = {"@D", SysFunc.RetDBDateFormatTime(Now.Date.AddDays(30))}
-        nRight = 4
+        nRight = SysVar.CUSTOMER_MAINTENANCE
         btnAdd.Visible = False : btnEdit.Visible = False : btnDel.Visible = False
         AddButton("&Reminders", "Service Reminders of the Vehicle Highlighted", AddressOf btnVehicle_Click)
     End Sub

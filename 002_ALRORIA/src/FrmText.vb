@@ -10,7 +10,7 @@ Public Class FrmText
     Public Sub New(ByVal cCust As String)
         MyBase.New("Customer Correspondence", SysVar.TCustMsgTable, "CUSTMSG_CUSTMSGID", {"CUSTMSGID:L:Message No.", "MSGDATE:D:Date", "MSGTYPE:20:Type", "MSGTEXT:T:Message"}, "SELECT CUSTMSGID, MSGDATE, MSGTYPE, MSGTEXT FROM CUSTMSG WHERE CUST_ID = @P ORDER BY MSGDATE DESC")
         SetParent("CUST_ID", cCust)
-        nRight = 4
+        nRight = SysVar.CUSTOMER_MAINTENANCE
         cCustId = cCust.ToString.Trim
         btnAdd.Visible = False : btnEdit.Visible = False
         AddButton("&Send Text", "Send an SMS Text to the Customer", AddressOf btnSend_Click)

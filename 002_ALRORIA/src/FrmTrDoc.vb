@@ -8,7 +8,7 @@ Public Class FrmTrDoc
     Public Sub New(ByVal nTruck As Long)
         MyBase.New("Vehicle Document", SysVar.TTrDocTable, "TRDOC_DOCID", {"DOCID:L:Document No.", "DOCDATE:D:Document Date", "DOCDESC:40:Description"}, "SELECT DOCID, DOCDATE, DOCDESC FROM TRDOC WHERE TRUCKID = @P ORDER BY DOCDATE")
         SetParent("TRUCKID", nTruck.ToString)
-        nRight = 4
+        nRight = SysVar.CUSTOMER_MAINTENANCE
         AddButton("View &Doc.", "View / Print the Document Highlighted", AddressOf btnViewDoc_Click)
         AddButton("&Image", "Replace the Image of the Document Highlighted", AddressOf btnImage_Click)
     End Sub

@@ -9,7 +9,7 @@ Public Class FrmUser
 
     Public Sub New()
         MyBase.New("User", SysVar.TPassWdTable, "LOGINID", {"LOGINID:10:Login Id", "PASSWORD:12:Password", "USERNAME:40:User Name", "EMAIL:40:E-Mail", "RIGHTS:13:Rights (13 letters W/V/N)"}, "SELECT LOGINID, USERNAME, EMAIL, RIGHTS FROM PASSWD ORDER BY LOGINID")
-        nRight = 13
+        nRight = SysVar.SYSTEM_MAINTENANCE
     End Sub
 
     Protected Overrides Function NewEditor(ByVal cKey As String, ByVal cMode As String) As EditTable

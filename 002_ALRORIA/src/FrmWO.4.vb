@@ -40,7 +40,7 @@ Partial Public Class FrmWO
     ''' reloads the order.
     ''' </summary>
     Private Sub ShowWODialog(ByVal frm As Form, ByVal cRight As String)
-        If nOrderNum > 0 AndAlso SysFunc.ScrAccess(10, cRight) Then
+        If nOrderNum > 0 AndAlso SysFunc.ScrAccess(SysVar.WORKORDER_MAINTENANCE, cRight) Then
             If frm.ShowDialog(Me) = Windows.Forms.DialogResult.OK Then ReloadWO(nOrderNum)
         End If
         frm.Dispose()
@@ -105,7 +105,7 @@ Partial Public Class FrmWO
     End Sub
 
     Private Sub mnuWONew_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuWONew.Click
-        If Not SysFunc.ScrAccess(10, "W") Then Exit Sub
+        If Not SysFunc.ScrAccess(SysVar.WORKORDER_MAINTENANCE, "W") Then Exit Sub
         Dim WONew As New EditWD(0, "ADD")
         ' EditWD opens the service request itself and leaves the new number in iWorkOrderNum.
         If WONew.ShowDialog(Me) = Windows.Forms.DialogResult.OK Then ReloadWO(SysVar.iWorkOrderNum)
@@ -145,7 +145,7 @@ Partial Public Class FrmWO
     End Sub
 
     Private Sub mnuWOEditShopSupplies_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuWOEditShopSupplies.Click
-        If nOrderNum = 0 OrElse Not SysFunc.ScrAccess(10, "W") Then Exit Sub
+        If nOrderNum = 0 OrElse Not SysFunc.ScrAccess(SysVar.WORKORDER_MAINTENANCE, "W") Then Exit Sub
         If Not SysVar.TWOrderTable.Find("ORDERNUM:" & nOrderNum, "WORDER_ORDERNUM", False, False) Then Exit Sub
         Dim cAmt As String = InputBox("Enter Shop Supplies Amount. An amount entered turns off the automatic shop supplies calculation.", "Shop Supplies", Format(DBFOpen.GetDoubleData(SysVar.TWOrderTable, "Supplies"), "0.00"))
         If cAmt.Trim.Length = 0 Then Exit Sub
@@ -164,7 +164,7 @@ Partial Public Class FrmWO
     End Sub
 
     Private Sub mnuWOPrintWORequest_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuWOPrintWORequest.Click, mnuWOPrintWorkOrder.Click
-        If nOrderNum = 0 OrElse Not SysFunc.ScrAccess(10, "WV") Then Exit Sub
+        If nOrderNum = 0 OrElse Not SysFunc.ScrAccess(SysVar.WORKORDER_MAINTENANCE, "WV") Then Exit Sub
         Cursor.Current = Cursors.WaitCursor
         Dim PrntWO As New PrWO(nOrderNum, False)
         PrntWO.ShowDialog(Me)
@@ -181,7 +181,7 @@ Partial Public Class FrmWO
     End Sub
 
     Private Sub mnuWOToInvoice_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuWOToInvoice.Click
-        If nOrderNum = 0 OrElse Not SysFunc.ScrAccess(6, "W") Then Exit Sub
+        If nOrderNum = 0 OrElse Not SysFunc.ScrAccess(SysVar.INVOICE_MAINTENANCE, "W") Then Exit Sub
         If Not SysVar.TWOrderTable.Find("ORDERNUM:" & nOrderNum, "WORDER_ORDERNUM", False, False) Then Exit Sub
         If DBFOpen.GetInt64Data(SysVar.TWOrderTable, "Invoice") > 0 Then
             MsgBox("Work Order already Invoiced!  Invoice Number: " & CStr(DBFOpen.GetInt64Data(SysVar.TWOrderTable, "Invoice")), MsgBoxStyle.Critical, "Invoice Work Order")

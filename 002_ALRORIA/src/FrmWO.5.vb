@@ -5,17 +5,17 @@ Partial Public Class FrmWO
     ' reminder screens.
 
     Private Sub mnuWOEditCustomer_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuWOEditCustomer.Click
-        If lblCust_Id.Text.ToString.Trim.Length = 0 OrElse Not SysFunc.ScrAccess(4, "W") Then Exit Sub
+        If lblCust_Id.Text.ToString.Trim.Length = 0 OrElse Not SysFunc.ScrAccess(SysVar.CUSTOMER_MAINTENANCE, "W") Then Exit Sub
         ShowWODialog(New CustEdit(lblCust_Id.Text.ToString.Trim, False, "EDIT"), "WV")
     End Sub
 
     Private Sub mnuWOViewCustomerInformation_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuWOViewCustomerInformation.Click
-        If lblCust_Id.Text.ToString.Trim.Length = 0 OrElse Not SysFunc.ScrAccess(4, "WV") Then Exit Sub
+        If lblCust_Id.Text.ToString.Trim.Length = 0 OrElse Not SysFunc.ScrAccess(SysVar.CUSTOMER_MAINTENANCE, "WV") Then Exit Sub
         ShowWODialog(New CustEdit(lblCust_Id.Text.ToString.Trim, False, "VIEW"), "WV")
     End Sub
 
     Private Sub mnuWOPartPO_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuWOPartPO.Click
-        If Not SysFunc.ScrAccess(3, "W") Then Exit Sub
+        If Not SysFunc.ScrAccess(SysVar.PARTS_MAINTENANCE, "W") Then Exit Sub
         Dim PO As New FrmPO
         PO.ShowDialog(Me)
         PO.Dispose()
@@ -26,7 +26,7 @@ Partial Public Class FrmWO
     End Sub
 
     Private Sub mnuWOAppointment_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuWOAppointment.Click
-        If Not SysFunc.ScrAccess(10, "W") Then Exit Sub
+        If Not SysFunc.ScrAccess(SysVar.WORKORDER_MAINTENANCE, "W") Then Exit Sub
         Dim Sched As New FrmSched(lblCust_Id.Text.ToString.Trim, lblUnitNo.Text.ToString.Trim)
         Sched.ShowDialog(Me)
         Sched.Dispose()
@@ -38,7 +38,7 @@ Partial Public Class FrmWO
 
     Private Sub mnuWOReminder_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuWOReminder.Click
         Dim cCust As String = lblCust_Id.Text.ToString.Trim
-        If cCust.Length = 0 OrElse Not SysFunc.ScrAccess(10, "WV") Then Exit Sub
+        If cCust.Length = 0 OrElse Not SysFunc.ScrAccess(SysVar.WORKORDER_MAINTENANCE, "WV") Then Exit Sub
         Dim TruckId As Long = 0
         If SysVar.TWOrderTable.Find("ORDERNUM:" & nOrderNum, "WORDER_ORDERNUM", False, False) Then TruckId = DBFOpen.GetInt64Data(SysVar.TWOrderTable, "TruckId")
         If TruckId > 0 Then
@@ -56,7 +56,7 @@ Partial Public Class FrmWO
             MsgBox("No Customer to send a text message to!", MsgBoxStyle.Critical, "SMS Text")
             Exit Sub
         End If
-        If Not SysFunc.ScrAccess(10, "WV") Then Exit Sub
+        If Not SysFunc.ScrAccess(SysVar.WORKORDER_MAINTENANCE, "WV") Then Exit Sub
         Dim form As New FrmText(cCust)
         form.ShowDialog(Me)
         form.Dispose()

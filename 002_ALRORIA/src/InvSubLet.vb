@@ -81,7 +81,7 @@ Public Class InvSubLet
     End Sub
 
     Private Sub btnDel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDel.Click
-        If CurSub() <= 0 OrElse Not SysFunc.ScrAccess(1, "W") Then Exit Sub
+        If CurSub() <= 0 OrElse Not SysFunc.ScrAccess(SysVar.INVOICE_SUPERVISOR, "W") Then Exit Sub
         If MsgBox("Delete Sublet Job " & CurSub() & "?", MsgBoxStyle.YesNo, "Delete Invoice Sublet Job") <> MsgBoxResult.Yes Then Exit Sub
         If SysVar.TSubLetTable.Find("SUBLETNO:" & CurSub(), "SUBLET_SUBLETNO", False, False) AndAlso DBFOpen.LockRecord(SysVar.TSubLetTable, "Invoice Sublet Job Record") Then
             SysVar.TSubLetTable.Delete()

@@ -101,7 +101,7 @@ Public Class PayHist
     End Sub
 
     Private Sub btnPrint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPrint.Click
-        If CurTrans() = 0 OrElse Not SysFunc.ScrAccess(5, "WV") Then Exit Sub
+        If CurTrans() = 0 OrElse Not SysFunc.ScrAccess(SysVar.AR_MAINTENANCE, "WV") Then Exit Sub
         Dim PrintRec As New PrPayRec(CurTrans())
         PrintRec.ShowDialog(Me)
         PrintRec.Dispose()

@@ -1062,7 +1062,7 @@ Public Class PayInv
     End Sub
 
     Private Sub btnCard_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCard.Click
-        If SysFunc.ScrAccess(4, "W") = True Then
+        If SysFunc.ScrAccess(SysVar.CUSTOMER_MAINTENANCE, "W") = True Then
             Dim AddCard As New FrmCCard(0, cCustCode.ToString(), True)
             btnDistribute.Enabled = False
             BtnExit.Enabled = False

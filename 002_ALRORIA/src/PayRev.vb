@@ -21,7 +21,7 @@ Public Class PayRev
 
     Private Sub btnReverse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnReverse.Click
         Dim nTrans As Long = CurTrans()
-        If nTrans = 0 OrElse Not SysFunc.ScrAccess(5, "W") Then Exit Sub
+        If nTrans = 0 OrElse Not SysFunc.ScrAccess(SysVar.AR_MAINTENANCE, "W") Then Exit Sub
         If MsgBox("Are you Sure you want to reverse the highlighted Payment?", MsgBoxStyle.YesNo, "Reverse Customer Payment") <> MsgBoxResult.Yes Then Exit Sub
         If Not SysVar.TCashTable.Find("TRANSNO:" & nTrans, "CASH_TRANSNO", False, False) Then Exit Sub
         If Not DBFOpen.LockRecord(SysVar.TCashTable, "Customer Payment Record") Then

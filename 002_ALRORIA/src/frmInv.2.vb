@@ -11,7 +11,7 @@ Partial Public Class FrmInv
         If Cwrk1.ToString.Length <= 0 Then Exit Sub
         ' Reminders and SMS check screen 6 with "WV", while lien holders and documents check it
         ' with "W" only.
-        If SysFunc.ScrAccess(6, "WV") = False Then Exit Sub
+        If SysFunc.ScrAccess(SysVar.INVOICE_MAINTENANCE, "WV") = False Then Exit Sub
 
         Dim TruckId As Long = 0
         Dim NInvoice As Long = 0
@@ -43,7 +43,7 @@ Partial Public Class FrmInv
         Dim Cwrk1 As String = ""
         Cwrk1 = lblCust_Id.Text.ToString.Trim
         If Cwrk1.ToString.Length <= 0 Then Exit Sub
-        If SysFunc.ScrAccess(6, "W") = False Then Exit Sub
+        If SysFunc.ScrAccess(SysVar.INVOICE_MAINTENANCE, "W") = False Then Exit Sub
 
         Dim TruckId As Long = 0
         Dim NInvoice As Long = 0
@@ -66,7 +66,7 @@ Partial Public Class FrmInv
 
     Private Sub mnuInvVehicleDocuments_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuInvVehicleDocuments.Click
         If lblCust_Id.Text.ToString.Trim.ToString.Length <= 0 Then Exit Sub
-        If SysFunc.ScrAccess(6, "W") = False Then Exit Sub
+        If SysFunc.ScrAccess(SysVar.INVOICE_MAINTENANCE, "W") = False Then Exit Sub
 
         Dim TruckId As Long = 0
         Dim NInvoice As Long = 0
@@ -90,7 +90,7 @@ Partial Public Class FrmInv
         Dim Cwrk1 As String = ""
         Cwrk1 = lblCust_Id.Text.ToString.Trim
         If Cwrk1.ToString.Length > 0 Then
-            If SysFunc.ScrAccess(6, "WV") Then
+            If SysFunc.ScrAccess(SysVar.INVOICE_MAINTENANCE, "WV") Then
                 Dim form As New FrmText(Cwrk1.ToString)
                 form.ShowDialog(Me)
                 form.Dispose()
