@@ -282,10 +282,10 @@ Partial Public Class ReIndex
             Exit Function
         End Try
 
-        ' IndexExists drops every regular index on INDDATE. The index is then recreated so the
+        ' DropIndexes drops every regular index on INDDATE. The index is then recreated so the
         ' Find calls below, and those in UpDateIndDate, can use INDDATE_FILENAME.
         tTable = vDb.OpenTable("INDDATE", True, False)
-        IndexExists("INDDATE")
+        DropIndexes("INDDATE")
         ' Neither primary nor unique, so duplicate FILENAME rows do not stop the index from being
         ' built.
         tTable.CreateIndex("INDDATE_FILENAME", "FILENAME", False, False)
@@ -532,7 +532,7 @@ Partial Public Class ReIndex
     ''' Drops all indexes on the open table. DoEvents then lets the form repaint and handle input
     ''' before the next step.
     ''' </summary>
-    Private Sub IndexExists(ByVal cFile As String)
+    Private Sub DropIndexes(ByVal cFile As String)
 
         DelIndFile(cFile.ToString)
         Application.DoEvents()

@@ -64,7 +64,7 @@ Partial Public Class ReIndex
 
         End Try
 
-        ' Every table block keeps the same order: OpenExcFile, a PerformStep, IndexExists, the
+        ' Every table block keeps the same order: OpenExcFile, a PerformStep, DropIndexes, the
         ' CreateIndex calls, Post, Close, then UpDateIndDate for the tables that call it. The
         ' CreateIndex calls work on tTable only after OpenExcFile has returned True, so a new
         ' table has to follow the same order.
@@ -88,9 +88,9 @@ Partial Public Class ReIndex
                 lblMsg.Text = "Indexing User Index File 1"
                 lblMsg.Refresh()
 
-                ' IndexExists is called once per table, always with the table open and before its
+                ' DropIndexes is called once per table, always with the table open and before its
                 ' first CreateIndex.
-                IndexExists("PASSWD")
+                DropIndexes("PASSWD")
                 ' The last two CreateIndex arguments are the primary and unique flags. Every index
                 ' here has them False, False, so duplicate key values are accepted. Only the PK_
                 ' indexes pass True, True.
@@ -122,7 +122,7 @@ Partial Public Class ReIndex
 
                 lblMsg.Text = "Indexing Grid Layout Index File 1"
                 lblMsg.Refresh()
-                IndexExists("GRLAYOUT")
+                DropIndexes("GRLAYOUT")
                 ' Key expressions list columns separated by semicolons, and the first column leads
                 ' the order. This index therefore serves lookups by USERID alone, or by USERID and
                 ' GRIDNAME together.
@@ -149,7 +149,7 @@ Partial Public Class ReIndex
 
                 lblMsg.Text = "Indexing A/R Transactions Receipt Index File 1"
                 lblMsg.Refresh()
-                IndexExists("CASH")
+                DropIndexes("CASH")
 
                 tTable.CreateIndex("CASH_CUSTID", "CUST_ID", False, False)
                 PBar.PerformStep()
@@ -193,7 +193,7 @@ Partial Public Class ReIndex
 
                 lblMsg.Text = "Indexing Customer Index File 1"
                 lblMsg.Refresh()
-                IndexExists("CUSTOMER")
+                DropIndexes("CUSTOMER")
 
                 tTable.CreateIndex("CUSTOMER_COMPANY", "COMPANY", False, False)
                 PBar.PerformStep()
@@ -250,7 +250,7 @@ Partial Public Class ReIndex
                 lblMsg.Text = "Indexing Customer Credit Card Index File 1"
                 lblMsg.Refresh()
 
-                IndexExists("CCNUM")
+                DropIndexes("CCNUM")
                 tTable.CreateIndex("CCNUM_CCNUMBER", "CCNUMBER;PAYTYPE;CUST_ID", False, False)
                 PBar.PerformStep()
                 lblMsg.Text = "Indexing Customer Credit Card Index File 2"
@@ -286,7 +286,7 @@ Partial Public Class ReIndex
                 lblMsg.Text = "Indexing Collection Letters Index File 1"
                 lblMsg.Refresh()
 
-                IndexExists("COLLET")
+                DropIndexes("COLLET")
                 tTable.CreateIndex("COLLET_CUSTID", "CUST_ID", False, False)
                 PBar.PerformStep()
                 lblMsg.Text = "Indexing Collection Letters Index File 2"
@@ -311,7 +311,7 @@ Partial Public Class ReIndex
                 lblMsg.Text = "Indexing Decal Expiry Index File 1"
                 lblMsg.Refresh()
 
-                IndexExists("DECAL")
+                DropIndexes("DECAL")
                 tTable.CreateIndex("DECAL_CUSTID", "CUST_ID;MVDATE;UNITNO", False, False)
                 PBar.PerformStep()
                 lblMsg.Text = "Indexing Decal Expiry Index File 2"
@@ -336,7 +336,7 @@ Partial Public Class ReIndex
                 lblMsg.Text = "Indexing Credit Application Index File 1"
                 lblMsg.Refresh()
 
-                IndexExists("CUSTAPP")
+                DropIndexes("CUSTAPP")
                 tTable.CreateIndex("CUSTAPP_CUSTID", "CUST_ID", False, False)
                 PBar.PerformStep()
                 tTable.Close()
@@ -358,7 +358,7 @@ Partial Public Class ReIndex
                 lblMsg.Text = "Indexing Customer Truck Index File 1"
                 lblMsg.Refresh()
 
-                IndexExists("TRUCK")
+                DropIndexes("TRUCK")
                 ' DESC(INVDATE) sorts that column descending, so within one REGNO and CUST_ID the
                 ' latest INVDATE comes first. The SIXID, VEH_ID, PLATENO and UNITNO indexes below
                 ' use the same pattern.
@@ -418,7 +418,7 @@ Partial Public Class ReIndex
                 lblMsg.Text = "Indexing Customer Truck Image Index File 1"
                 lblMsg.Refresh()
 
-                IndexExists("TRDOC")
+                DropIndexes("TRDOC")
                 tTable.CreateIndex("TRDOC_DOCID", "DOCID", False, False)
                 PBar.PerformStep()
                 lblMsg.Text = "Indexing Customer Truck Image Index File 2"
@@ -450,7 +450,7 @@ Partial Public Class ReIndex
                 lblMsg.Text = "Indexing Customer Decal Index File 1"
                 lblMsg.Refresh()
 
-                IndexExists("DECINV")
+                DropIndexes("DECINV")
                 ' MVDATE leads this key, so rows are grouped by date first, then by customer and
                 ' decal.
                 tTable.CreateIndex("DECINV_MVDATE", "MVDATE;CUST_ID;DECAL", False, False)
@@ -518,7 +518,7 @@ Partial Public Class ReIndex
                 lblMsg.Text = "Indexing Decal Purchase Index File 1"
                 lblMsg.Refresh()
 
-                IndexExists("DECPURCH")
+                DropIndexes("DECPURCH")
                 tTable.CreateIndex("DECPURCH_FROMDECAL", "FROMDECAL", False, False)
                 PBar.PerformStep()
                 lblMsg.Text = "Indexing Decal Purchase Index File 2"
@@ -550,7 +550,7 @@ Partial Public Class ReIndex
                 lblMsg.Text = "Indexing Truck Owners Index File 1"
                 lblMsg.Refresh()
 
-                IndexExists("TROWN")
+                DropIndexes("TROWN")
                 tTable.CreateIndex("TROWN_TROWNID", "TROWNID", False, False)
                 PBar.PerformStep()
                 lblMsg.Text = "Indexing Truck Owners Index File 2"
@@ -589,7 +589,7 @@ Partial Public Class ReIndex
                 lblMsg.Text = "Indexing Truck Maintenance Schedule Index File 1"
                 lblMsg.Refresh()
 
-                IndexExists("MAINTSCH")
+                DropIndexes("MAINTSCH")
                 tTable.CreateIndex("MAINTSCH_MAINTID", "MAINTID", False, False)
                 PBar.PerformStep()
                 lblMsg.Text = "Indexing Truck Maintenance Schedule Index File 2"
@@ -621,7 +621,7 @@ Partial Public Class ReIndex
                 lblMsg.Text = "Indexing Vehicle Make Index File 1"
                 lblMsg.Refresh()
 
-                IndexExists("TRMAKE")
+                DropIndexes("TRMAKE")
                 tTable.CreateIndex("TRMAKE_MAKE", "MAKE", False, False)
                 PBar.PerformStep()
                 tTable.Post()
@@ -639,7 +639,7 @@ Partial Public Class ReIndex
                 lblMsg.Text = "Indexing Customer Cell Provider Index File 1"
                 lblMsg.Refresh()
 
-                IndexExists("CELLPROV")
+                DropIndexes("CELLPROV")
                 tTable.CreateIndex("CELLPROV_CELLPROVIDER", "CELLPROVIDER", False, False)
                 PBar.PerformStep()
                 tTable.Close()
@@ -654,7 +654,7 @@ Partial Public Class ReIndex
                 lblMsg.Text = "Indexing SMS Messages File Index File 1"
                 lblMsg.Refresh()
 
-                IndexExists("TXTMSG")
+                DropIndexes("TXTMSG")
                 tTable.CreateIndex("TXTMSG_TXTMSGCODE", "TXTMSGCODE", False, False)
                 PBar.PerformStep()
                 tTable.Close()
@@ -672,7 +672,7 @@ Partial Public Class ReIndex
                 lblMsg.Text = "Indexing Customer Messages Index File 1"
                 lblMsg.Refresh()
 
-                IndexExists("CUSTMSG")
+                DropIndexes("CUSTMSG")
                 tTable.CreateIndex("CUSTMSG_CUSTID", "CUST_ID;MSGDATE", False, False)
                 PBar.PerformStep()
                 lblMsg.Text = "Indexing Customer Messages Index File 2"
@@ -704,7 +704,7 @@ Partial Public Class ReIndex
                 lblMsg.Text = "Indexing Cash Customer Index File 1"
                 lblMsg.Refresh()
 
-                IndexExists("CASHCUST")
+                DropIndexes("CASHCUST")
                 tTable.CreateIndex("CASHCUST_COMPID", "COMPID", False, False)
                 PBar.PerformStep()
 
@@ -730,7 +730,7 @@ Partial Public Class ReIndex
 
                 lblMsg.Text = "Indexing Over payments (Deposits) Index File 1"
                 lblMsg.Refresh()
-                IndexExists("DEPOSIT")
+                DropIndexes("DEPOSIT")
 
                 tTable.CreateIndex("DEPOSIT_CUSTID", "CUST_ID;ZEROBAL", False, False)
                 PBar.PerformStep()
@@ -761,7 +761,7 @@ Partial Public Class ReIndex
                 lblMsg.Text = "Indexing Interest Charges Index File 1"
                 lblMsg.Refresh()
 
-                IndexExists("INTEREST")
+                DropIndexes("INTEREST")
                 tTable.CreateIndex("INTEREST_INTID", "INTID", False, False)
                 PBar.PerformStep()
                 lblMsg.Text = "Indexing Interest Charges Index File 2"
@@ -790,7 +790,7 @@ Partial Public Class ReIndex
                 lblMsg.Text = "Indexing Estimates Header Index File 1"
                 lblMsg.Refresh()
 
-                IndexExists("ESTIMATE")
+                DropIndexes("ESTIMATE")
                 ' COMPANY leads and ESTNUM ends the key, so estimates for one company and customer
                 ' stay in estimate-number order.
                 tTable.CreateIndex("ESTIMATE_COMPANY", "COMPANY;CUST_ID;ESTNUM", False, False)
@@ -842,7 +842,7 @@ Partial Public Class ReIndex
 
                 lblMsg.Text = "Indexing Invoice Header Index File 1"
                 lblMsg.Refresh()
-                IndexExists("INVOICE")
+                DropIndexes("INVOICE")
                 tTable.CreateIndex("INVOICE_COMPANY", "COMPANY;CUST_ID;INVOICE", False, False)
                 PBar.PerformStep()
                 lblMsg.Text = "Indexing Invoice Header Index File 2"
@@ -959,7 +959,7 @@ Partial Public Class ReIndex
                 lblMsg.Text = "Indexing Invoice Notes Index File 1"
                 lblMsg.Refresh()
 
-                IndexExists("INVNOTE")
+                DropIndexes("INVNOTE")
                 tTable.CreateIndex("INVNOTE_INVOICE", "INVOICE", False, False)
 
                 tTable.Post()
@@ -979,7 +979,7 @@ Partial Public Class ReIndex
                 lblMsg.Text = "Indexing Invoice GL Codes Index File 1"
                 lblMsg.Refresh()
 
-                IndexExists("GCODE")
+                DropIndexes("GCODE")
                 tTable.CreateIndex("GCODE_GLCODE", "GLCODE", False, False)
 
                 tTable.Post()
@@ -999,7 +999,7 @@ Partial Public Class ReIndex
                 lblMsg.Text = "Indexing Invoice Sublet Index File 1"
                 lblMsg.Refresh()
 
-                IndexExists("SUBLET")
+                DropIndexes("SUBLET")
                 tTable.CreateIndex("SUBLET_INVOICE", "INVOICE", False, False)
                 PBar.PerformStep()
                 lblMsg.Text = "Indexing Invoice Sublet Index File 2"
@@ -1039,7 +1039,7 @@ Partial Public Class ReIndex
                               IIf(RetIsItUS() = True, "Labor", "Labour") & " Index File 1"
                 lblMsg.Refresh()
 
-                IndexExists("ESTLAB")
+                DropIndexes("ESTLAB")
                 tTable.CreateIndex("ESTLAB_DETID", "DETID", False, False)
                 PBar.PerformStep()
                 lblMsg.Text = "Indexing Estimates " & _
@@ -1073,7 +1073,7 @@ Partial Public Class ReIndex
                 lblMsg.Text = "Indexing Estimates Parts Index File 1"
                 lblMsg.Refresh()
 
-                IndexExists("ESTPART")
+                DropIndexes("ESTPART")
                 tTable.CreateIndex("ESTPART_DETID", "DETID", False, False)
                 PBar.PerformStep()
                 lblMsg.Text = "Indexing Estimates Parts Index File 2"
@@ -1106,7 +1106,7 @@ Partial Public Class ReIndex
                 lblMsg.Text = "Indexing Parts Inventory Adjustments Index File 1"
                 lblMsg.Refresh()
 
-                IndexExists("INADJ")
+                DropIndexes("INADJ")
                 tTable.CreateIndex("INADJ_ADJID", "ADJID", False, False)
                 PBar.PerformStep()
                 lblMsg.Text = "Indexing Parts Inventory Adjustments Index File 2"
@@ -1159,7 +1159,7 @@ Partial Public Class ReIndex
                 lblMsg.Text = "Indexing Parts Purchase Orders Index File 1"
                 lblMsg.Refresh()
 
-                IndexExists("PO")
+                DropIndexes("PO")
                 tTable.CreateIndex("PO_PONUM", "PONUM", False, False)
                 PBar.PerformStep()
                 lblMsg.Text = "Indexing Parts Purchase Orders Index File 2"
@@ -1204,7 +1204,7 @@ Partial Public Class ReIndex
                 lblMsg.Text = "Indexing Parts Purchase Orders Detail Index File 1"
                 lblMsg.Refresh()
 
-                IndexExists("PODET")
+                DropIndexes("PODET")
                 tTable.CreateIndex("PODET_PONUM", "PONUM;VENDOR;PARTNO", False, False)
                 PBar.PerformStep()
                 lblMsg.Text = "Indexing Parts Purchase Orders Detail Index File 2"
@@ -1258,7 +1258,7 @@ Partial Public Class ReIndex
                                                                  "Labour") & " Index File 1"
                 lblMsg.Refresh()
 
-                IndexExists("INVLAB")
+                DropIndexes("INVLAB")
                 tTable.CreateIndex("INVLAB_DETID", "DETID", False, False)
                 PBar.PerformStep()
                 lblMsg.Text = "Indexing Invoice Detail - " & IIf(RetIsItUS() = True, "Labor", _
@@ -1292,7 +1292,7 @@ Partial Public Class ReIndex
                 lblMsg.Text = "Indexing Invoice Detail - Parts Index File 1"
                 lblMsg.Refresh()
 
-                IndexExists("INVPART")
+                DropIndexes("INVPART")
                 tTable.CreateIndex("INVPART_DETID", "DETID", False, False)
                 PBar.PerformStep()
                 lblMsg.Text = "Indexing Invoice Detail - Parts Index File 2"
@@ -1330,7 +1330,7 @@ Partial Public Class ReIndex
                 lblMsg.Text = "Indexing Payment Type Index File 1"
                 lblMsg.Refresh()
 
-                IndexExists("PAYTYPE")
+                DropIndexes("PAYTYPE")
                 tTable.CreateIndex("PAYTYPE_PAYTYPE", "PAYTYPE", False, False)
 
                 tTable.Post()
@@ -1355,7 +1355,7 @@ Partial Public Class ReIndex
                 lblMsg.Text = "Indexing " & IIf(RetIsItUS() = True, "Labor", "Labour") & " Table Index File 1"
                 lblMsg.Refresh()
 
-                IndexExists("LABOUR")
+                DropIndexes("LABOUR")
                 tTable.CreateIndex("LABOUR_LABNO", "LABNO", False, False)
 
                 PBar.PerformStep()
@@ -1377,7 +1377,7 @@ Partial Public Class ReIndex
                 lblMsg.Text = "Indexing " & IIf(RetIsItUS() = True, "Labor", "Labour") & " - Parts Table Index File 1"
                 lblMsg.Refresh()
 
-                IndexExists("LABPART")
+                DropIndexes("LABPART")
                 tTable.CreateIndex("LABPART_LABNO", "LABNO", False, False)
                 PBar.PerformStep()
                 lblMsg.Text = "Indexing " & IIf(RetIsItUS() = True, "Labor", "Labour") & " - Parts Table Index File 2"
@@ -1414,7 +1414,7 @@ Partial Public Class ReIndex
                 lblMsg.Text = "Indexing Parts Inventory Index File 1"
                 lblMsg.Refresh()
 
-                IndexExists("PARTS")
+                DropIndexes("PARTS")
                 tTable.CreateIndex("PARTS_BARCODE", "BARCODE;PARTNO", False, False)
                 PBar.PerformStep()
                 lblMsg.Text = "Indexing Parts Inventory Index File 2"
@@ -1474,7 +1474,7 @@ Partial Public Class ReIndex
                 lblMsg.Text = "Indexing Parts Cross Reference Index File 1"
                 lblMsg.Refresh()
 
-                IndexExists("CROSSPART")
+                DropIndexes("CROSSPART")
                 tTable.CreateIndex("CROSSPART_PARTNO", "PARTNO", False, False)
                 PBar.PerformStep()
                 lblMsg.Text = "Indexing Parts Cross Reference Index File 2"
@@ -1508,7 +1508,7 @@ Partial Public Class ReIndex
                 lblMsg.Text = "Indexing Parts Inventory Category Index File 1"
                 lblMsg.Refresh()
 
-                IndexExists("PARTCAT")
+                DropIndexes("PARTCAT")
                 tTable.CreateIndex("PARTCAT_CATCODE", "CATCODE", False, False)
                 PBar.PerformStep()
 
@@ -1527,7 +1527,7 @@ Partial Public Class ReIndex
                 lblMsg.Text = "Indexing Parts Inventory Image Index File 1"
                 lblMsg.Refresh()
 
-                IndexExists("PARTPIC")
+                DropIndexes("PARTPIC")
                 tTable.CreateIndex("PARTPIC_PARTNO", "PARTNO", False, False)
                 PBar.PerformStep()
 
@@ -1549,7 +1549,7 @@ Partial Public Class ReIndex
                 lblMsg.Text = "Indexing A/R Transactions Header Index File 1"
                 lblMsg.Refresh()
 
-                IndexExists("TRANS")
+                DropIndexes("TRANS")
                 tTable.CreateIndex("TRANS_CUSTID", "CUST_ID;INVOICE;TRANSTYPE", False, False)
                 PBar.PerformStep()
                 lblMsg.Text = "Indexing A/R Transactions Header Index File 2"
@@ -1595,7 +1595,7 @@ Partial Public Class ReIndex
                 lblMsg.Text = "Indexing A/R Transactions Detail Index File 1"
                 lblMsg.Refresh()
 
-                IndexExists("OFFSET")
+                DropIndexes("OFFSET")
                 tTable.CreateIndex("OFFSET_CUSTID", "CUST_ID", False, False)
                 PBar.PerformStep()
                 lblMsg.Text = "Indexing A/R Transactions Detail Index File 2"
@@ -1634,7 +1634,7 @@ Partial Public Class ReIndex
                 lblMsg.Text = "Indexing Invoice Re-Open Index File 1"
                 lblMsg.Refresh()
 
-                IndexExists("REOPEN")
+                DropIndexes("REOPEN")
                 tTable.CreateIndex("REOPEN_INVOICE", "INVOICE", False, False)
                 PBar.PerformStep()
                 lblMsg.Text = "Indexing Invoice Re-Open Index File 2"
@@ -1667,7 +1667,7 @@ Partial Public Class ReIndex
                 lblMsg.Text = "Indexing Employee Index File 1"
                 lblMsg.Refresh()
 
-                IndexExists("STAFF")
+                DropIndexes("STAFF")
                 tTable.CreateIndex("STAFF_ID", "ID", False, False)
                 PBar.PerformStep()
                 lblMsg.Text = "Indexing Employee Index File 2"
@@ -1697,7 +1697,7 @@ Partial Public Class ReIndex
                 lblMsg.Text = "Indexing Employee Notes Index File 1"
                 lblMsg.Refresh()
 
-                IndexExists("EMPNOTE")
+                DropIndexes("EMPNOTE")
                 tTable.CreateIndex("EMPNOTE_EMPNOTEID", "EMPNOTEID", False, False)
                 PBar.PerformStep()
                 lblMsg.Text = "Indexing Employee Notes Index File 2"
@@ -1724,7 +1724,7 @@ Partial Public Class ReIndex
                 lblMsg.Text = "Indexing Employee Hours Index File 1"
                 lblMsg.Refresh()
 
-                IndexExists("EMPHOURS")
+                DropIndexes("EMPHOURS")
                 ' One employee's hours come out by HOURDATE, and within a day by INVOICE.
                 tTable.CreateIndex("EMPHOURS_EMPID", "EMPID;HOURDATE;INVOICE", False, False)
                 PBar.PerformStep()
@@ -1771,7 +1771,7 @@ Partial Public Class ReIndex
                 lblMsg.Text = "Indexing A/P Vendor Index File 1"
                 lblMsg.Refresh()
 
-                IndexExists("VENDOR")
+                DropIndexes("VENDOR")
                 tTable.CreateIndex("VENDOR_VENDOR", "VENDOR", False, False)
                 PBar.PerformStep()
                 lblMsg.Text = "Indexing A/P Vendor Inde Index File 2"
@@ -1799,7 +1799,7 @@ Partial Public Class ReIndex
                 lblMsg.Text = "Indexing A/P Payables Index File 1"
                 lblMsg.Refresh()
 
-                IndexExists("PAYABLE")
+                DropIndexes("PAYABLE")
                 tTable.CreateIndex("PAYABLE_INVOICE", "INVOICENUM;VENDOR;INVDATE", False, False)
                 PBar.PerformStep()
                 lblMsg.Text = "Indexing A/P Payables Index File 2"
@@ -1863,7 +1863,7 @@ Partial Public Class ReIndex
                 lblMsg.Text = "Indexing A/P Payables Payments Index File 1"
                 lblMsg.Refresh()
 
-                IndexExists("PAYCASH")
+                DropIndexes("PAYCASH")
                 tTable.CreateIndex("PAYCASH_PAYTRANS", "PAYTRANS", False, False)
                 PBar.PerformStep()
                 lblMsg.Text = "Indexing A/P Payables Payment Index File 2"
@@ -1898,7 +1898,7 @@ Partial Public Class ReIndex
                 lblMsg.Text = "Indexing A/P Payables Payments Detail Index File 1"
                 lblMsg.Refresh()
 
-                IndexExists("PAYDET")
+                DropIndexes("PAYDET")
                 tTable.CreateIndex("PAYDET_PAYTRANS", "PAYTRANS", False, False)
                 PBar.PerformStep()
                 lblMsg.Text = "Indexing A/P Payables Payment Detail Index File 2"
@@ -1931,7 +1931,7 @@ Partial Public Class ReIndex
                 lblMsg.Text = "Indexing Work Order Header Index File 1"
                 lblMsg.Refresh()
 
-                IndexExists("WORDER")
+                DropIndexes("WORDER")
                 tTable.CreateIndex("WORDER_ORDERNUM", "ORDERNUM", False, False)
                 PBar.PerformStep()
                 lblMsg.Text = "Indexing Work Order Header Index File 2"
@@ -1988,7 +1988,7 @@ Partial Public Class ReIndex
                 lblMsg.Text = "Indexing Work Order Detail Index File 1"
                 lblMsg.Refresh()
 
-                IndexExists("WORDDET")
+                DropIndexes("WORDDET")
                 tTable.CreateIndex("WORDDET_ORDERNUM", "ORDERNUM", False, False)
                 PBar.PerformStep()
                 lblMsg.Text = "Indexing Work Order Detail Index File 2"
@@ -2015,7 +2015,7 @@ Partial Public Class ReIndex
                 lblMsg.Text = "Indexing Work Order " & IIf(RetIsItUS() = True, "Labor", "Labour") & " Index File 1"
                 lblMsg.Refresh()
 
-                IndexExists("WOLAB")
+                DropIndexes("WOLAB")
                 tTable.CreateIndex("WOLAB_ORDERNUM", "ORDERNUM", False, False)
                 PBar.PerformStep()
                 lblMsg.Text = "Indexing Work Order " & IIf(RetIsItUS() = True, "Labor", "Labour") & " Index File 2"
@@ -2045,7 +2045,7 @@ Partial Public Class ReIndex
                 lblMsg.Text = "Indexing Work Order Parts Index File 1"
                 lblMsg.Refresh()
 
-                IndexExists("WOPART")
+                DropIndexes("WOPART")
                 tTable.CreateIndex("WOPART_ORDERNUM", "ORDERNUM", False, False)
                 PBar.PerformStep()
                 lblMsg.Text = "Indexing Work Order Part Index File 2"
@@ -2085,7 +2085,7 @@ Partial Public Class ReIndex
                 lblMsg.Text = "Indexing Part Returns Header Index File 1"
                 lblMsg.Refresh()
 
-                IndexExists("PARTRET")
+                DropIndexes("PARTRET")
                 tTable.CreateIndex("PARTRET_RETNUM", "RETNUM", False, False)
                 PBar.PerformStep()
                 lblMsg.Text = "Indexing Part Returns Header Index File 2"
@@ -2115,7 +2115,7 @@ Partial Public Class ReIndex
                 lblMsg.Text = "Indexing Part Returns Detail Index File 1"
                 lblMsg.Refresh()
 
-                IndexExists("PARTRDET")
+                DropIndexes("PARTRDET")
                 tTable.CreateIndex("PARTRDET_PARTNO", "PARTNO", False, False)
                 PBar.PerformStep()
                 lblMsg.Text = "Indexing Part Returns Detail Index File 2"
@@ -2155,7 +2155,7 @@ Partial Public Class ReIndex
                 lblMsg.Text = "Indexing Part Core Adjustments Index File 1"
                 lblMsg.Refresh()
 
-                IndexExists("COREADJ")
+                DropIndexes("COREADJ")
                 tTable.CreateIndex("COREADJ_PARTNO", "PARTNO", False, False)
                 PBar.PerformStep()
                 lblMsg.Text = "Indexing Part Core Adjustments Index File 2"
@@ -2198,7 +2198,7 @@ Partial Public Class ReIndex
                 lblMsg.Text = "Indexing Inspection Detail Index File 1"
                 lblMsg.Refresh()
 
-                IndexExists("INSDET")
+                DropIndexes("INSDET")
                 tTable.CreateIndex("INSDET_INSID", "INSID", False, False)
                 PBar.PerformStep()
                 lblMsg.Text = "Indexing Inspection Detail Index File 2"
@@ -2249,7 +2249,7 @@ Partial Public Class ReIndex
                 lblMsg.Text = "Indexing Inspection Header Index File 1"
                 lblMsg.Refresh()
 
-                IndexExists("INSPECT")
+                DropIndexes("INSPECT")
                 tTable.CreateIndex("INSPECT_INSID", "INSID", False, False)
                 PBar.PerformStep()
                 lblMsg.Text = "Indexing Inspection Header Index File 2"
@@ -2294,7 +2294,7 @@ Partial Public Class ReIndex
                 lblMsg.Text = "Indexing Inspection Index File 1"
                 lblMsg.Refresh()
 
-                IndexExists("INSTAB")
+                DropIndexes("INSTAB")
                 tTable.CreateIndex("INSTAB_DETDATA", "DETDATA", False, False)
                 PBar.PerformStep()
                 lblMsg.Text = "Indexing Inspection Index File 2"
@@ -2318,7 +2318,7 @@ Partial Public Class ReIndex
                 lblMsg.Text = "Indexing A/P Payables Type Index File 1"
                 lblMsg.Refresh()
 
-                IndexExists("APTYPE")
+                DropIndexes("APTYPE")
                 tTable.CreateIndex("APTYPE_APCODE", "APCODE", False, False)
 
                 tTable.Post()
