@@ -35,11 +35,11 @@ Public Class FrmCorrespond
         ' OK.
         SysVar.iStrData = " "
 
-        Dim iip As New ALRORIA.LookMsg(txtTxtMsgCode.Text.ToString)
-        If iip.ShowDialog() = DialogResult.OK Then
+        Dim mLook As New ALRORIA.LookMsg(txtTxtMsgCode.Text.ToString)
+        If mLook.ShowDialog() = DialogResult.OK Then
             txtTxtMsgCode.Text = SysVar.iStrData.ToString()
         End If
-        iip.Dispose()
+        mLook.Dispose()
 
     End Sub
 

@@ -732,7 +732,7 @@ Public Class PrPayRec
 	''' </summary>
 	Private Function FillVehicleInfo(ByVal vInfo As C1.C1Preview.RenderTable) As RenderTable
 		Dim sPstNo As String = ""
-		Dim sCaim As String = ""
+		Dim sClaim As String = ""
 
 
 		If GetStrData(SysVar.TCashTable, "Cust_Id").ToString.Trim.Length = 0 Then
@@ -742,7 +742,7 @@ Public Class PrPayRec
 						If GetStrData(SysVar.TInvoiceTable, "PstNo").ToString.Trim.Length > 0 Then
 							sPstNo = GetStrData(SysVar.TInvoiceTable, "PstNo").ToString.Trim
 						End If
-						sCaim = GetStrData(SysVar.TInvoiceTable, "ClaimNo").ToString
+						sClaim = GetStrData(SysVar.TInvoiceTable, "ClaimNo").ToString
 
 					Else
 						If GetStrData(SysVar.TInvoiceTable, "PstNo").ToString.Trim.Length > 0 Then
@@ -759,7 +759,7 @@ Public Class PrPayRec
 						If GetStrData(SysVar.TInvoiceTable, "PstNo").ToString.Trim.Length > 0 Then
 							sPstNo = GetStrData(SysVar.TInvoiceTable, "PstNo").ToString.Trim
 						End If
-						sCaim = GetStrData(SysVar.TInvoiceTable, "ClaimNo").ToString
+						sClaim = GetStrData(SysVar.TInvoiceTable, "ClaimNo").ToString
 
 					End If
 				End If
@@ -827,7 +827,7 @@ Public Class PrPayRec
 
 		If lDeduct Then
 			vInfo.Cells(r, 0).Text = "Claim No.: "
-			vInfo.Cells(r, 1).Text = sCaim.ToString.Trim
+			vInfo.Cells(r, 1).Text = sClaim.ToString.Trim
 			r = (r + 1)
 		End If
 
@@ -850,7 +850,7 @@ Public Class PrPayRec
 
 		sPstNo = Nothing
 		r = Nothing
-		sCaim = Nothing
+		sClaim = Nothing
 
 		Return vInfo
 

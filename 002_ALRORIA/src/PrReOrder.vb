@@ -138,7 +138,7 @@ Public Class PrReOrder
         Dim cPartLo As String = ""
         Dim cVendObj As String
         Dim nRow As Integer
-        Dim iYuk, iCnt, iBox As Integer
+        Dim iSlot, iCnt, iBox As Integer
         Dim lOkFound, lFirst, lVendok As Boolean
         Dim cVendArr(,) As String
         ' Elements 1 to 5 mirror the five boxes, and element 0 stays unused.
@@ -223,7 +223,7 @@ Public Class PrReOrder
         lFirst = True
         lVendok = True
         cVendObj = ""
-        iYuk = 0
+        iSlot = 0
         iBox = 0
 
         cFindVendor(1) = txtVendor1.Text.ToString.Trim
@@ -270,9 +270,9 @@ Public Class PrReOrder
                 End While
 
                 ' Reset for each qualifying part. From here on, lOkFound means an adjustment
-                ' record qualified, not the stock test. iYuk restarts at slot 1.
+                ' record qualified, not the stock test. iSlot restarts at slot 1.
                 lOkFound = False
-                iYuk = 1
+                iSlot = 1
                 cPartLo = GetStrData(TPartsTable, "PartNo").ToString
 
                 TInAdjTable.ActiveIndex = "INADJ_PARTDV"
@@ -300,25 +300,25 @@ Public Class PrReOrder
                                         If cVendArr(iBox, 1).ToString.Trim = cVendObj.ToString.Trim Then
                                             cVendArr(iBox, 1) = ""
                                             cVendArr(iBox, 2) = ""
-                                            iYuk = iBox
+                                            iSlot = iBox
                                             Exit While
                                         End If
                                         iBox = iBox + 1
                                     End While
                                     If lFirst = True Then
                                         lOkFound = True
-                                        cVendArr(iYuk, 1) = cVendObj.ToString
+                                        cVendArr(iSlot, 1) = cVendObj.ToString
                                         ' Str always writes a period as the decimal point, and Val
                                         ' reads it back the same way. The cost therefore survives
                                         ' the string slot on any locale.
-                                        cVendArr(iYuk, 2) = Str(GetDoubleData(TInAdjTable, "Cost"))
-                                        iYuk = iYuk + 1
+                                        cVendArr(iSlot, 2) = Str(GetDoubleData(TInAdjTable, "Cost"))
+                                        iSlot = iSlot + 1
                                         ' The next new vendor goes to the slot after the last one
                                         ' written, wrapping 5 to 1, and may overwrite another
                                         ' vendor's entry. For example, vendors A, B, C, B, D leave
                                         ' slot 1 = A, slot 2 = B and slot 3 = D.
-                                        If iYuk > 5 Then
-                                            iYuk = 1
+                                        If iSlot > 5 Then
+                                            iSlot = 1
                                         End If
                                         Exit While
                                     End If
@@ -338,17 +338,17 @@ Public Class PrReOrder
                                         If cVendArr(iBox, 1).ToString.Trim = cVendObj.ToString.Trim Then
                                             cVendArr(iBox, 1) = ""
                                             cVendArr(iBox, 2) = ""
-                                            iYuk = iBox
+                                            iSlot = iBox
                                             Exit While
                                         End If
                                         iBox = iBox + 1
                                     End While
                                     If lFirst = True Then
-                                        cVendArr(iYuk, 1) = cVendObj.ToString
-                                        cVendArr(iYuk, 2) = Str(GetDoubleData(TInAdjTable, "Cost"))
-                                        iYuk = iYuk + 1
-                                        If iYuk > 5 Then
-                                            iYuk = 1
+                                        cVendArr(iSlot, 1) = cVendObj.ToString
+                                        cVendArr(iSlot, 2) = Str(GetDoubleData(TInAdjTable, "Cost"))
+                                        iSlot = iSlot + 1
+                                        If iSlot > 5 Then
+                                            iSlot = 1
                                         End If
                                         Exit While
                                     End If
@@ -416,7 +416,7 @@ Public Class PrReOrder
         cFindVendor = Nothing
         cVendObj = Nothing
         iCnt = Nothing
-        iYuk = Nothing
+        iSlot = Nothing
         iBox = Nothing
         lblMsg.Visible = False
         GC.Collect()
