@@ -15,9 +15,9 @@ Public Class ApRev
         ' LookVend hands the chosen code back through SysVar.iStrData. It is read only when the
         ' dialog returns OK.
         SysVar.iStrData = " "
-        Dim LookVend1 As New LookVend(CStr(txtSchVendor.Text.ToString))
+        Dim LookVend1 As New LookVend(txtSchVendor.Text.ToString)
         If LookVend1.ShowDialog() = DialogResult.OK Then
-            txtSchVendor.Text = CStr(SysVar.iStrData.ToString)
+            txtSchVendor.Text = SysVar.iStrData.ToString
         End If
         LookVend1.Dispose()
     End Sub

@@ -5,7 +5,7 @@ Public Class ChgPartCat
         ' SysVar.iStrData carries the lookup dialog's choice back. The text box takes it only when
         ' the dialog returns OK.
         SysVar.iStrData = " "
-        Dim mLookPCat As New LookPCat(CStr(txtCatCode.Text.ToString))
+        Dim mLookPCat As New LookPCat(txtCatCode.Text.ToString)
         Dim mResult As DialogResult = mLookPCat.ShowDialog()
         If mResult = Windows.Forms.DialogResult.OK Then
             txtCatCode.Text = SysVar.iStrData.ToString

@@ -51,7 +51,7 @@ Public Class ChgPass
             'authentication() -------------
             Password = txtPassword.Text.ToString.Trim.ToUpper
             If TPassWdTable.Find("LOGINID:" + PrepareStr(UserId.ToString), "LOGINID", False, False) Then
-                If GetStrData(TPassWdTable, "Password").ToString.ToString.Trim.ToUpper.ToString = Password.ToString Then
+                If GetStrData(TPassWdTable, "Password").ToString.Trim.ToUpper.ToString = Password.ToString Then
                     If LockRecord(TPassWdTable, "User Login Record") Then
                         TPassWdTable.PutString("Password", NewPassword.ToString)
                         TPassWdTable.Post()

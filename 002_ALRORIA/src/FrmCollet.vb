@@ -167,7 +167,7 @@ Public Class FrmCollet
         If cCust.ToString.Length < 20 Then
             cCust = SysFunc.FillInSpace(cCust.ToString, 20)
         End If
-        lblCust.Text = cCust.ToString.Trim & "    " & SysFunc.GetCustomerName(CStr(cCust.ToString)).Trim
+        lblCust.Text = cCust.ToString.Trim & "    " & SysFunc.GetCustomerName(cCust.ToString).Trim
 
         BtnSet(False)
         OpenDatabases()

@@ -423,7 +423,7 @@ Public Class FrmDecInvent
         ' move.
         Row = (Row2 + 1) Mod n
         Do While Row <> Row2
-            If DbGDecals(Row, 1).ToString.ToString.Trim = cCode.ToString.Trim Then
+            If DbGDecals(Row, 1).ToString.Trim = cCode.ToString.Trim Then
                 Exit Do
             End If
             Row = (Row + 1) Mod n

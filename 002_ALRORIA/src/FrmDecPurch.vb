@@ -275,7 +275,7 @@ Public Class FrmDecPurch
         ' rows 4, 0, 1 and 2 are checked. If none match, the loop ends back on row 3.
         Dim nNext As Integer = (nCurrent + 1) Mod nCount
         While nNext <> nCurrent
-            If DbGPurch(nNext, 0).ToString.ToString.Trim = cCode.ToString.Trim Then
+            If DbGPurch(nNext, 0).ToString.Trim = cCode.ToString.Trim Then
                 Exit While
             End If
             nNext = (nNext + 1) Mod nCount

@@ -13,7 +13,7 @@ Public Class FrmDispDecal
         ' The value is reset so an earlier lookup's result cannot leak in. The box changes only
         ' when the dialog returns OK.
         SysVar.iStrData = " "
-        Dim iForm As New LookCust(CStr(txtCust_Code.Text.ToString), "CUSTID")
+        Dim iForm As New LookCust(txtCust_Code.Text.ToString, "CUSTID")
         If iForm.ShowDialog = DialogResult.OK Then txtCust_Code.Text = SysVar.iStrData.ToString
         iForm.Dispose()
     End Sub

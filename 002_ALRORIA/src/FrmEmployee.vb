@@ -322,7 +322,7 @@ Public Class FrmEmployee
         ' and the current row at 3, it checks rows 4, 0, 1 and 2. If nothing matches it stops back
         ' on row 3, which stays selected.
         Do Until multiplier = startRow
-            If DbGEmp.Item(multiplier, 0).ToString.ToString.Trim = cCode.ToString.Trim Then Exit Do
+            If DbGEmp.Item(multiplier, 0).ToString.Trim = cCode.ToString.Trim Then Exit Do
             multiplier = (multiplier + 1) Mod totalRows
         Loop
         DbGEmp.Row = multiplier

@@ -223,7 +223,7 @@ Public Class FrmEst
             ' becomes the index used for later browsing.
             iEstNum = iEstimateNum
             TEstimateTable.Find("ESTNUM:" & CStr(iEstNum), "ESTIMATE_ESTNUM", False, False)
-            cIndex = CStr(iRetData.ToString)
+            cIndex = iRetData.ToString
             LoadEstRec()
         End If
         Estimate.Dispose()

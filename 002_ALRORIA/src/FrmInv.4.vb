@@ -267,7 +267,7 @@ Partial Public Class FrmInv
     Private Sub OpenSearch(ByVal cWhich As String)
         Dim Sch As New InvSch(CurInv(), cWhich)
         If Sch.ShowDialog(Me) = Windows.Forms.DialogResult.OK Then
-            cIndex = CStr(SysVar.iRetData.ToString)
+            cIndex = SysVar.iRetData.ToString
             ReFindInv(SysVar.iInvoiceNum)
         End If
         Sch.Dispose()

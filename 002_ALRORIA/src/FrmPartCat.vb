@@ -178,7 +178,7 @@ Public Class FrmPartCat
   ' checks 4, 0, 1 and 2. If nothing matches, the row stays where it was.
   Dim bPointer As Integer = (tPointer + 1) Mod NoOfRows
   While bPointer <> tPointer
-   If DbGPartCat(bPointer, 0).ToString.ToString.Trim = cCode.ToString.Trim Then
+   If DbGPartCat(bPointer, 0).ToString.Trim = cCode.ToString.Trim Then
     Exit While
    End If
    bPointer = (bPointer + 1) Mod NoOfRows

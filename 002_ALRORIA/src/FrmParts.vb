@@ -550,7 +550,7 @@ Public Class FrmParts
             ' row matches, the loop ends back on the start row, so the selection does not move.
             Dim nCurrentPosition As Integer = (nStartPosition + 1) Mod nCount
             While (nCurrentPosition <> nStartPosition)
-                If DbGPart(nCurrentPosition, 0).ToString.ToString.Trim = cCode.ToString.Trim Then
+                If DbGPart(nCurrentPosition, 0).ToString.Trim = cCode.ToString.Trim Then
                     Exit While
                 End If
                 nCurrentPosition = (nCurrentPosition + 1) Mod nCount
@@ -784,7 +784,7 @@ Public Class FrmParts
             Dim nStartPosition As Integer = DBGCrossPart.Row
             Dim nCurrentPosition As Integer = (nStartPosition + 1) Mod nCount
             While (nCurrentPosition <> nStartPosition)
-                If DBGCrossPart(nCurrentPosition, 0).ToString.ToString.Trim = cCode.ToString.Trim Then
+                If DBGCrossPart(nCurrentPosition, 0).ToString.Trim = cCode.ToString.Trim Then
                     Exit While
                 End If
                 nCurrentPosition = (nCurrentPosition + 1) Mod nCount

@@ -151,7 +151,7 @@ Public Class FrmPayType
         Dim iRow As Integer = (iCurRow + 1) Mod iNumRows
 
         While iRow <> iCurRow
-            If DbGPType(iRow, 0).ToString.ToString.Trim = cCode.ToString.Trim Then
+            If DbGPType(iRow, 0).ToString.Trim = cCode.ToString.Trim Then
                 Exit While
             End If
             iRow = (iRow + 1) Mod iNumRows

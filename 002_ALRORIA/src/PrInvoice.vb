@@ -1083,7 +1083,7 @@ Partial Public Class PrInvoice
             rCust.Cells(1, 0).Text = cAddr(1).ToString + "          " + cCustid.ToString.Trim + vbCrLf + cAddr(2).ToString + vbCrLf + cAddr(3).ToString + vbCrLf + cAddr(4).ToString + vbCrLf + cAddr(5).ToString + vbCrLf + cAddr(6).ToString
         End If
         cCS = ""
-        If cContact.ToString.ToString.Trim.Length > 0 Then
+        If cContact.ToString.Trim.Length > 0 Then
             cCS = "Telephone: " + cContact.ToString.Trim + vbCrLf
         End If
         cCS = cCS.ToString + "Attn: " + cAttn.ToString.Trim + vbCrLf

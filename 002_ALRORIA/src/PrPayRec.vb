@@ -685,7 +685,7 @@ Public Class PrPayRec
 			nR = (nR + 1)
 		End If
 
-		If sCustPhone.ToString.ToString.Trim.Length > 0 Then
+		If sCustPhone.ToString.Trim.Length > 0 Then
 			sCustCity = "Telephone: " & sCustPhone.ToString.Trim & vbCrLf
 		Else
 			sCustCity = ""

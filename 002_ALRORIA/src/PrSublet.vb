@@ -529,7 +529,7 @@ Public Class PrSublet
         End If
 
         cAddr = ""
-        If cPhone.ToString.ToString.Trim.Length > 0 Then
+        If cPhone.ToString.Trim.Length > 0 Then
             cAddr = "Telephone: " + cPhone.ToString.Trim + vbCrLf
         End If
         If cPst.ToString.Trim.Length > 0 Then

@@ -328,7 +328,7 @@ Public Class PrWO
         rCust.Cells(0, 0).Text = " "
         rCust.Cells(1, 0).Text = cust(1).ToString & vbCrLf & cust(2).ToString & vbCrLf & cust(3).ToString & vbCrLf & cust(4).ToString & vbCrLf & cust(5).ToString & vbCrLf & cust(6).ToString
         Loc = ""
-        If sPhoneData.ToString.ToString.Trim.Length > 0 Then Loc = "Telephone: " & sPhoneData.ToString.Trim & vbCrLf
+        If sPhoneData.ToString.Trim.Length > 0 Then Loc = "Telephone: " & sPhoneData.ToString.Trim & vbCrLf
         ' The Attn line always prints, even when the contact is empty. The Telephone line prints
         ' only when a phone number exists.
         Loc = Loc.ToString & "Attn: " & sAttn.ToString.Trim & vbCrLf

@@ -34,7 +34,7 @@ Partial Public Class ReIndex
     End Function
 
     Private Function LoadSetUserId() As String
-        Return CType(DBFOpen.GetStrData(tTable, "UserId"), String).ToString.Trim
+        Return DBFOpen.GetStrData(tTable, "UserId").ToString.Trim
     End Function
 
     ''' <summary>

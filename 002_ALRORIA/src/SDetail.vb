@@ -126,7 +126,6 @@ Public Class SDetail
             CheckTimes = False
         End If
 
-        Dim iOEST As DateTime = DateTime.MinValue
         sP = DateTime.MinValue
     End Function
 
