@@ -15,8 +15,8 @@ Public Class FrmDecPurch
 
         cOrdNum = cSearch.ToString.Trim.ToUpper
 
-        ' The loop repeats after each error message and ends only once Fill and SetDataBinding
-        ' have both succeeded.
+        ' The loop repeats after each error message on Retry and ends once Fill and SetDataBinding
+        ' have both succeeded, or on Cancel.
         While lFound = True
             Try
                 'create data adapter
@@ -25,7 +25,7 @@ Public Class FrmDecPurch
                 If cOrdNum.ToString.Trim.Length > 0 Then
                     ' A non-blank search becomes a prefix match, so "AB" becomes "AB%" and returns
                     ' every row starting with AB.
-                    cOrdNum = cOrdNum.ToString.Trim & "%"
+                    cOrdNum = cSearch.ToString.Trim.ToUpper & "%"
                     If cWhich = "ORDER" Then
                         oAdapter.SelectCommand =
                             New VistaDBCommand("SELECT * FROM DECPURCH Where ORDERNUM Like @cOrdNum ORDER BY ORDERNUM", SysVar.TConn)
@@ -47,11 +47,17 @@ Public Class FrmDecPurch
                 DbGPurch.SetDataBinding(dTables, "DECPURCH", True)
 
                 lFound = False
-                oAdapter.Dispose()
-                oAdapter = Nothing
 
             Catch ex As Exception
-                MsgBox(ex.Message, MsgBoxStyle.Critical, "Decal Purchase Database Connection - SQL Error")
+                If MsgBox(ex.Message, MsgBoxStyle.Critical Or MsgBoxStyle.RetryCancel, "Decal Purchase Database Connection - SQL Error") = MsgBoxResult.Cancel Then
+                    lFound = False
+                End If
+            Finally
+                If oAdapter IsNot Nothing Then
+                    If oAdapter.SelectCommand IsNot Nothing Then oAdapter.SelectCommand.Dispose()
+                    oAdapter.Dispose()
+                    oAdapter = Nothing
+                End If
             End Try
         End While
 
@@ -267,9 +273,9 @@ Public Class FrmDecPurch
         End If
     End Sub
     Private Sub HighlightRec(ByVal cCode As String)
-        ' The scan needs at least one row, because with zero rows the Mod raises a
-        ' division-by-zero error.
         Dim nCount As Integer = DbGPurch.Splits(0).Rows.Count
+        ' The grid may hold no row (a load cancelled after an error).
+        If nCount = 0 Then Exit Sub
         Dim nCurrent As Integer = DbGPurch.Row
         ' The search wraps around starting after the current row. With 5 rows and current row 3,
         ' rows 4, 0, 1 and 2 are checked. If none match, the loop ends back on row 3.
