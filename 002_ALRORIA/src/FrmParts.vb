@@ -101,12 +101,12 @@ Public Class FrmParts
             End If
         End If
         cSQL = cSQL.ToString & cOrder.ToString
-        ' The loop repeats until a fill succeeds. Each failure shows the error and runs the same
-        ' query again, so the form does not continue until the query works.
+        ' The loop repeats until a fill succeeds. Each failure shows the error and, on Retry, runs
+        ' the same query again; Cancel leaves an empty PARTS table and the grid as it was.
         While lTryAgain
+            Dim da As New VistaDBDataAdapter()
+            Dim cmd As New VistaDBCommand(cSQL.ToString, SysVar.TConn)
             Try
-                Dim da As New VistaDBDataAdapter()
-                Dim cmd As New VistaDBCommand(cSQL.ToString, SysVar.TConn)
                 ' Parameters are added only when the built SQL contains their placeholder. The
                 ' same command then serves every combination of category, search and active
                 ' filter.
@@ -130,9 +130,14 @@ Public Class FrmParts
                     OpenCrossPList(" ")
                 End If
                 lTryAgain = False
-                da.Dispose()
             Catch Ex As Exception
-                MsgBox(Ex.Message(), MsgBoxStyle.Critical, "Parts Inventory Database Connection - SQL Error")
+                If MsgBox(Ex.Message(), MsgBoxStyle.Critical Or MsgBoxStyle.RetryCancel, "Parts Inventory Database Connection - SQL Error") = MsgBoxResult.Cancel Then
+                    lTryAgain = False
+                    If Not dsPart.Tables.Contains("PARTS") Then dsPart.Tables.Add("PARTS")
+                End If
+            Finally
+                cmd.Dispose()
+                da.Dispose()
             End Try
         End While
         Cursor.Current = Cursors.Default
@@ -166,9 +171,11 @@ Public Class FrmParts
                 da.Fill(dsc, "CROSSPART")
                 DBGCrossPart.SetDataBinding(dsc, "CROSSPART", True)
                 lTryAgain = False
-                da.Dispose()
             Catch Ex As Exception
-                MsgBox(Ex.Message(), MsgBoxStyle.Critical, "Cross Reference Part Database Connection - SQL Error")
+                If MsgBox(Ex.Message(), MsgBoxStyle.Critical Or MsgBoxStyle.RetryCancel, "Cross Reference Part Database Connection - SQL Error") = MsgBoxResult.Cancel Then lTryAgain = False
+            Finally
+                If cmd IsNot Nothing Then cmd.Dispose()
+                If da IsNot Nothing Then da.Dispose()
             End Try
         End While
         lTryAgain = False
