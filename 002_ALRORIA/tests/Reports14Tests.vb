@@ -169,6 +169,35 @@ Public Class Reports14Tests
     End Sub
 
     ''' <summary>
+    ''' The over 60 days aging list takes an invoice from its 61st day on: one exactly 60 days old, which the
+    ''' full list shows in the 45 - 60 column, is left out.
+    ''' </summary>
+    <Fact>
+    Public Sub AgingOver60LeavesOutAnInvoice60DaysOld()
+        Dim aText As New List(Of String)
+        Ui.Run(Sub()
+                   Dim m As FrmMain = Ui.StartOn("SAMPLE.VDB5")
+                   MakeInvoices(m, {"ACME", "ACME HAULING LTD", "SHOP", "C"})
+                   Ui.Answer(Of AgedAr)(Sub(f)
+                                            f.ChkOver45.Checked = True
+                                            For Each nDays As Integer In {60, 61}
+                                                f.C1DToDate.Value = Today.AddDays(nDays)
+                                                Ui.Answer(Of PreviewNew)(Sub(p)
+                                                                             aText.Add(DocText(p.C1PInv.Document))
+                                                                             p.btnExit.PerformClick()
+                                                                         End Sub)
+                                                f.btnPreview.PerformClick()
+                                            Next
+                                            f.btnExit.PerformClick()
+                                        End Sub)
+                   m.mnuReportsAgedAr.PerformClick()
+                   Ui.ExitProgram(m)
+               End Sub)
+        Assert.DoesNotContain("ACME HAULING LTD", aText(0))
+        Assert.Contains("ACME HAULING LTD", aText(1))
+    End Sub
+
+    ''' <summary>
     ''' The list reports whose columns are set wider in all than the page leaves them are previewed with their
     ''' tables narrowed to the page: nothing is drawn past the right margin (issue 21).
     ''' </summary>

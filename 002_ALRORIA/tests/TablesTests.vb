@@ -135,6 +135,21 @@ Public Class TablesTests
                End Sub)
     End Sub
 
+    ''' <summary>Edit with no payment type shown, after a filter that matches none, does nothing.</summary>
+    <Fact>
+    Public Sub EditWithNoPaymentTypeShownDoesNothing()
+        Ui.Run(Sub()
+                   Dim m As FrmMain = Ui.StartOn("SAMPLE.VDB5")
+                   Ui.Answer(Of FrmPayType)(Sub(p)
+                                                p.DbGPType.Columns(0).FilterText = "ZZZ"
+                                                p.btnEdit.PerformClick()
+                                                p.BtnExit.PerformClick()
+                                            End Sub)
+                   m.mnuTablesPaymentType.PerformClick()
+                   Ui.ExitProgram(m)
+               End Sub)
+    End Sub
+
     <Fact>
     Public Sub AnEmployeeIsAddedEditedAndDeleted()
         Ui.Run(Sub()
