@@ -182,7 +182,7 @@ Public Class InvoicePaymentTests
                                                 f.mnuInvDeductibleInsured.PerformClick()
                                                 Ui.Answer(Of PrInvoice)(Sub(p)
                                                                             Ui.Answer(Of PreviewNew)(Sub(v)
-                                                                                                         cText = Reports14Tests.DocText(v.C1PInv.Document)
+                                                                                                         cText = InvoiceReportsTests.DocText(v.C1PInv.Document)
                                                                                                          v.btnExit.PerformClick()
                                                                                                      End Sub)
                                                                             p.btnPreview.PerformClick()

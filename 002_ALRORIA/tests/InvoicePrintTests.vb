@@ -31,7 +31,7 @@ Public Class InvoicePrintTests
     End Function
 
     ''' <summary>
-    ''' Print on the invoice print screen prints the invoice as its preview shows it (issue 21): on a Letter
+    ''' Print on the invoice print screen prints the invoice as its preview shows it: on a Letter
     ''' page, inside it, the shop, the customer, the labour line and the totals, each label and amount whole.
     ''' </summary>
     <Fact>
@@ -84,9 +84,9 @@ Public Class InvoicePrintTests
     End Sub
 
     ''' <summary>
-    ''' Address on Envelope prints the Size 10 envelope as its layout places it (issue 29): the shop's name top
+    ''' Address on Envelope prints the Size 10 envelope as its layout places it: the shop's name top
     ''' left at 1500 twips in, the customer's name, contact and city at 6000 twips in, 3000 down, inside the page.
-    ''' The B5 box prints on the 10.5 x 7.5 inch page it names (issue 34), its fields at 1800 and 6500 in, 5000 down.
+    ''' The B5 box prints on the 10.5 x 7.5 inch page it names, its fields at 1800 and 6500 in, 5000 down.
     ''' </summary>
     <Fact>
     Public Sub APrintedEnvelopeCarriesBothAddresses()

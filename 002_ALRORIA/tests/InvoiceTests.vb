@@ -478,7 +478,7 @@ Public Class InvoiceTests
                                                 LabourAndClose(f)
                                                 AnswerPast(Of PrCRunTot)(Sub(p)
                                                                             AnswerPast(Of PreviewNew)(Sub(v)
-                                                                                                         cText = Reports14Tests.DocText(v.C1PInv.Document)
+                                                                                                         cText = InvoiceReportsTests.DocText(v.C1PInv.Document)
                                                                                                          v.btnExit.PerformClick()
                                                                                                      End Sub)
                                                                             p.btnPreview.PerformClick()
@@ -501,7 +501,7 @@ Public Class InvoiceTests
                                                 nInv = CLng(f.lblInvoice.Text)
                                                 LabourAndClose(f)
                                                 AnswerPast(Of PreviewNew)(Sub(v)
-                                                                             cText = Reports14Tests.DocText(v.C1PInv.Document)
+                                                                             cText = InvoiceReportsTests.DocText(v.C1PInv.Document)
                                                                              v.btnExit.PerformClick()
                                                                          End Sub)
                                                 f.mnuInvPaymentOnAccountCCForm.PerformClick()
@@ -625,7 +625,7 @@ Public Class InvoiceTests
                                            Ui.Answer(Of FrmInv)(Sub(f)
                                                                     AnswerPast(Of PrWO)(Sub(p)
                                                                                            AnswerPast(Of PreviewNew)(Sub(v)
-                                                                                                                        cText = Reports14Tests.DocText(v.C1PInv.Document)
+                                                                                                                        cText = InvoiceReportsTests.DocText(v.C1PInv.Document)
                                                                                                                         v.btnExit.PerformClick()
                                                                                                                     End Sub)
                                                                                            p.btnPreview.PerformClick()
@@ -843,7 +843,7 @@ Public Class InvoiceTests
                End Sub)
     End Sub
 
-    ''' <summary>Every item of the invoice menu bar stands on it, up to Exit (issue 30).</summary>
+    ''' <summary>Every item of the invoice menu bar stands on it, up to Exit.</summary>
     <Fact>
     Public Sub TheInvoiceMenuItemsCanBeSeen()
         Ui.Run(Sub()

@@ -87,7 +87,7 @@ Public Class ReceiptsTests
     Private Shared Function Preview(ByVal b As Button) As String
         Dim cText As String = ""
         Ui.Answer(Of PreviewNew)(Sub(p)
-                                     cText = Reports15Tests.DocText(p.C1PInv.Document)
+                                     cText = OtherReportsTests.DocText(p.C1PInv.Document)
                                      p.btnExit.PerformClick()
                                  End Sub)
         b.PerformClick()
@@ -404,7 +404,7 @@ Public Class ReceiptsTests
                    Ui.Answer(Of PrState)(Sub(f)
                                              f.txtCust_Code.Text = "ACME"
                                              Ui.Answer(Of PreviewNew)(Sub(p)
-                                                                          cText = Reports14Tests.DocText(p.C1PInv.Document)
+                                                                          cText = InvoiceReportsTests.DocText(p.C1PInv.Document)
                                                                           p.btnExit.PerformClick()
                                                                       End Sub)
                                              f.btnPreview.PerformClick()

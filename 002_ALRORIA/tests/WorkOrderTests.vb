@@ -299,7 +299,7 @@ Public Class WorkOrderTests
 
     ''' <summary>
     ''' The work order request, printed from its preview, shows the customer and vehicle block once, under the
-    ''' CUSTOMER INFORMATION band: the rows its table repeats on later pages stand once on the first (issue 21).
+    ''' CUSTOMER INFORMATION band: the rows its table repeats on later pages stand once on the first.
     ''' </summary>
     <Fact>
     Public Sub TheWorkOrderRequestShowsTheCustomerOnce()
@@ -367,7 +367,7 @@ Public Class WorkOrderTests
     End Sub
 
     ''' <summary>The work-order menu bar, in the menu font of Windows, shows Appointment, and the order shown
-    ''' has its number drawn in the red box at the top of the screen (issue 30).</summary>
+    ''' has its number drawn in the red box at the top of the screen.</summary>
     <Fact>
     Public Sub TheWorkOrderScreenShowsItsAppointmentMenuAndOrderNumber()
         Ui.Run(Sub()

@@ -4,7 +4,7 @@ Imports VistaDB.Provider
 ''' The reports of work orders, tables, parts, decals, vehicles, payables and letters: each menu item opens
 ''' its report form, whose Preview shows a document with at least one page and the rows of the data.
 ''' </summary>
-Public Class Reports15Tests
+Public Class OtherReportsTests
 
     ' A row in each table the reports read, dated today (inside every report's default range).
     Private Shared ReadOnly Seed() As String = {

@@ -3,9 +3,9 @@ Imports C1.C1Preview
 ''' <summary>
 ''' The invoice, receivables, tax and hours reports (Reports menu), each previewed from its menu item
 ''' on the sample data with invoices, and a bad debt made through the invoice screen; the payment
-''' reports after a payment; the refusals of the report forms of the Reports menu (issues 14 and 15).
+''' reports after a payment; the refusals of the report forms of the Reports menu.
 ''' </summary>
-Public Class Reports14Tests
+Public Class InvoiceReportsTests
 
     ''' <summary>Text of the report body: the cells of its tables and its text blocks.</summary>
     Friend Shared Function DocText(ByVal o As Object) As String
@@ -199,7 +199,7 @@ Public Class Reports14Tests
 
     ''' <summary>
     ''' The list reports whose columns are set wider in all than the page leaves them are previewed with their
-    ''' tables narrowed to the page: nothing is drawn past the right margin (issue 21).
+    ''' tables narrowed to the page: nothing is drawn past the right margin.
     ''' </summary>
     <Theory>
     <InlineData("mnuReportsInvoiceListByCustomerUnit")>
@@ -227,7 +227,7 @@ Public Class Reports14Tests
     End Sub
 
     ''' <summary>
-    ''' A landscape report of several pages prints every page landscape and whole (issue 29): the outstanding
+    ''' A landscape report of several pages prints every page landscape and whole: the outstanding
     ''' list by customer, a page for each of three customers and one of totals, each with its BALANCE heading and
     ''' its page number.
     ''' </summary>
@@ -330,7 +330,7 @@ Public Class Reports14Tests
     End Function
 
     ''' <summary>
-    ''' The date boxes of the report forms (issues 14 and 15): an empty To or From date, or a From date after
+    ''' The date boxes of the report forms: an empty To or From date, or a From date after
     ''' the To date, is refused with the form's message and nothing is previewed. The aging reports have an
     ''' as-of date only.
     ''' </summary>
@@ -360,7 +360,7 @@ Public Class Reports14Tests
     End Sub
 
     ''' <summary>
-    ''' The code boxes of the report forms (issues 14 and 15): a customer, vendor, name, category or part code
+    ''' The code boxes of the report forms: a customer, vendor, name, category or part code
     ''' not on file is refused as the box is left (or, on the plain lists, as the report is asked for).
     ''' </summary>
     <Fact>
