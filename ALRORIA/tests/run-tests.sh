@@ -3,13 +3,13 @@
 # last line says "N passed, N failed".
 cd "$(dirname "$0")/../.."
 dotnet build ALRORIA.sln -nologo -v q -nodeReuse:false || exit 1
-out=002_ALRORIA/tests/bin/Debug/net48
+out=ALRORIA/tests/bin/Debug/net48
 # The program keeps its per-user files (PATH.TXT, layouts) under HOME: the tests get their own. They run
 # under the locale README's start command gives the program.
 export HOME=$(mktemp -d) MONO_IOMAP=all LANG=en_US.UTF-8
 log=$(mktemp)
 passed=0 failed=0
-for cls in $(grep -ho "^Public Class [A-Za-z0-9]*Tests\b" 002_ALRORIA/tests/*.vb | awk '{print $3}' | sort -u); do
+for cls in $(grep -ho "^Public Class [A-Za-z0-9]*Tests\b" ALRORIA/tests/*.vb | awk '{print $3}' | sort -u); do
     for try in 1 2; do
         (cd $out && exec setsid xvfb-run -a mono xunit.console.exe ALRORIA.Tests.dll -noshadow -noappdomain \
             -parallel none -verbose -class ALRORIA.Tests.$cls) >$log 2>&1 &
