@@ -138,7 +138,7 @@ Public Class EMail
 		Dim oAttachData1 As System.Net.Mail.Attachment = Nothing
 		If Me.txtAttach.Text.ToString.Trim.Length > 0 Then oAttachData1 = New System.Net.Mail.Attachment(Me.txtAttach.Text.ToString.Trim)
 		Dim oSMTP_Server As System.Net.Mail.SmtpClient = New System.Net.Mail.SmtpClient(strServer.ToString, 25)
-		Dim oMail_From As New System.Net.Mail.MailAddress(cMailFromAddress.ToString)
+		Dim oMail_From As System.Net.Mail.MailAddress = Nothing
 		Dim inPos As Int32 = 0
 		Dim bDone As Boolean = True
 		' The copy list is split on ";". For "a@x;;b@x", "a@x" is added, the empty entry is
@@ -152,6 +152,7 @@ Public Class EMail
 
 				.To.Add(Me.txtEMailTo.Text.ToString.Trim)
 				If Me.txtFrom.Text.ToString.Trim.Length > 0 Then
+					oMail_From = New System.Net.Mail.MailAddress(cMailFromAddress.ToString)
 					.From = oMail_From
 				End If
 

@@ -540,6 +540,14 @@ Public Class InvoiceTests
                                                                                                    x.btnEmail.PerformClick()
                                                                                                End Sub)
                                                                            p.btnEMail.PerformClick()
+                                                                           ' A sender that is no address: the send fails, says so, and the form closes too.
+                                                                           Ui.AnswerBox("Yes")
+                                                                           AnswerPast(Of EMail)(Sub(x)
+                                                                                                   x.txtFrom.Text = "shop at example.com"
+                                                                                                   Ui.AnswerBox("OK")
+                                                                                                   x.btnEmail.PerformClick()
+                                                                                               End Sub)
+                                                                           p.btnEMail.PerformClick()
                                                                            p.BtnExit.PerformClick()
                                                                        End Sub)
                                                f.mnuInvPrintInvoice.PerformClick()
@@ -788,8 +796,9 @@ Public Class InvoiceTests
                                                 f.mnuInvEditDiscount.PerformClick()
                                                 cSaved = String.Join(" ", From c In {"SUBTOT", "GST", "PST", "TOTAL"} Select Format(Inv(c, nInv), "0.00"))
                                                 Ui.Answer(Of FrmDiscount)(Sub(d)
-                                                                              d.C1NDispPer.Value = 0
+                                                                              ' The dollar amount cleared clears the percentage too.
                                                                               d.C1NDiscount.Value = 0
+                                                                              ReceiptsTests.Leave(d.C1NDiscount)
                                                                               d.btnSave.PerformClick()
                                                                           End Sub)
                                                 f.mnuInvEditDiscount.PerformClick()
