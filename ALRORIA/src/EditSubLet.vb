@@ -95,12 +95,6 @@ Public Class EditSubLet
             'PST
             C1NPst.Value = DBFOpen.GetDoubleData(SysVar.TSubLetTable, "PST")
 
-            'CHARGE PST / GST
-            ChkChgPst.Checked = DBFOpen.GetBooleanData(SysVar.TSubLetTable, "CHGPST")
-            ' Setting the charge boxes raises CheckedChanged, which reruns CalcTaxes from hours
-            ' and per hour, so those are loaded first.
-            ChkChgGst.Checked = DBFOpen.GetBooleanData(SysVar.TSubLetTable, "CHGGST")
-
             If SysVar.TSubLetTable.Get("SubDate").IsNull = True Then
                 C1DSubDate.Value = Now.Date
             Else
@@ -112,6 +106,12 @@ Public Class EditSubLet
                     LblGst.Text = SysFunc.GetTaxText("GST", CDate(SysVar.TSubLetTable.Get("SubDate").Value)).ToString.Trim + ":"
                 End If
             End If
+
+            'CHARGE PST / GST
+            ChkChgPst.Checked = DBFOpen.GetBooleanData(SysVar.TSubLetTable, "CHGPST")
+            ' Setting the charge boxes raises CheckedChanged, which reruns CalcTaxes at the job
+            ' date's rates from hours and per hour, so those and the date are loaded first.
+            ChkChgGst.Checked = DBFOpen.GetBooleanData(SysVar.TSubLetTable, "CHGGST")
 
             'Vendor NAME
             lblVendor.Text = SysFunc.GetVendorName(DBFOpen.GetStrData(SysVar.TSubLetTable, "Vendor").ToString())
