@@ -449,8 +449,8 @@ Public Class FrmDiscount
 
         nDiscount = CType(Me.C1NDiscount.Value, Double)
         ' With no base amount there is nothing to divide by, and the percentage is left as it is.
-        ' Example: 50 / 500 gives 0.10.
-        If nLabourAmt > 0.0 AndAlso nDiscount > 0.0 Then
+        ' Example: 50 / 500 gives 0.10, and 0 clears it.
+        If nLabourAmt > 0.0 AndAlso nDiscount >= 0.0 Then
             nPerDiscVal = nDiscount / nLabourAmt
             Me.C1NDispPer.Value = nPerDiscVal
         End If

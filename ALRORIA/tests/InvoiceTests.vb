@@ -556,7 +556,7 @@ Public Class InvoiceTests
                    Assert.Equal("pat@example.com", cTo)
                    Assert.True(New IO.FileInfo(cAttach).Length > 0)
                    Assert.StartsWith("Re: Invoice Number", cSubject)
-                   Assert.Equal({"Invoice", "E-Mail Invoice", "Missing Outgoing Server Name", "Missing From Email Address", "ALRORIA"}, Ui.Seen)
+                   Assert.Equal({"Invoice", "E-Mail Invoice", "Missing Outgoing Server Name", "Missing From Email Address", "ALRORIA", "E-Mail Invoice", "ALRORIA"}, Ui.Seen)
                    Ui.ExitProgram(m)
                End Sub)
     End Sub
